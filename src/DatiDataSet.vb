@@ -1,0 +1,3 @@
+Partial Class DatiDataSet
+
+End Class

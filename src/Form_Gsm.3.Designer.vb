@@ -1,0 +1,54 @@
+Partial Class Form_Gsm
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents Uscita2_5 As System.Windows.Forms.CheckBox
+    Friend WithEvents Uscita1_5 As System.Windows.Forms.CheckBox
+    Friend WithEvents Analogico_5 As System.Windows.Forms.CheckBox
+    Friend WithEvents Bilanciato_5 As System.Windows.Forms.CheckBox
+    Friend WithEvents Commutato_5 As System.Windows.Forms.CheckBox
+    Friend WithEvents Uscita2_4 As System.Windows.Forms.CheckBox
+    Friend WithEvents Uscita1_4 As System.Windows.Forms.CheckBox
+    Friend WithEvents Analogico_4 As System.Windows.Forms.CheckBox
+    Friend WithEvents Bilanciato_4 As System.Windows.Forms.CheckBox
+    Friend WithEvents Commutato_4 As System.Windows.Forms.CheckBox
+    Friend WithEvents Uscita2_3 As System.Windows.Forms.CheckBox
+    Friend WithEvents Uscita1_3 As System.Windows.Forms.CheckBox
+    Friend WithEvents Analogico_3 As System.Windows.Forms.CheckBox
+    Friend WithEvents Bilanciato_3 As System.Windows.Forms.CheckBox
+    Friend WithEvents Commutato_3 As System.Windows.Forms.CheckBox
+    Friend WithEvents Uscita2_2 As System.Windows.Forms.CheckBox
+    Friend WithEvents Uscita1_2 As System.Windows.Forms.CheckBox
+    Friend WithEvents Analogico_2 As System.Windows.Forms.CheckBox
+    Friend WithEvents Bilanciato_2 As System.Windows.Forms.CheckBox
+    Friend WithEvents Commutato_2 As System.Windows.Forms.CheckBox
+    Friend WithEvents SetPar_7 As System.Windows.Forms.Label
+    Friend WithEvents Set7 As System.Windows.Forms.Label
+    Friend WithEvents Preall_7 As System.Windows.Forms.ComboBox
+    Friend WithEvents SetPar_5 As System.Windows.Forms.Label
+    Friend WithEvents Set5 As System.Windows.Forms.Label
+    Friend WithEvents Preall_5 As System.Windows.Forms.ComboBox
+    Friend WithEvents SetPar_4 As System.Windows.Forms.Label
+    Friend WithEvents Set4 As System.Windows.Forms.Label
+    Friend WithEvents Preall_4 As System.Windows.Forms.ComboBox
+    Friend WithEvents SetPar_3 As System.Windows.Forms.Label
+    Friend WithEvents Set3 As System.Windows.Forms.Label
+    Friend WithEvents Preall_3 As System.Windows.Forms.ComboBox
+    Friend WithEvents SetPar_2 As System.Windows.Forms.Label
+    Friend WithEvents Set2 As System.Windows.Forms.Label
+    Friend WithEvents Preall_2 As System.Windows.Forms.ComboBox
+    Friend WithEvents SetPar_1 As System.Windows.Forms.Label
+    Friend WithEvents Preall_1 As System.Windows.Forms.ComboBox
+    Friend WithEvents BAbil_MEXOFF_7 As System.Windows.Forms.Button
+    Friend WithEvents BAbil_MEXON_7 As System.Windows.Forms.Button
+    Friend WithEvents BAbil_MEXOFF_5 As System.Windows.Forms.Button
+    Friend WithEvents BAbil_MEXON_5 As System.Windows.Forms.Button
+    Friend WithEvents BAbil_MEXOFF_4 As System.Windows.Forms.Button
+    Friend WithEvents BAbil_MEXON_4 As System.Windows.Forms.Button
+    Friend WithEvents BAbil_MEXOFF_3 As System.Windows.Forms.Button
+    Friend WithEvents BAbil_MEXON_3 As System.Windows.Forms.Button
+    Friend WithEvents BAbil_MEXOFF_2 As System.Windows.Forms.Button
+    Friend WithEvents BAbil_MEXON_2 As System.Windows.Forms.Button
+    Friend WithEvents BAbil_MEXOFF_1 As System.Windows.Forms.Button
+    Friend WithEvents BAbil_MEXON_1 As System.Windows.Forms.Button
+    Friend WithEvents ButtonTEL_7 As System.Windows.Forms.Button
+End Class

@@ -1,0 +1,59 @@
+Partial Class Form_Gsm
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents ButtonSMS_7 As System.Windows.Forms.Button
+    Friend WithEvents ButtonTEL_5 As System.Windows.Forms.Button
+    Friend WithEvents ButtonSMS_5 As System.Windows.Forms.Button
+    Friend WithEvents ButtonTEL_4 As System.Windows.Forms.Button
+    Friend WithEvents ButtonSMS_4 As System.Windows.Forms.Button
+    Friend WithEvents ButtonTEL_3 As System.Windows.Forms.Button
+    Friend WithEvents ButtonSMS_3 As System.Windows.Forms.Button
+    Friend WithEvents ButtonTEL_2 As System.Windows.Forms.Button
+    Friend WithEvents ButtonSMS_2 As System.Windows.Forms.Button
+    Friend WithEvents ButtonTEL_1 As System.Windows.Forms.Button
+    Friend WithEvents ButtonSMS_1 As System.Windows.Forms.Button
+    Friend WithEvents SmsText1_2 As System.Windows.Forms.TextBox
+    Friend WithEvents SmsText1_1 As System.Windows.Forms.TextBox
+    Friend WithEvents Label4 As System.Windows.Forms.Label
+    Friend WithEvents Rec As System.Windows.Forms.Button
+    Friend WithEvents Ciclo_mex As System.Windows.Forms.ComboBox
+    Friend WithEvents GroupBox8_mex As System.Windows.Forms.GroupBox
+    Friend WithEvents Button29 As System.Windows.Forms.Button
+    Friend WithEvents Button31 As System.Windows.Forms.Button
+    Friend WithEvents SmsText8_1 As System.Windows.Forms.TextBox
+    Friend WithEvents SmsText8_2 As System.Windows.Forms.TextBox
+    Friend WithEvents GroupBox7_mex As System.Windows.Forms.GroupBox
+    Friend WithEvents Button25 As System.Windows.Forms.Button
+    Friend WithEvents Button27 As System.Windows.Forms.Button
+    Friend WithEvents SmsText7_1 As System.Windows.Forms.TextBox
+    Friend WithEvents SmsText7_2 As System.Windows.Forms.TextBox
+    Friend WithEvents GroupBox6_mex As System.Windows.Forms.GroupBox
+    Friend WithEvents Button21 As System.Windows.Forms.Button
+    Friend WithEvents Button23 As System.Windows.Forms.Button
+    Friend WithEvents SmsText6_1 As System.Windows.Forms.TextBox
+    Friend WithEvents SmsText6_2 As System.Windows.Forms.TextBox
+    Friend WithEvents GroupBox5_mex As System.Windows.Forms.GroupBox
+    Friend WithEvents Button15 As System.Windows.Forms.Button
+    Friend WithEvents Button19 As System.Windows.Forms.Button
+    Friend WithEvents SmsText5_1 As System.Windows.Forms.TextBox
+    Friend WithEvents SmsText5_2 As System.Windows.Forms.TextBox
+    Friend WithEvents GroupBox4_mex As System.Windows.Forms.GroupBox
+    Friend WithEvents Button11 As System.Windows.Forms.Button
+    Friend WithEvents Button13 As System.Windows.Forms.Button
+    Friend WithEvents SmsText4_1 As System.Windows.Forms.TextBox
+    Friend WithEvents SmsText4_2 As System.Windows.Forms.TextBox
+    Friend WithEvents GroupBox3_mex As System.Windows.Forms.GroupBox
+    Friend WithEvents Button7 As System.Windows.Forms.Button
+    Friend WithEvents Button9 As System.Windows.Forms.Button
+    Friend WithEvents SmsText3_1 As System.Windows.Forms.TextBox
+    Friend WithEvents SmsText3_2 As System.Windows.Forms.TextBox
+    Friend WithEvents GroupBox2_mex As System.Windows.Forms.GroupBox
+    Friend WithEvents Button2 As System.Windows.Forms.Button
+    Friend WithEvents Button5 As System.Windows.Forms.Button
+    Friend WithEvents SmsText2_1 As System.Windows.Forms.TextBox
+    Friend WithEvents SmsText2_2 As System.Windows.Forms.TextBox
+    Friend WithEvents GroupBox1_mex As System.Windows.Forms.GroupBox
+    Friend WithEvents Button17 As System.Windows.Forms.Button
+    Friend WithEvents Button18 As System.Windows.Forms.Button
+
+End Class

@@ -1,0 +1,62 @@
+Partial Class Form_Gsm
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents buttonstatrecording As System.Windows.Forms.Button
+    Friend WithEvents Sel_mex_1_1 As System.Windows.Forms.Button
+    Friend WithEvents Play As System.Windows.Forms.Button
+    Friend WithEvents Sel_mex_1_2 As System.Windows.Forms.Button
+    Friend WithEvents FoniaText1_1 As System.Windows.Forms.TextBox
+    Friend WithEvents FoniaText1_2 As System.Windows.Forms.TextBox
+    Friend WithEvents OpenFile As System.Windows.Forms.OpenFileDialog
+    Friend WithEvents Sel_mex_8_2 As System.Windows.Forms.Button
+    Friend WithEvents Sel_mex_8_1 As System.Windows.Forms.Button
+    Friend WithEvents FoniaText8_1 As System.Windows.Forms.TextBox
+    Friend WithEvents FoniaText8_2 As System.Windows.Forms.TextBox
+    Friend WithEvents Sel_mex_7_2 As System.Windows.Forms.Button
+    Friend WithEvents Sel_mex_7_1 As System.Windows.Forms.Button
+    Friend WithEvents FoniaText7_1 As System.Windows.Forms.TextBox
+    Friend WithEvents FoniaText7_2 As System.Windows.Forms.TextBox
+    Friend WithEvents Sel_mex_6_2 As System.Windows.Forms.Button
+    Friend WithEvents Sel_mex_6_1 As System.Windows.Forms.Button
+    Friend WithEvents FoniaText6_1 As System.Windows.Forms.TextBox
+    Friend WithEvents FoniaText6_2 As System.Windows.Forms.TextBox
+    Friend WithEvents Sel_mex_5_2 As System.Windows.Forms.Button
+    Friend WithEvents Sel_mex_5_1 As System.Windows.Forms.Button
+    Friend WithEvents FoniaText5_1 As System.Windows.Forms.TextBox
+    Friend WithEvents FoniaText5_2 As System.Windows.Forms.TextBox
+    Friend WithEvents Sel_mex_4_2 As System.Windows.Forms.Button
+    Friend WithEvents Sel_mex_4_1 As System.Windows.Forms.Button
+    Friend WithEvents FoniaText4_1 As System.Windows.Forms.TextBox
+    Friend WithEvents FoniaText4_2 As System.Windows.Forms.TextBox
+    Friend WithEvents Sel_mex_3_2 As System.Windows.Forms.Button
+    Friend WithEvents Sel_mex_3_1 As System.Windows.Forms.Button
+    Friend WithEvents FoniaText3_1 As System.Windows.Forms.TextBox
+    Friend WithEvents FoniaText3_2 As System.Windows.Forms.TextBox
+    Friend WithEvents Sel_mex_2_2 As System.Windows.Forms.Button
+    Friend WithEvents Sel_mex_2_1 As System.Windows.Forms.Button
+    Friend WithEvents FoniaText2_1 As System.Windows.Forms.TextBox
+    Friend WithEvents FoniaText2_2 As System.Windows.Forms.TextBox
+    Friend WithEvents Sel_mex_9 As System.Windows.Forms.Button
+    Friend WithEvents Ultimo_fonia As System.Windows.Forms.TextBox
+    Friend WithEvents Set1 As System.Windows.Forms.Label
+    Friend WithEvents TextTimer_mex As System.Windows.Forms.TextBox
+    Friend WithEvents Timer_mex As System.Windows.Forms.Timer
+    Friend WithEvents Spia_8_on As System.Windows.Forms.Button
+    Friend WithEvents Attiva_Uscita_2 As System.Windows.Forms.Button
+    Friend WithEvents Spia_6_on As System.Windows.Forms.Button
+    Friend WithEvents Spia_5_on As System.Windows.Forms.Button
+    Friend WithEvents Spia_4_on As System.Windows.Forms.Button
+    Friend WithEvents Attiva_Uscita_1 As System.Windows.Forms.Button
+    Friend WithEvents Spia_3_on As System.Windows.Forms.Button
+    Friend WithEvents Spia_2_on As System.Windows.Forms.Button
+    Friend WithEvents Data_gsm As System.Windows.Forms.MaskedTextBox
+    Friend WithEvents Ora_gsm As System.Windows.Forms.MaskedTextBox
+    Friend WithEvents Scegli_settimana As System.Windows.Forms.ComboBox
+    Friend WithEvents Settimana As System.Windows.Forms.TextBox
+    Friend WithEvents Spia_1_on As System.Windows.Forms.Button
+    Friend WithEvents Test_OUT2 As System.Windows.Forms.Label
+    Friend WithEvents Test_OUT1 As System.Windows.Forms.Label
+    Friend WithEvents GroupBox_terminale As System.Windows.Forms.GroupBox
+    Friend WithEvents Ricerca_Gestore As MTGCComboBox
+
+End Class

@@ -1,0 +1,62 @@
+Partial Class Form_Mappe
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents Dato_L_Edit_Test As MTGCComboBox
+    Friend WithEvents Reset_ID_Periferica As System.Windows.Forms.Button
+    Friend WithEvents Cambia_ID_Periferica As System.Windows.Forms.Button
+    Friend WithEvents Rileva_Periferiche As System.Windows.Forms.Button
+    Friend WithEvents Stop_scansione As System.Windows.Forms.Button
+    Friend WithEvents Barra_scan As System.Windows.Forms.ProgressBar
+    Friend WithEvents Label_Parametro6A As System.Windows.Forms.Label
+    Friend WithEvents Label_Parametro4A As System.Windows.Forms.Label
+    Friend WithEvents Label_Parametro5A As System.Windows.Forms.Label
+    Friend WithEvents Label_Parametro3A As System.Windows.Forms.Label
+    Friend WithEvents Label_Parametro2A As System.Windows.Forms.Label
+    Friend WithEvents Label_periferica_test As System.Windows.Forms.Label
+    Friend WithEvents Rileva_Periferiche_tipo As System.Windows.Forms.Button
+    Friend WithEvents Cambia_ID_elenco As System.Windows.Forms.Button
+    Friend WithEvents Label43 As System.Windows.Forms.Label
+    Friend WithEvents Label44 As System.Windows.Forms.Label
+    Friend WithEvents Label45 As System.Windows.Forms.Label
+    Friend WithEvents Label46 As System.Windows.Forms.Label
+    Friend WithEvents Label_1_invio_avanz As System.Windows.Forms.Label
+    Friend WithEvents Timer_Assegna_ID_Periferiche As System.Windows.Forms.Timer
+    Friend WithEvents Sostituisci_ID As System.Windows.Forms.Button
+    Friend WithEvents Group_comand As System.Windows.Forms.GroupBox
+    Friend WithEvents Button_elenco As System.Windows.Forms.Button
+    Friend WithEvents Panel5 As System.Windows.Forms.Panel
+    Friend WithEvents Label48 As System.Windows.Forms.Label
+    Friend WithEvents Panel6 As System.Windows.Forms.Panel
+    Friend WithEvents Mex_comando As System.Windows.Forms.Label
+    Friend WithEvents Timer_pulsante_comando As System.Windows.Forms.Timer
+    Friend WithEvents Barra_icone As System.Windows.Forms.ProgressBar
+    Friend WithEvents Button_inserisci_nuove As System.Windows.Forms.Button
+    Friend WithEvents Button_modifica_etichette As System.Windows.Forms.Button
+    Friend WithEvents Button_salva_etichette As System.Windows.Forms.Button
+    Friend WithEvents Ricevi_invia_periferiche As System.Windows.Forms.Button
+    Friend WithEvents Label4 As System.Windows.Forms.Label
+    Friend WithEvents Label_Parametro7A As System.Windows.Forms.Label
+    Friend WithEvents Button_test_master As System.Windows.Forms.Button
+    Friend WithEvents Button_test_nodo As System.Windows.Forms.Button
+    Friend WithEvents PictureBox1 As System.Windows.Forms.PictureBox
+    Friend WithEvents Label84 As System.Windows.Forms.Label
+    Friend WithEvents Button1 As System.Windows.Forms.Button
+    Friend WithEvents Button_riduci As System.Windows.Forms.Button
+    Friend WithEvents ParametriSW As System.Windows.Forms.Button
+    Friend WithEvents Panel7 As System.Windows.Forms.Panel
+    Friend WithEvents Label_tipoper_azioni As System.Windows.Forms.Label
+    Friend WithEvents Label9 As System.Windows.Forms.Label
+    Friend WithEvents Ricevi_invia_allarmi As System.Windows.Forms.Button
+    Friend WithEvents Picture_connect As System.Windows.Forms.PictureBox
+    Friend WithEvents PictureBox_chiave_sic As System.Windows.Forms.PictureBox
+    Friend WithEvents ComboBox_utente_sic As System.Windows.Forms.ComboBox
+    Friend WithEvents TextBox_pwb As System.Windows.Forms.TextBox
+    Friend WithEvents seriale_setup As System.Windows.Forms.ComboBox
+    Friend WithEvents Button_com As System.Windows.Forms.Button
+    Friend WithEvents Immagine_nodo As System.Windows.Forms.PictureBox
+    Friend WithEvents Label_ID_nodo As System.Windows.Forms.Label
+    Friend WithEvents Label2 As System.Windows.Forms.Label
+    Friend WithEvents Label_cambio_code As System.Windows.Forms.Label
+    Friend WithEvents Dis_Tot As System.Windows.Forms.PictureBox
+
+End Class
