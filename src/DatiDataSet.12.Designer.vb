@@ -399,6 +399,449 @@ Partial Public Class DatiDataSet
         <Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
         Public Event ImpiantiRowChanged As ImpiantiRowChangeEventHandler
         
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Function FindByID_Impianti(ByVal ID_Impianti As Integer) As ImpiantiRow
+            Return CType(Me.Rows.Find(New Object() {ID_Impianti}),ImpiantiRow)
+        End Function
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Overrides Function Clone() As Global.System.Data.DataTable
+            Dim cln As ImpiantiDataTable = CType(MyBase.Clone,ImpiantiDataTable)
+            cln.InitVars
+            Return cln
+        End Function
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Protected Overrides Function CreateInstance() As Global.System.Data.DataTable
+            Return New ImpiantiDataTable()
+        End Function
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Friend Sub InitVars()
+            Me.columnID_Impianti = MyBase.Columns("ID_Impianti")
+            Me.columnImpianto = MyBase.Columns("Impianto")
+            Me.columnLocalita = MyBase.Columns("Localita")
+            Me.columnCodice = MyBase.Columns("Codice")
+            Me.columnInstallatore = MyBase.Columns("Installatore")
+        End Sub
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Private Sub InitClass()
+            Me.columnID_Impianti = New Global.System.Data.DataColumn("ID_Impianti", GetType(Integer), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnID_Impianti)
+            Me.columnImpianto = New Global.System.Data.DataColumn("Impianto", GetType(String), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnImpianto)
+            Me.columnLocalita = New Global.System.Data.DataColumn("Localita", GetType(String), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnLocalita)
+            Me.columnCodice = New Global.System.Data.DataColumn("Codice", GetType(Integer), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnCodice)
+            Me.columnInstallatore = New Global.System.Data.DataColumn("Installatore", GetType(String), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnInstallatore)
+            Me.Constraints.Add(New Global.System.Data.UniqueConstraint("Constraint1", New Global.System.Data.DataColumn() {Me.columnID_Impianti}, true))
+            Me.columnID_Impianti.AutoIncrement = true
+            Me.columnID_Impianti.AutoIncrementSeed = -1
+            Me.columnID_Impianti.AutoIncrementStep = -1
+            Me.columnID_Impianti.AllowDBNull = false
+            Me.columnID_Impianti.Unique = true
+        End Sub
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Protected Overrides Function NewRowFromBuilder(ByVal builder As Global.System.Data.DataRowBuilder) As Global.System.Data.DataRow
+            Return New ImpiantiRow(builder)
+        End Function
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Protected Overrides Function GetRowType() As Global.System.Type
+            Return GetType(ImpiantiRow)
+        End Function
+        
+    End Class
+    
+    '''<summary>
+    '''Represents the strongly named DataTable class.
+    '''</summary>
+    <Global.System.Serializable(),  _
+     Global.System.Xml.Serialization.XmlSchemaProviderAttribute("GetTypedTableSchema")>  _
+    Partial Public Class Gsm_IngressiDataTable
+        Inherits Global.System.Data.TypedTableBase(Of Gsm_IngressiRow)
+        
+        Private columnIngresso As Global.System.Data.DataColumn
+        
+        Private columnEscluso As Global.System.Data.DataColumn
+        
+        Private columnSettore1 As Global.System.Data.DataColumn
+        
+        Private columnSettore2 As Global.System.Data.DataColumn
+        
+        Private columnSettore3 As Global.System.Data.DataColumn
+        
+        Private columnSettore4 As Global.System.Data.DataColumn
+        
+        Private columnPreallarme As Global.System.Data.DataColumn
+        
+        Private columnMex_On As Global.System.Data.DataColumn
+        
+        Private columnMex_Off As Global.System.Data.DataColumn
+        
+        Private columnFonia_On As Global.System.Data.DataColumn
+        
+        Private columnFonia_Off As Global.System.Data.DataColumn
+        
+        Private columnAbilita_mex_on As Global.System.Data.DataColumn
+        
+        Private columnAbilita_mex_off As Global.System.Data.DataColumn
+        
+        Private columnIngresso_Tipo As Global.System.Data.DataColumn
+        
+        Private columnInvio_fonia As Global.System.Data.DataColumn
+        
+        Private columnInvio_Mex As Global.System.Data.DataColumn
+        
+        Private columnInvio_Out1 As Global.System.Data.DataColumn
+        
+        Private columnInvio_Out2 As Global.System.Data.DataColumn
+        
+        Private columnTel1 As Global.System.Data.DataColumn
+        
+        Private columnTel2 As Global.System.Data.DataColumn
+        
+        Private columnTel3 As Global.System.Data.DataColumn
+        
+        Private columnTel4 As Global.System.Data.DataColumn
+        
+        Private columnTel5 As Global.System.Data.DataColumn
+        
+        Private columnTel6 As Global.System.Data.DataColumn
+        
+        Private columnTel7 As Global.System.Data.DataColumn
+        
+        Private columnTel8 As Global.System.Data.DataColumn
+        
+        Private columnSms1 As Global.System.Data.DataColumn
+        
+        Private columnSms2 As Global.System.Data.DataColumn
+        
+        Private columnSms3 As Global.System.Data.DataColumn
+        
+        Private columnSms4 As Global.System.Data.DataColumn
+        
+        Private columnSms5 As Global.System.Data.DataColumn
+        
+        Private columnSms6 As Global.System.Data.DataColumn
+        
+        Private columnSms7 As Global.System.Data.DataColumn
+        
+        Private columnSms8 As Global.System.Data.DataColumn
+        
+        Private columnID_Ingressi As Global.System.Data.DataColumn
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Sub New()
+            MyBase.New
+            Me.TableName = "Gsm_Ingressi"
+            Me.BeginInit
+            Me.InitClass
+            Me.EndInit
+        End Sub
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Friend Sub New(ByVal table As Global.System.Data.DataTable)
+            MyBase.New
+            Me.TableName = table.TableName
+            If (table.CaseSensitive <> table.DataSet.CaseSensitive) Then
+                Me.CaseSensitive = table.CaseSensitive
+            End If
+            If (table.Locale.ToString <> table.DataSet.Locale.ToString) Then
+                Me.Locale = table.Locale
+            End If
+            If (table.Namespace <> table.DataSet.Namespace) Then
+                Me.Namespace = table.Namespace
+            End If
+            Me.Prefix = table.Prefix
+            Me.MinimumCapacity = table.MinimumCapacity
+        End Sub
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public ReadOnly Property IngressoColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnIngresso
+            End Get
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public ReadOnly Property EsclusoColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnEscluso
+            End Get
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public ReadOnly Property Settore1Column() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnSettore1
+            End Get
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public ReadOnly Property Settore2Column() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnSettore2
+            End Get
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public ReadOnly Property Settore3Column() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnSettore3
+            End Get
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public ReadOnly Property Settore4Column() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnSettore4
+            End Get
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public ReadOnly Property PreallarmeColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnPreallarme
+            End Get
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public ReadOnly Property Mex_OnColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnMex_On
+            End Get
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public ReadOnly Property Mex_OffColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnMex_Off
+            End Get
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public ReadOnly Property Fonia_OnColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnFonia_On
+            End Get
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public ReadOnly Property Fonia_OffColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnFonia_Off
+            End Get
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public ReadOnly Property Abilita_mex_onColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnAbilita_mex_on
+            End Get
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public ReadOnly Property Abilita_mex_offColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnAbilita_mex_off
+            End Get
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public ReadOnly Property Ingresso_TipoColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnIngresso_Tipo
+            End Get
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public ReadOnly Property Invio_foniaColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnInvio_fonia
+            End Get
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public ReadOnly Property Invio_MexColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnInvio_Mex
+            End Get
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public ReadOnly Property Invio_Out1Column() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnInvio_Out1
+            End Get
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public ReadOnly Property Invio_Out2Column() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnInvio_Out2
+            End Get
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public ReadOnly Property Tel1Column() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnTel1
+            End Get
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public ReadOnly Property Tel2Column() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnTel2
+            End Get
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public ReadOnly Property Tel3Column() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnTel3
+            End Get
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public ReadOnly Property Tel4Column() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnTel4
+            End Get
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public ReadOnly Property Tel5Column() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnTel5
+            End Get
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public ReadOnly Property Tel6Column() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnTel6
+            End Get
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public ReadOnly Property Tel7Column() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnTel7
+            End Get
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public ReadOnly Property Tel8Column() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnTel8
+            End Get
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public ReadOnly Property Sms1Column() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnSms1
+            End Get
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public ReadOnly Property Sms2Column() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnSms2
+            End Get
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public ReadOnly Property Sms3Column() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnSms3
+            End Get
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public ReadOnly Property Sms4Column() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnSms4
+            End Get
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public ReadOnly Property Sms5Column() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnSms5
+            End Get
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public ReadOnly Property Sms6Column() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnSms6
+            End Get
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public ReadOnly Property Sms7Column() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnSms7
+            End Get
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public ReadOnly Property Sms8Column() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnSms8
+            End Get
+        End Property
+        
     End Class
     
 End Class

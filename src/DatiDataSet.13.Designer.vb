@@ -451,6 +451,377 @@ Partial Public Class DatiDataSet
             Me.MinimumCapacity = table.MinimumCapacity
         End Sub
         
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public ReadOnly Property Gsm_durata_mex_audioColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnGsm_durata_mex_audio
+            End Get
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public ReadOnly Property Gsm_cicli_chiamata_audioColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnGsm_cicli_chiamata_audio
+            End Get
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public ReadOnly Property GestoreColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnGestore
+            End Get
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public ReadOnly Property ApplicazioneColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnApplicazione
+            End Get
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public ReadOnly Property InstallatoreColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnInstallatore
+            End Get
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public ReadOnly Property Data_progettoColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnData_progetto
+            End Get
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public ReadOnly Property Utente_progettoColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnUtente_progetto
+            End Get
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public ReadOnly Property File_progettoColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnFile_progetto
+            End Get
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public ReadOnly Property Pulsante1Column() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnPulsante1
+            End Get
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public ReadOnly Property Pulsante2Column() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnPulsante2
+            End Get
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public ReadOnly Property Pulsante3Column() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnPulsante3
+            End Get
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public ReadOnly Property Pulsante4Column() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnPulsante4
+            End Get
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public ReadOnly Property Pulsante5Column() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnPulsante5
+            End Get
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public ReadOnly Property Pulsante6Column() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnPulsante6
+            End Get
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public ReadOnly Property Pulsante7Column() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnPulsante7
+            End Get
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public ReadOnly Property Pulsante8Column() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnPulsante8
+            End Get
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public ReadOnly Property Mic_livColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnMic_liv
+            End Get
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public ReadOnly Property Altop_livColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnAltop_liv
+            End Get
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public ReadOnly Property TipoTastiera1Column() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnTipoTastiera1
+            End Get
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public ReadOnly Property TipoTastiera2Column() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnTipoTastiera2
+            End Get
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public ReadOnly Property TipoTastiera3Column() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnTipoTastiera3
+            End Get
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public ReadOnly Property TipoTastiera4Column() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnTipoTastiera4
+            End Get
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public ReadOnly Property TipoTastiera5Column() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnTipoTastiera5
+            End Get
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public ReadOnly Property TipoTastiera6Column() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnTipoTastiera6
+            End Get
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public ReadOnly Property TipoTastiera7Column() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnTipoTastiera7
+            End Get
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public ReadOnly Property TipoTastiera8Column() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnTipoTastiera8
+            End Get
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public ReadOnly Property Azione_CodPass1Column() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnAzione_CodPass1
+            End Get
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public ReadOnly Property Azione_CodPass2Column() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnAzione_CodPass2
+            End Get
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public ReadOnly Property Azione_CodPass3Column() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnAzione_CodPass3
+            End Get
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public ReadOnly Property Azione_CodPass4Column() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnAzione_CodPass4
+            End Get
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public ReadOnly Property Password1Column() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnPassword1
+            End Get
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public ReadOnly Property Password2Column() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnPassword2
+            End Get
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public ReadOnly Property Password3Column() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnPassword3
+            End Get
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public ReadOnly Property Password4Column() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnPassword4
+            End Get
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public ReadOnly Property Tempo_uscita_settoriColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnTempo_uscita_settori
+            End Get
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public ReadOnly Property Porta_lanColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnPorta_lan
+            End Get
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public ReadOnly Property Nome_BlutoothColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnNome_Blutooth
+            End Get
+        End Property
+        
+        <Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Event SetupRowChanging As SetupRowChangeEventHandler
+        
+        <Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Event SetupRowChanged As SetupRowChangeEventHandler
+        
+        <Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Event SetupRowDeleting As SetupRowChangeEventHandler
+        
+        <Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Event SetupRowDeleted As SetupRowChangeEventHandler
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Function FindByID_Setup(ByVal ID_Setup As Integer) As SetupRow
+            Return CType(Me.Rows.Find(New Object() {ID_Setup}),SetupRow)
+        End Function
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Overrides Function Clone() As Global.System.Data.DataTable
+            Dim cln As SetupDataTable = CType(MyBase.Clone,SetupDataTable)
+            cln.InitVars
+            Return cln
+        End Function
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Protected Overrides Function CreateInstance() As Global.System.Data.DataTable
+            Return New SetupDataTable()
+        End Function
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Friend Sub InitVars()
+            Me.columnID_Setup = MyBase.Columns("ID_Setup")
+            Me.columnGsm_durata_mex_audio = MyBase.Columns("Gsm_durata_mex_audio")
+            Me.columnGsm_cicli_chiamata_audio = MyBase.Columns("Gsm_cicli_chiamata_audio")
+            Me.columnGestore = MyBase.Columns("Gestore")
+            Me.columnApplicazione = MyBase.Columns("Applicazione")
+            Me.columnInstallatore = MyBase.Columns("Installatore")
+            Me.columnData_progetto = MyBase.Columns("Data_progetto")
+            Me.columnUtente_progetto = MyBase.Columns("Utente_progetto")
+            Me.columnFile_progetto = MyBase.Columns("File_progetto")
+            Me.columnPulsante1 = MyBase.Columns("Pulsante1")
+            Me.columnPulsante2 = MyBase.Columns("Pulsante2")
+            Me.columnPulsante3 = MyBase.Columns("Pulsante3")
+            Me.columnPulsante4 = MyBase.Columns("Pulsante4")
+            Me.columnPulsante5 = MyBase.Columns("Pulsante5")
+            Me.columnPulsante6 = MyBase.Columns("Pulsante6")
+            Me.columnPulsante7 = MyBase.Columns("Pulsante7")
+            Me.columnPulsante8 = MyBase.Columns("Pulsante8")
+            Me.columnMic_liv = MyBase.Columns("Mic_liv")
+            Me.columnAltop_liv = MyBase.Columns("Altop_liv")
+            Me.columnTipoTastiera1 = MyBase.Columns("TipoTastiera1")
+            Me.columnTipoTastiera2 = MyBase.Columns("TipoTastiera2")
+            Me.columnTipoTastiera3 = MyBase.Columns("TipoTastiera3")
+            Me.columnTipoTastiera4 = MyBase.Columns("TipoTastiera4")
+            Me.columnTipoTastiera5 = MyBase.Columns("TipoTastiera5")
+            Me.columnTipoTastiera6 = MyBase.Columns("TipoTastiera6")
+            Me.columnTipoTastiera7 = MyBase.Columns("TipoTastiera7")
+            Me.columnTipoTastiera8 = MyBase.Columns("TipoTastiera8")
+            Me.columnAzione_CodPass1 = MyBase.Columns("Azione_CodPass1")
+            Me.columnAzione_CodPass2 = MyBase.Columns("Azione_CodPass2")
+            Me.columnAzione_CodPass3 = MyBase.Columns("Azione_CodPass3")
+            Me.columnAzione_CodPass4 = MyBase.Columns("Azione_CodPass4")
+            Me.columnPassword1 = MyBase.Columns("Password1")
+            Me.columnPassword2 = MyBase.Columns("Password2")
+            Me.columnPassword3 = MyBase.Columns("Password3")
+            Me.columnPassword4 = MyBase.Columns("Password4")
+            Me.columnTempo_uscita_settori = MyBase.Columns("Tempo_uscita_settori")
+            Me.columnPorta_lan = MyBase.Columns("Porta_lan")
+            Me.columnNome_Blutooth = MyBase.Columns("Nome_Blutooth")
+        End Sub
+        
     End Class
     
 End Class

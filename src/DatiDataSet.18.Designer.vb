@@ -551,4 +551,51 @@ Partial Public Class DatiDataSet
 
     End Class
 
+    '''<summary>
+    '''Represents strongly named DataRow class.
+    '''</summary>
+    Partial Public Class Sicurezza_IngressiRow
+        Inherits Global.System.Data.DataRow
+
+        Private tableSicurezza_Ingressi As Sicurezza_IngressiDataTable
+
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(), _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")> _
+        Friend Sub New(ByVal rb As Global.System.Data.DataRowBuilder)
+            MyBase.New(rb)
+            Me.tableSicurezza_Ingressi = CType(Me.Table, Sicurezza_IngressiDataTable)
+        End Sub
+
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(), _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")> _
+        Public Property Descrizione() As String
+            Get
+                Try
+                    Return CType(Me(Me.tableSicurezza_Ingressi.DescrizioneColumn), String)
+                Catch e As Global.System.InvalidCastException
+                    Throw New Global.System.Data.StrongTypingException("Il valore della colonna 'Descrizione' nella tabella 'Sicurezza_Ingressi' è DBNull.", e)
+                End Try
+            End Get
+            Set(ByVal value As String)
+                Me(Me.tableSicurezza_Ingressi.DescrizioneColumn) = value
+            End Set
+        End Property
+
+    End Class
+
+    '''<summary>
+    '''Represents strongly named DataRow class.
+    '''</summary>
+    Partial Public Class Sicurezza_SettoriRow
+        Inherits Global.System.Data.DataRow
+
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(), _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")> _
+        Friend Sub New(ByVal rb As Global.System.Data.DataRowBuilder)
+            MyBase.New(rb)
+            Me.tableSicurezza_Settori = CType(Me.Table, Sicurezza_SettoriDataTable)
+        End Sub
+
+    End Class
+
 End Class

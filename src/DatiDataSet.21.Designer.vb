@@ -571,6 +571,126 @@ Partial Public Class DatiDataSet
             End Set
         End Property
         
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Property Sms2() As Integer
+            Get
+                Try 
+                    Return CType(Me(Me.tableGsm_Ingressi.Sms2Column),Integer)
+                Catch e As Global.System.InvalidCastException
+                    Throw New Global.System.Data.StrongTypingException("Il valore della colonna 'Sms2' nella tabella 'Gsm_Ingressi' è DBNull.", e)
+                End Try
+            End Get
+            Set
+                Me(Me.tableGsm_Ingressi.Sms2Column) = value
+            End Set
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Property Sms3() As Integer
+            Get
+                Try 
+                    Return CType(Me(Me.tableGsm_Ingressi.Sms3Column),Integer)
+                Catch e As Global.System.InvalidCastException
+                    Throw New Global.System.Data.StrongTypingException("Il valore della colonna 'Sms3' nella tabella 'Gsm_Ingressi' è DBNull.", e)
+                End Try
+            End Get
+            Set
+                Me(Me.tableGsm_Ingressi.Sms3Column) = value
+            End Set
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Property Sms4() As Integer
+            Get
+                Try 
+                    Return CType(Me(Me.tableGsm_Ingressi.Sms4Column),Integer)
+                Catch e As Global.System.InvalidCastException
+                    Throw New Global.System.Data.StrongTypingException("Il valore della colonna 'Sms4' nella tabella 'Gsm_Ingressi' è DBNull.", e)
+                End Try
+            End Get
+            Set
+                Me(Me.tableGsm_Ingressi.Sms4Column) = value
+            End Set
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Property Sms5() As Integer
+            Get
+                Try 
+                    Return CType(Me(Me.tableGsm_Ingressi.Sms5Column),Integer)
+                Catch e As Global.System.InvalidCastException
+                    Throw New Global.System.Data.StrongTypingException("Il valore della colonna 'Sms5' nella tabella 'Gsm_Ingressi' è DBNull.", e)
+                End Try
+            End Get
+            Set
+                Me(Me.tableGsm_Ingressi.Sms5Column) = value
+            End Set
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Property Sms6() As Integer
+            Get
+                Try 
+                    Return CType(Me(Me.tableGsm_Ingressi.Sms6Column),Integer)
+                Catch e As Global.System.InvalidCastException
+                    Throw New Global.System.Data.StrongTypingException("Il valore della colonna 'Sms6' nella tabella 'Gsm_Ingressi' è DBNull.", e)
+                End Try
+            End Get
+            Set
+                Me(Me.tableGsm_Ingressi.Sms6Column) = value
+            End Set
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Property Sms7() As Integer
+            Get
+                Try 
+                    Return CType(Me(Me.tableGsm_Ingressi.Sms7Column),Integer)
+                Catch e As Global.System.InvalidCastException
+                    Throw New Global.System.Data.StrongTypingException("Il valore della colonna 'Sms7' nella tabella 'Gsm_Ingressi' è DBNull.", e)
+                End Try
+            End Get
+            Set
+                Me(Me.tableGsm_Ingressi.Sms7Column) = value
+            End Set
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Property Sms8() As Integer
+            Get
+                Try 
+                    Return CType(Me(Me.tableGsm_Ingressi.Sms8Column),Integer)
+                Catch e As Global.System.InvalidCastException
+                    Throw New Global.System.Data.StrongTypingException("Il valore della colonna 'Sms8' nella tabella 'Gsm_Ingressi' è DBNull.", e)
+                End Try
+            End Get
+            Set
+                Me(Me.tableGsm_Ingressi.Sms8Column) = value
+            End Set
+        End Property
+        
+    End Class
+    
+    '''<summary>
+    '''Represents strongly named DataRow class.
+    '''</summary>
+    Partial Public Class SetupRow
+        Inherits Global.System.Data.DataRow
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Friend Sub New(ByVal rb As Global.System.Data.DataRowBuilder)
+            MyBase.New(rb)
+            Me.tableSetup = CType(Me.Table,SetupDataTable)
+        End Sub
+        
     End Class
     
 End Class

@@ -490,4 +490,343 @@ Partial Public Class DatiDataSet
         End Function
     End Class
     
+    '''<summary>
+    '''Represents the strongly named DataTable class.
+    '''</summary>
+    <Global.System.Serializable(),  _
+     Global.System.Xml.Serialization.XmlSchemaProviderAttribute("GetTypedTableSchema")>  _
+    Partial Public Class Orario_AccessiDataTable
+        Inherits Global.System.Data.TypedTableBase(Of Orario_AccessiRow)
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Sub New()
+            MyBase.New
+            Me.TableName = "Orario_Accessi"
+            Me.BeginInit
+            Me.InitClass
+            Me.EndInit
+        End Sub
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Friend Sub New(ByVal table As Global.System.Data.DataTable)
+            MyBase.New
+            Me.TableName = table.TableName
+            If (table.CaseSensitive <> table.DataSet.CaseSensitive) Then
+                Me.CaseSensitive = table.CaseSensitive
+            End If
+            If (table.Locale.ToString <> table.DataSet.Locale.ToString) Then
+                Me.Locale = table.Locale
+            End If
+            If (table.Namespace <> table.DataSet.Namespace) Then
+                Me.Namespace = table.Namespace
+            End If
+            Me.Prefix = table.Prefix
+            Me.MinimumCapacity = table.MinimumCapacity
+        End Sub
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public ReadOnly Property EtichettaColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnEtichetta
+            End Get
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public ReadOnly Property Lunedi_entrataColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnLunedi_entrata
+            End Get
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public ReadOnly Property Lunedi_pausaColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnLunedi_pausa
+            End Get
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public ReadOnly Property Lunedi_rientroColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnLunedi_rientro
+            End Get
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public ReadOnly Property Lunedi_uscitaColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnLunedi_uscita
+            End Get
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public ReadOnly Property Martedi_entrataColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnMartedi_entrata
+            End Get
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public ReadOnly Property Martedi_pausaColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnMartedi_pausa
+            End Get
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public ReadOnly Property Martedi_rientroColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnMartedi_rientro
+            End Get
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public ReadOnly Property Martedi_uscitaColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnMartedi_uscita
+            End Get
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public ReadOnly Property Mercoledi_entrataColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnMercoledi_entrata
+            End Get
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public ReadOnly Property Mercoledi_pausaColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnMercoledi_pausa
+            End Get
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public ReadOnly Property Mercoledi_rientroColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnMercoledi_rientro
+            End Get
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public ReadOnly Property Mercoledi_uscitaColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnMercoledi_uscita
+            End Get
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public ReadOnly Property Giovedi_entrataColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnGiovedi_entrata
+            End Get
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public ReadOnly Property Giovedi_pausaColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnGiovedi_pausa
+            End Get
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public ReadOnly Property Giovedi_rientroColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnGiovedi_rientro
+            End Get
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public ReadOnly Property Giovedi_uscitaColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnGiovedi_uscita
+            End Get
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public ReadOnly Property Venerdi_entrataColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnVenerdi_entrata
+            End Get
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public ReadOnly Property Venerdi_pausaColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnVenerdi_pausa
+            End Get
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public ReadOnly Property Venerdi_rientroColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnVenerdi_rientro
+            End Get
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public ReadOnly Property Venerdi_uscitaColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnVenerdi_uscita
+            End Get
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public ReadOnly Property Sabato_entrataColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnSabato_entrata
+            End Get
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public ReadOnly Property Sabato_pausaColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnSabato_pausa
+            End Get
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public ReadOnly Property Sabato_rientroColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnSabato_rientro
+            End Get
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public ReadOnly Property Sabato_uscitaColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnSabato_uscita
+            End Get
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public ReadOnly Property Domenica_entrataColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnDomenica_entrata
+            End Get
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public ReadOnly Property Domenica_pausaColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnDomenica_pausa
+            End Get
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public ReadOnly Property Domenica_rientroColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnDomenica_rientro
+            End Get
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public ReadOnly Property Domenica_uscitaColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnDomenica_uscita
+            End Get
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public ReadOnly Property ID_Orario_AccessiColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnID_Orario_Accessi
+            End Get
+        End Property
+        
+        <Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Event Orario_AccessiRowChanging As Orario_AccessiRowChangeEventHandler
+        
+        <Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Event Orario_AccessiRowChanged As Orario_AccessiRowChangeEventHandler
+        
+        <Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Event Orario_AccessiRowDeleting As Orario_AccessiRowChangeEventHandler
+        
+        <Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Event Orario_AccessiRowDeleted As Orario_AccessiRowChangeEventHandler
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Overrides Function Clone() As Global.System.Data.DataTable
+            Dim cln As Orario_AccessiDataTable = CType(MyBase.Clone,Orario_AccessiDataTable)
+            cln.InitVars
+            Return cln
+        End Function
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Protected Overrides Function CreateInstance() As Global.System.Data.DataTable
+            Return New Orario_AccessiDataTable()
+        End Function
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Friend Sub InitVars()
+            Me.columnEtichetta = MyBase.Columns("Etichetta")
+            Me.columnLunedi_entrata = MyBase.Columns("Lunedi_entrata")
+            Me.columnLunedi_pausa = MyBase.Columns("Lunedi_pausa")
+            Me.columnLunedi_rientro = MyBase.Columns("Lunedi_rientro")
+            Me.columnLunedi_uscita = MyBase.Columns("Lunedi_uscita")
+            Me.columnMartedi_entrata = MyBase.Columns("Martedi_entrata")
+            Me.columnMartedi_pausa = MyBase.Columns("Martedi_pausa")
+            Me.columnMartedi_rientro = MyBase.Columns("Martedi_rientro")
+            Me.columnMartedi_uscita = MyBase.Columns("Martedi_uscita")
+            Me.columnMercoledi_entrata = MyBase.Columns("Mercoledi_entrata")
+            Me.columnMercoledi_pausa = MyBase.Columns("Mercoledi_pausa")
+            Me.columnMercoledi_rientro = MyBase.Columns("Mercoledi_rientro")
+            Me.columnMercoledi_uscita = MyBase.Columns("Mercoledi_uscita")
+            Me.columnGiovedi_entrata = MyBase.Columns("Giovedi_entrata")
+            Me.columnGiovedi_pausa = MyBase.Columns("Giovedi_pausa")
+            Me.columnGiovedi_rientro = MyBase.Columns("Giovedi_rientro")
+            Me.columnGiovedi_uscita = MyBase.Columns("Giovedi_uscita")
+            Me.columnVenerdi_entrata = MyBase.Columns("Venerdi_entrata")
+            Me.columnVenerdi_pausa = MyBase.Columns("Venerdi_pausa")
+            Me.columnVenerdi_rientro = MyBase.Columns("Venerdi_rientro")
+            Me.columnVenerdi_uscita = MyBase.Columns("Venerdi_uscita")
+            Me.columnSabato_entrata = MyBase.Columns("Sabato_entrata")
+            Me.columnSabato_pausa = MyBase.Columns("Sabato_pausa")
+            Me.columnSabato_rientro = MyBase.Columns("Sabato_rientro")
+            Me.columnSabato_uscita = MyBase.Columns("Sabato_uscita")
+            Me.columnDomenica_entrata = MyBase.Columns("Domenica_entrata")
+            Me.columnDomenica_pausa = MyBase.Columns("Domenica_pausa")
+            Me.columnDomenica_rientro = MyBase.Columns("Domenica_rientro")
+            Me.columnDomenica_uscita = MyBase.Columns("Domenica_uscita")
+            Me.columnID_Orario_Accessi = MyBase.Columns("ID_Orario_Accessi")
+        End Sub
+        
+    End Class
+    
 End Class

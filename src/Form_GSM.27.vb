@@ -71,12 +71,12 @@ Partial Public Class Form_Gsm
         For I As Integer = 0 To 7
             Settori_stato_set(I).BackColor = Color.Transparent
             If Var_instring(4) And Settore Then
-                Settori_stato_set(I).BackgroundImage = Image.FromFile(System.IO.Directory.GetCurrentDirectory & "\Resources\AllarmON.png")
+                Settori_stato_set(I).BackgroundImage = Image.FromFile(System.IO.Directory.GetCurrentDirectory & "/Resources/AllarmON.png")
             Else
                 If Var_instring(3) And Settore Then
-                    Settori_stato_set(I).BackgroundImage = Image.FromFile(System.IO.Directory.GetCurrentDirectory & "\Resources\MANOMON.png")
+                    Settori_stato_set(I).BackgroundImage = Image.FromFile(System.IO.Directory.GetCurrentDirectory & "/Resources/MANOMON.png")
                 Else
-                    Settori_stato_set(I).BackgroundImage = Image.FromFile(System.IO.Directory.GetCurrentDirectory & "\Resources\AllarmOFF.png")
+                    Settori_stato_set(I).BackgroundImage = Image.FromFile(System.IO.Directory.GetCurrentDirectory & "/Resources/AllarmOFF.png")
                 End If
             End If
             ' The next sector's bit is used on the next pass.
@@ -89,25 +89,25 @@ Partial Public Class Form_Gsm
         For I As Integer = 0 To 3
             Select Case I
                 Case 0 'ioTOUT
-                    Settori_Picture4(I).BackgroundImage = Image.FromFile(System.IO.Directory.GetCurrentDirectory & "\Resources\contattoreOFF.jpg")
-                    Settori_Picture3(I).BackgroundImage = Image.FromFile(System.IO.Directory.GetCurrentDirectory & "\Resources\contattoreOFF.jpg")
-                    Settori_Picture2(I).BackgroundImage = Image.FromFile(System.IO.Directory.GetCurrentDirectory & "\Resources\contattoreOFF.jpg")
-                    Settori_Picture1(I).BackgroundImage = Image.FromFile(System.IO.Directory.GetCurrentDirectory & "\Resources\contattoreOFF.jpg")
+                    Settori_Picture4(I).BackgroundImage = Image.FromFile(System.IO.Directory.GetCurrentDirectory & "/Resources/contattoreOFF.jpg")
+                    Settori_Picture3(I).BackgroundImage = Image.FromFile(System.IO.Directory.GetCurrentDirectory & "/Resources/contattoreOFF.jpg")
+                    Settori_Picture2(I).BackgroundImage = Image.FromFile(System.IO.Directory.GetCurrentDirectory & "/Resources/contattoreOFF.jpg")
+                    Settori_Picture1(I).BackgroundImage = Image.FromFile(System.IO.Directory.GetCurrentDirectory & "/Resources/contattoreOFF.jpg")
                 Case 1 'ioALLARM
-                    Settori_Picture4(I).BackgroundImage = Image.FromFile(System.IO.Directory.GetCurrentDirectory & "\Resources\AllarmOFF.png")
-                    Settori_Picture3(I).BackgroundImage = Image.FromFile(System.IO.Directory.GetCurrentDirectory & "\Resources\AllarmOFF.png")
-                    Settori_Picture2(I).BackgroundImage = Image.FromFile(System.IO.Directory.GetCurrentDirectory & "\Resources\AllarmOFF.png")
-                    Settori_Picture1(I).BackgroundImage = Image.FromFile(System.IO.Directory.GetCurrentDirectory & "\Resources\AllarmOFF.png")
+                    Settori_Picture4(I).BackgroundImage = Image.FromFile(System.IO.Directory.GetCurrentDirectory & "/Resources/AllarmOFF.png")
+                    Settori_Picture3(I).BackgroundImage = Image.FromFile(System.IO.Directory.GetCurrentDirectory & "/Resources/AllarmOFF.png")
+                    Settori_Picture2(I).BackgroundImage = Image.FromFile(System.IO.Directory.GetCurrentDirectory & "/Resources/AllarmOFF.png")
+                    Settori_Picture1(I).BackgroundImage = Image.FromFile(System.IO.Directory.GetCurrentDirectory & "/Resources/AllarmOFF.png")
                 Case 2 'ioFONIA
-                    Settori_Picture4(I).BackgroundImage = Image.FromFile(System.IO.Directory.GetCurrentDirectory & "\Resources\FoniaOFF.png")
-                    Settori_Picture3(I).BackgroundImage = Image.FromFile(System.IO.Directory.GetCurrentDirectory & "\Resources\FoniaOFF.png")
-                    Settori_Picture2(I).BackgroundImage = Image.FromFile(System.IO.Directory.GetCurrentDirectory & "\Resources\FoniaOFF.png")
-                    Settori_Picture1(I).BackgroundImage = Image.FromFile(System.IO.Directory.GetCurrentDirectory & "\Resources\FoniaOFF.png")
+                    Settori_Picture4(I).BackgroundImage = Image.FromFile(System.IO.Directory.GetCurrentDirectory & "/Resources/FoniaOFF.png")
+                    Settori_Picture3(I).BackgroundImage = Image.FromFile(System.IO.Directory.GetCurrentDirectory & "/Resources/FoniaOFF.png")
+                    Settori_Picture2(I).BackgroundImage = Image.FromFile(System.IO.Directory.GetCurrentDirectory & "/Resources/FoniaOFF.png")
+                    Settori_Picture1(I).BackgroundImage = Image.FromFile(System.IO.Directory.GetCurrentDirectory & "/Resources/FoniaOFF.png")
                 Case 3 'ioSMS
-                    Settori_Picture4(I).BackgroundImage = Image.FromFile(System.IO.Directory.GetCurrentDirectory & "\Resources\SmsOFF.png")
-                    Settori_Picture3(I).BackgroundImage = Image.FromFile(System.IO.Directory.GetCurrentDirectory & "\Resources\SmsOFF.png")
-                    Settori_Picture2(I).BackgroundImage = Image.FromFile(System.IO.Directory.GetCurrentDirectory & "\Resources\SmsOFF.png")
-                    Settori_Picture1(I).BackgroundImage = Image.FromFile(System.IO.Directory.GetCurrentDirectory & "\Resources\SmsOFF.png")
+                    Settori_Picture4(I).BackgroundImage = Image.FromFile(System.IO.Directory.GetCurrentDirectory & "/Resources/SmsOFF.png")
+                    Settori_Picture3(I).BackgroundImage = Image.FromFile(System.IO.Directory.GetCurrentDirectory & "/Resources/SmsOFF.png")
+                    Settori_Picture2(I).BackgroundImage = Image.FromFile(System.IO.Directory.GetCurrentDirectory & "/Resources/SmsOFF.png")
+                    Settori_Picture1(I).BackgroundImage = Image.FromFile(System.IO.Directory.GetCurrentDirectory & "/Resources/SmsOFF.png")
             End Select
         Next
 
@@ -116,27 +116,27 @@ Partial Public Class Form_Gsm
         ' nibble drives row 1. Bits &H1, &H2, &H4 and &H8 map to contactor, alarm, voice and SMS.
         ' For example, Var_instring(5) = &H21 lights Picture4(1) (alarm) and Picture3(0)
         ' (contactor).
-        If Profilo_temp And &H1 Then Settori_Picture4(0).BackgroundImage = Image.FromFile(System.IO.Directory.GetCurrentDirectory & "\Resources\contattoreON.jpg")
-        If Profilo_temp And &H2 Then Settori_Picture4(1).BackgroundImage = Image.FromFile(System.IO.Directory.GetCurrentDirectory & "\Resources\AllarmON.png")
-        If Profilo_temp And &H4 Then Settori_Picture4(2).BackgroundImage = Image.FromFile(System.IO.Directory.GetCurrentDirectory & "\Resources\FoniaON.png")
-        If Profilo_temp And &H8 Then Settori_Picture4(3).BackgroundImage = Image.FromFile(System.IO.Directory.GetCurrentDirectory & "\Resources\SmsON.png")
+        If Profilo_temp And &H1 Then Settori_Picture4(0).BackgroundImage = Image.FromFile(System.IO.Directory.GetCurrentDirectory & "/Resources/contattoreON.jpg")
+        If Profilo_temp And &H2 Then Settori_Picture4(1).BackgroundImage = Image.FromFile(System.IO.Directory.GetCurrentDirectory & "/Resources/AllarmON.png")
+        If Profilo_temp And &H4 Then Settori_Picture4(2).BackgroundImage = Image.FromFile(System.IO.Directory.GetCurrentDirectory & "/Resources/FoniaON.png")
+        If Profilo_temp And &H8 Then Settori_Picture4(3).BackgroundImage = Image.FromFile(System.IO.Directory.GetCurrentDirectory & "/Resources/SmsON.png")
         Profilo_temp = Var_instring(5) And &HF
-        If Profilo_temp And &H1 Then Settori_Picture3(0).BackgroundImage = Image.FromFile(System.IO.Directory.GetCurrentDirectory & "\Resources\contattoreON.jpg")
-        If Profilo_temp And &H2 Then Settori_Picture3(1).BackgroundImage = Image.FromFile(System.IO.Directory.GetCurrentDirectory & "\Resources\AllarmON.png")
-        If Profilo_temp And &H4 Then Settori_Picture3(2).BackgroundImage = Image.FromFile(System.IO.Directory.GetCurrentDirectory & "\Resources\FoniaON.png")
-        If Profilo_temp And &H8 Then Settori_Picture3(3).BackgroundImage = Image.FromFile(System.IO.Directory.GetCurrentDirectory & "\Resources\SmsON.png")
+        If Profilo_temp And &H1 Then Settori_Picture3(0).BackgroundImage = Image.FromFile(System.IO.Directory.GetCurrentDirectory & "/Resources/contattoreON.jpg")
+        If Profilo_temp And &H2 Then Settori_Picture3(1).BackgroundImage = Image.FromFile(System.IO.Directory.GetCurrentDirectory & "/Resources/AllarmON.png")
+        If Profilo_temp And &H4 Then Settori_Picture3(2).BackgroundImage = Image.FromFile(System.IO.Directory.GetCurrentDirectory & "/Resources/FoniaON.png")
+        If Profilo_temp And &H8 Then Settori_Picture3(3).BackgroundImage = Image.FromFile(System.IO.Directory.GetCurrentDirectory & "/Resources/SmsON.png")
 
         Profilo_temp = Var_instring(6) >> 4
 
-        If Profilo_temp And &H1 Then Settori_Picture2(0).BackgroundImage = Image.FromFile(System.IO.Directory.GetCurrentDirectory & "\Resources\contattoreON.jpg")
-        If Profilo_temp And &H2 Then Settori_Picture2(1).BackgroundImage = Image.FromFile(System.IO.Directory.GetCurrentDirectory & "\Resources\AllarmON.png")
-        If Profilo_temp And &H4 Then Settori_Picture2(2).BackgroundImage = Image.FromFile(System.IO.Directory.GetCurrentDirectory & "\Resources\FoniaON.png")
-        If Profilo_temp And &H8 Then Settori_Picture2(3).BackgroundImage = Image.FromFile(System.IO.Directory.GetCurrentDirectory & "\Resources\SmsON.png")
+        If Profilo_temp And &H1 Then Settori_Picture2(0).BackgroundImage = Image.FromFile(System.IO.Directory.GetCurrentDirectory & "/Resources/contattoreON.jpg")
+        If Profilo_temp And &H2 Then Settori_Picture2(1).BackgroundImage = Image.FromFile(System.IO.Directory.GetCurrentDirectory & "/Resources/AllarmON.png")
+        If Profilo_temp And &H4 Then Settori_Picture2(2).BackgroundImage = Image.FromFile(System.IO.Directory.GetCurrentDirectory & "/Resources/FoniaON.png")
+        If Profilo_temp And &H8 Then Settori_Picture2(3).BackgroundImage = Image.FromFile(System.IO.Directory.GetCurrentDirectory & "/Resources/SmsON.png")
         Profilo_temp = Var_instring(6) And &HF
-        If Profilo_temp And &H1 Then Settori_Picture1(0).BackgroundImage = Image.FromFile(System.IO.Directory.GetCurrentDirectory & "\Resources\contattoreON.jpg")
-        If Profilo_temp And &H2 Then Settori_Picture1(1).BackgroundImage = Image.FromFile(System.IO.Directory.GetCurrentDirectory & "\Resources\AllarmON.png")
-        If Profilo_temp And &H4 Then Settori_Picture1(2).BackgroundImage = Image.FromFile(System.IO.Directory.GetCurrentDirectory & "\Resources\FoniaON.png")
-        If Profilo_temp And &H8 Then Settori_Picture1(3).BackgroundImage = Image.FromFile(System.IO.Directory.GetCurrentDirectory & "\Resources\SmsON.png")
+        If Profilo_temp And &H1 Then Settori_Picture1(0).BackgroundImage = Image.FromFile(System.IO.Directory.GetCurrentDirectory & "/Resources/contattoreON.jpg")
+        If Profilo_temp And &H2 Then Settori_Picture1(1).BackgroundImage = Image.FromFile(System.IO.Directory.GetCurrentDirectory & "/Resources/AllarmON.png")
+        If Profilo_temp And &H4 Then Settori_Picture1(2).BackgroundImage = Image.FromFile(System.IO.Directory.GetCurrentDirectory & "/Resources/FoniaON.png")
+        If Profilo_temp And &H8 Then Settori_Picture1(3).BackgroundImage = Image.FromFile(System.IO.Directory.GetCurrentDirectory & "/Resources/SmsON.png")
 
         'Stato8 setobyte1
         'Stato7 setobyte2
@@ -150,7 +150,7 @@ Partial Public Class Form_Gsm
             If Stato_Set_ripeti_rel2.Checked = True Then
                 ' This replaces the contactor icon set just above in the same row, so it has to
                 ' run after the profile nibbles are applied.
-                Settori_Picture1(0).BackgroundImage = Image.FromFile(System.IO.Directory.GetCurrentDirectory & "\Resources\cont_forzatoON.jpg")
+                Settori_Picture1(0).BackgroundImage = Image.FromFile(System.IO.Directory.GetCurrentDirectory & "/Resources/cont_forzatoON.jpg")
             End If
         Else
             ' A sector that is not armed is green only when its profile equals
@@ -168,7 +168,7 @@ Partial Public Class Form_Gsm
             Settori_inseriti(1) = True
             Settori_button(1).BackColor = Color.Red
             If Stato_Set_ripeti_rel2.Checked = True Then
-                Settori_Picture2(0).BackgroundImage = Image.FromFile(System.IO.Directory.GetCurrentDirectory & "\Resources\cont_forzatoON.jpg")
+                Settori_Picture2(0).BackgroundImage = Image.FromFile(System.IO.Directory.GetCurrentDirectory & "/Resources/cont_forzatoON.jpg")
             End If
         Else
             If Sicurezza_settori_tab.Rows(1).Cells("Profilo").Value = Orario_AccessiTableAdapter.Max_ID_Orario_Accessi Then
@@ -181,7 +181,7 @@ Partial Public Class Form_Gsm
             Settori_inseriti(2) = True
             Settori_button(2).BackColor = Color.Red
             If Stato_Set_ripeti_rel2.Checked = True Then
-                Settori_Picture3(0).BackgroundImage = Image.FromFile(System.IO.Directory.GetCurrentDirectory & "\Resources\cont_forzatoON.jpg")
+                Settori_Picture3(0).BackgroundImage = Image.FromFile(System.IO.Directory.GetCurrentDirectory & "/Resources/cont_forzatoON.jpg")
             End If
         Else
             If Sicurezza_settori_tab.Rows(2).Cells("Profilo").Value = Orario_AccessiTableAdapter.Max_ID_Orario_Accessi Then
@@ -193,7 +193,7 @@ Partial Public Class Form_Gsm
         If Var_instring(2) And &H8 Then 'stato inserito
             Settori_inseriti(3) = True
             If Stato_Set_ripeti_rel2.Checked = True Then
-                Settori_Picture4(0).BackgroundImage = Image.FromFile(System.IO.Directory.GetCurrentDirectory & "\Resources\cont_forzatoON.jpg")
+                Settori_Picture4(0).BackgroundImage = Image.FromFile(System.IO.Directory.GetCurrentDirectory & "/Resources/cont_forzatoON.jpg")
             End If
         Else
             If Sicurezza_settori_tab.Rows(3).Cells("Profilo").Value = Orario_AccessiTableAdapter.Max_ID_Orario_Accessi Then
@@ -424,7 +424,7 @@ Errore:
         ' Index 0 clears the key's peripheral and shows the message icon. Any other index fills in
         ' the peripheral's type, U and ID values.
         If Sms_Periferiche.SelectedIndex = 0 Then
-            PictureOut_tastiera(Tastiere_Tasto_Sel).BackgroundImage = Image.FromFile(System.IO.Directory.GetCurrentDirectory & "\Resources\Messaggio.bmp")
+            PictureOut_tastiera(Tastiere_Tasto_Sel).BackgroundImage = Image.FromFile(System.IO.Directory.GetCurrentDirectory & "/Resources/Messaggio.bmp")
             TextDatoH(Tastiere_Tasto_Sel).Text = "-"
             Textperif(Tastiere_Tasto_Sel).Text = "-"
         Else
@@ -432,16 +432,16 @@ Errore:
             ' peripheral text below is still updated.
             Select Case Sms_Periferiche.SelectedItem.Col2
                 Case "REL-02", "REL-04"
-                    PictureOut_tastiera(Tastiere_Tasto_Sel).BackgroundImage = Image.FromFile(System.IO.Directory.GetCurrentDirectory & "\Resources\S-INGRANAGGI.png")
+                    PictureOut_tastiera(Tastiere_Tasto_Sel).BackgroundImage = Image.FromFile(System.IO.Directory.GetCurrentDirectory & "/Resources/S-INGRANAGGI.png")
                     TextDatoH(Tastiere_Tasto_Sel).Text = "(ON)(OFF)(T0.1.2.3.4)(SET)"
                 Case "AUT-TAP"
-                    PictureOut_tastiera(Tastiere_Tasto_Sel).BackgroundImage = Image.FromFile(System.IO.Directory.GetCurrentDirectory & "\Resources\S-AUTOMAZIONE.png")
+                    PictureOut_tastiera(Tastiere_Tasto_Sel).BackgroundImage = Image.FromFile(System.IO.Directory.GetCurrentDirectory & "/Resources/S-AUTOMAZIONE.png")
                     TextDatoH(Tastiere_Tasto_Sel).Text = "(APR)(CHI)(APT)(CHT)(SET) "
                 Case "CLIMA-03"
-                    PictureOut_tastiera(Tastiere_Tasto_Sel).BackgroundImage = Image.FromFile(System.IO.Directory.GetCurrentDirectory & "\Resources\S-CLIMA.png")
+                    PictureOut_tastiera(Tastiere_Tasto_Sel).BackgroundImage = Image.FromFile(System.IO.Directory.GetCurrentDirectory & "/Resources/S-CLIMA.png")
                     TextDatoH(Tastiere_Tasto_Sel).Text = "(OFF)(AUT)(T18....30)(SET) "
                 Case "GRADO"
-                    PictureOut_tastiera(Tastiere_Tasto_Sel).BackgroundImage = Image.FromFile(System.IO.Directory.GetCurrentDirectory & "\Resources\S-CLIMA.png")
+                    PictureOut_tastiera(Tastiere_Tasto_Sel).BackgroundImage = Image.FromFile(System.IO.Directory.GetCurrentDirectory & "/Resources/S-CLIMA.png")
                     TextDatoH(Tastiere_Tasto_Sel).Text = "(OFF)(AUT)(PRG)(T18....30)(SET) "
             End Select
             Textperif(Tastiere_Tasto_Sel).Text = Sms_Periferiche.SelectedItem.Col1 & "    " & Sms_Periferiche.SelectedItem.Col2 & "  U-" & Format(Sms_Periferiche.SelectedItem.Col3, "") & "    ID-" & Format(Sms_Periferiche.SelectedItem.Col4, "")

@@ -5,7 +5,6 @@ Imports System.Data.SqlClient
 Imports System.IO
 Imports System.IO.Directory
 Imports System.IO.File
-Imports MTGCComboBox
 
 
 #End Region
@@ -61,8 +60,8 @@ Partial Public Class Form_Gsm
                     Salva_Database_Ingressi(Canale, "SMS")
 
 
-                    Tasti_canali_tel(Canale - 1).BackgroundImage = Image.FromFile(GetCurrentDirectory() & "\Resources\FoniaON.png")
-                    Tasti_canali_sms(Canale - 1).BackgroundImage = Image.FromFile(GetCurrentDirectory() & "\Resources\SmsOFF.png")
+                    Tasti_canali_tel(Canale - 1).BackgroundImage = Image.FromFile(GetCurrentDirectory() & "/Resources/FoniaON.png")
+                    Tasti_canali_sms(Canale - 1).BackgroundImage = Image.FromFile(GetCurrentDirectory() & "/Resources/SmsOFF.png")
                     UtentiSMS(Canale - 1) = False
 
                     ' Placeholder row at index 0 with no ID_Personale, so SelectedIndex = 0 means
@@ -102,8 +101,8 @@ Partial Public Class Form_Gsm
                     ' combos from the Sms1..Sms8 fields.
                     Salva_Database_Ingressi(Canale, "FONIA")
 
-                    Tasti_canali_tel(Canale - 1).BackgroundImage = Image.FromFile(GetCurrentDirectory() & "\Resources\FoniaOFF.png")
-                    Tasti_canali_sms(Canale - 1).BackgroundImage = Image.FromFile(GetCurrentDirectory() & "\Resources\SmsON.png")
+                    Tasti_canali_tel(Canale - 1).BackgroundImage = Image.FromFile(GetCurrentDirectory() & "/Resources/FoniaOFF.png")
+                    Tasti_canali_sms(Canale - 1).BackgroundImage = Image.FromFile(GetCurrentDirectory() & "/Resources/SmsON.png")
                     UtentiSMS(Canale - 1) = True
 
                     RowP = Tabella_Utenti_sms.NewRow
@@ -522,7 +521,7 @@ Errore:
 
                 Testo_fonia1_txt_ON(canale - 1).Text = text_string
                 Testo_fonia1_txt_ON(canale - 1).BackColor = Color.Aquamarine
-                Tasti_play_ON(canale - 1).BackgroundImage = Image.FromFile(GetCurrentDirectory() & "\Resources\Filetx.png")
+                Tasti_play_ON(canale - 1).BackgroundImage = Image.FromFile(GetCurrentDirectory() & "/Resources/Filetx.png")
                 tasto_flash_ON(canale - 1) = True
                 modifica_mexaudio(canale - 1) = True
                 Salva_Database_Messaggi(canale)
@@ -534,7 +533,7 @@ Errore:
                 Testo_fonia1_txt_OFF(canale - 1).Text = text_string
                 Testo_fonia1_txt_OFF(canale - 1).BackColor = Color.Aquamarine
 
-                Tasti_play_OFF(canale - 1).BackgroundImage = Image.FromFile(GetCurrentDirectory() & "\Resources\Filetx.png")
+                Tasti_play_OFF(canale - 1).BackgroundImage = Image.FromFile(GetCurrentDirectory() & "/Resources/Filetx.png")
                 tasto_flash_OFF(canale - 1) = True
                 modifica_mexaudio(canale - 1) = True
                 Salva_Database_Messaggi(canale)
@@ -636,7 +635,7 @@ Errore:
                         GoTo Salt
                     Else
                         PathFilename = "C:\SwCyvirix\Domotecnico\Messaggi\" & Testo_ON(Canale - 1).Text & ".wav"
-                        Tasti_play_ON(Canale - 1).BackgroundImage = Image.FromFile(GetCurrentDirectory() & "\Resources\Filetx.png")
+                        Tasti_play_ON(Canale - 1).BackgroundImage = Image.FromFile(GetCurrentDirectory() & "/Resources/Filetx.png")
                     End If
                 End If
 
@@ -645,7 +644,7 @@ Errore:
                         GoTo Salt
                     Else
                         PathFilename = "C:\SwCyvirix\Domotecnico\Messaggi\" & Testo_OFF(Canale - 1).Text & ".wav"
-                        Tasti_play_OFF(Canale - 1).BackgroundImage = Image.FromFile(GetCurrentDirectory() & "\Resources\Filetx.png")
+                        Tasti_play_OFF(Canale - 1).BackgroundImage = Image.FromFile(GetCurrentDirectory() & "/Resources/Filetx.png")
 
 
                     End If
@@ -670,8 +669,8 @@ Errore:
                         If C = 1 Then Testo_OFF(Canale - 1).BackColor = Color.LightCyan
                         TabPage1.Enabled = True
 
-                        Tasti_play_ON(Canale - 1).BackgroundImage = Image.FromFile(GetCurrentDirectory() & "\Resources\AltoDiff.png")
-                        Tasti_play_OFF(Canale - 1).BackgroundImage = Image.FromFile(GetCurrentDirectory() & "\Resources\AltoDiff.png")
+                        Tasti_play_ON(Canale - 1).BackgroundImage = Image.FromFile(GetCurrentDirectory() & "/Resources/AltoDiff.png")
+                        Tasti_play_OFF(Canale - 1).BackgroundImage = Image.FromFile(GetCurrentDirectory() & "/Resources/AltoDiff.png")
                         tasto_flash_ON(Canale - 1) = False
                         tasto_flash_OFF(Canale - 1) = False
                     End If

@@ -1,7 +1,7 @@
 Imports System.ComponentModel
 Imports System.IO.Ports
 Imports System.Threading
-Imports MTGCComboBox
+Imports CaricamentoCombo = MTGCComboBox.CaricamentoCombo
 
 Partial Public Class Form_Gsm
     Inherits Form

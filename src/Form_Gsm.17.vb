@@ -420,8 +420,8 @@ gestore_errore_connessione: 'gestione degli errori conness. interrotta o pers. n
 
             ' With the test stopped, the mains and battery indicators are reset to their off
             ' images and the "----" text.
-            PictureBatteria.BackgroundImage = System.Drawing.Image.FromFile(System.IO.Directory.GetCurrentDirectory + "\Resources\BatteriaOFF.png")
-            Picture_presa.BackgroundImage = System.Drawing.Image.FromFile(System.IO.Directory.GetCurrentDirectory + "\Resources\presa220OFF.png")
+            PictureBatteria.BackgroundImage = System.Drawing.Image.FromFile(System.IO.Directory.GetCurrentDirectory + "/Resources/BatteriaOFF.png")
+            Picture_presa.BackgroundImage = System.Drawing.Image.FromFile(System.IO.Directory.GetCurrentDirectory + "/Resources/presa220OFF.png")
 
             Verifica_Connessione("Gsm", "Stop-InOut", 0, 0)
 
@@ -496,16 +496,16 @@ gestore_errore_connessione:
             If Data_Utenti.Rows(e.RowIndex).Cells("Amministratore").Value = True Then
                 ' Paths are built from the current working directory, not the program folder, so
                 ' the Resources folder must be found there.
-                e.Value = System.Drawing.Image.FromFile(System.IO.Directory.GetCurrentDirectory + "\Resources\S-Utente.png")
+                e.Value = System.Drawing.Image.FromFile(System.IO.Directory.GetCurrentDirectory + "/Resources/S-Utente.png")
             Else       'utente non amministratore 
                 If Not IsDBNull(Data_Utenti.Rows(e.RowIndex).Cells("Interno_Gsm").Value) Then
                     If Data_Utenti.Rows(e.RowIndex).Cells("Interno_Gsm").Value = 0 Then 'riconoscimento automatico da remoto
-                        e.Value = System.Drawing.Image.FromFile(System.IO.Directory.GetCurrentDirectory + "\Resources\S-INGRANAGGI.png")
+                        e.Value = System.Drawing.Image.FromFile(System.IO.Directory.GetCurrentDirectory + "/Resources/S-INGRANAGGI.png")
                     Else       'sblocco da remoto con sms
-                        e.Value = System.Drawing.Image.FromFile(System.IO.Directory.GetCurrentDirectory + "\Resources\S-GSM.png")
+                        e.Value = System.Drawing.Image.FromFile(System.IO.Directory.GetCurrentDirectory + "/Resources/S-GSM.png")
                     End If
                 Else       'SCENARIO
-                    e.Value = System.Drawing.Image.FromFile(System.IO.Directory.GetCurrentDirectory + "\Resources\S-SCENARI.png")
+                    e.Value = System.Drawing.Image.FromFile(System.IO.Directory.GetCurrentDirectory + "/Resources/S-SCENARI.png")
                 End If
             End If
         End If
@@ -545,7 +545,7 @@ gestore_errore:
             End If
 
             Label_ID_nodo.Text = "---"
-            Immagine_nodo.Image = System.Drawing.Image.FromFile(System.IO.Directory.GetCurrentDirectory + "\Resources\connessioneoff.gif")
+            Immagine_nodo.Image = System.Drawing.Image.FromFile(System.IO.Directory.GetCurrentDirectory + "/Resources/connessioneoff.gif")
             ' Clearing Serial_temp drops the link type, so it must be set again before the next
             ' command.
             Serial_temp(0) = ""

@@ -295,7 +295,7 @@ L9:
                             ' The image path is relative to the current working directory, not to
                             ' the executable. A missing file makes FromFile throw, and the error
                             ' is shown by L1.
-                            Immagine_nodo.Image = System.Drawing.Image.FromFile(Directory.GetCurrentDirectory() & "\Resources\connessioneoff.gif")
+                            Immagine_nodo.Image = System.Drawing.Image.FromFile(Directory.GetCurrentDirectory() & "/Resources/connessioneoff.gif")
                         End If
                     End If
                 Else
@@ -306,14 +306,14 @@ L9:
                     ' next request asks for a device again.
                     If stati_off_line = True Then
                         Label_ID_nodo.Text = "---"
-                        Immagine_nodo.Image = System.Drawing.Image.FromFile(Directory.GetCurrentDirectory() & "\Resources\connessioneoff.gif")
+                        Immagine_nodo.Image = System.Drawing.Image.FromFile(Directory.GetCurrentDirectory() & "/Resources/connessioneoff.gif")
                         Serial_temp(0) = ""
                         Serial_temp(1) = ""
                     Else
                         Label_ID_nodo.Text = Serial_temp(1)
                         Button_com.Visible = Rotolo
                         seriale_setup.Visible = Rotolo
-                        Immagine_nodo.Image = System.Drawing.Image.FromFile(Directory.GetCurrentDirectory() & "\Resources\connessione.gif")
+                        Immagine_nodo.Image = System.Drawing.Image.FromFile(Directory.GetCurrentDirectory() & "/Resources/connessione.gif")
                     End If
 
                 End If

@@ -148,7 +148,7 @@ Errore:
         Label_ID_nodo.Text = "---"
         ' The path is relative to the current working directory, not the executable folder. If the
         ' file is not found there, the error ends Load.
-        Immagine_nodo.Image = Image.FromFile(System.IO.Directory.GetCurrentDirectory() & "\Resources\connessioneoff.gif")
+        Immagine_nodo.Image = Image.FromFile(System.IO.Directory.GetCurrentDirectory() & "/Resources/connessioneoff.gif")
 
         Serial_temp(0) = ""
         Serial_temp(1) = ""

@@ -1,4 +1,3 @@
-Imports MTGCCombobox
 Imports System.ComponentModel
 Imports System.Data.OleDb
 

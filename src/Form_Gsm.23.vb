@@ -1,5 +1,4 @@
 Imports System.IO
-Imports MTGCCombobox
 
 
 Partial Public Class Form_Gsm

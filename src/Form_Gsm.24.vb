@@ -29,7 +29,7 @@ Partial Public Class Form_Gsm
             ' Serial_temp(1) was set to "App Remoto" when the wait began, so the label switches
             ' from "In attesa" to that name.
             Label_ID_nodo.Text = Serial_temp(1)
-            Immagine_nodo.Image = System.Drawing.Image.FromFile(System.IO.Directory.GetCurrentDirectory & "\Resources\connessione.gif")
+            Immagine_nodo.Image = System.Drawing.Image.FromFile(System.IO.Directory.GetCurrentDirectory & "/Resources/connessione.gif")
 
         End If
 
@@ -114,7 +114,7 @@ errore_handler:
             seriale_setup.Visible = False
 
             '------disegna logo 
-            Immagine_nodo.Image = System.Drawing.Image.FromFile(System.IO.Directory.GetCurrentDirectory & "\Resources\connessioneoff.gif")
+            Immagine_nodo.Image = System.Drawing.Image.FromFile(System.IO.Directory.GetCurrentDirectory & "/Resources/connessioneoff.gif")
 
 
             Return True

@@ -127,7 +127,7 @@ Partial Public Class Form_Gsm
                         ' The path is built from the current working directory, not the executable
                         ' folder. A changed working directory makes the load fail, and the error
                         ' ends in the message box.
-                        Tasti(i).BackgroundImage = Image.FromFile(Directory.GetCurrentDirectory() & "\Resources\LPEON.png")
+                        Tasti(i).BackgroundImage = Image.FromFile(Directory.GetCurrentDirectory() & "/Resources/LPEON.png")
                         Etichette_digi(i).Text = "Lettore ID " & Format(Tastiere_ID(i), "")
 
                     Case 15
@@ -135,7 +135,7 @@ Partial Public Class Form_Gsm
                         Button_invia_id.Text = "Set ID"
                         Button_invia_id.ForeColor = Color.Orange
                         Button_invia_id.Visible = True
-                        Tasti(i).BackgroundImage = Image.FromFile(Directory.GetCurrentDirectory() & "\Resources\CODAON.png")
+                        Tasti(i).BackgroundImage = Image.FromFile(Directory.GetCurrentDirectory() & "/Resources/CODAON.png")
                         Etichette_digi(i).Text = "Tastiera ID " & Format(Tastiere_ID(i), "")
 
                     ' A reset-pending code shows the same image as its base type, 12, but with
@@ -144,14 +144,14 @@ Partial Public Class Form_Gsm
                         Button_invia_id.Text = "Res ID"
                         Button_invia_id.ForeColor = Color.Red
                         Button_invia_id.Visible = True
-                        Tasti(i).BackgroundImage = Image.FromFile(Directory.GetCurrentDirectory() & "\Resources\LPEON.png")
+                        Tasti(i).BackgroundImage = Image.FromFile(Directory.GetCurrentDirectory() & "/Resources/LPEON.png")
                         Etichette_digi(i).Text = "Nessuna ID --"
 
                     Case 115
                         Button_invia_id.Text = "Res ID"
                         Button_invia_id.ForeColor = Color.Red
                         Button_invia_id.Visible = True
-                        Tasti(i).BackgroundImage = Image.FromFile(Directory.GetCurrentDirectory() & "\Resources\CODAON.png")
+                        Tasti(i).BackgroundImage = Image.FromFile(Directory.GetCurrentDirectory() & "/Resources/CODAON.png")
                         Etichette_digi(i).Text = "Nessuna ID --"
 
                     ' An unknown code is forced to 0, but this pass leaves the slot's image and
@@ -194,9 +194,9 @@ Partial Public Class Form_Gsm
                         Button_invia_id.Text = "Set ID"
                         Button_invia_id.ForeColor = Color.Orange
                         Button_invia_id.Visible = True
-                        Tasti(i).BackgroundImage = Image.FromFile(Directory.GetCurrentDirectory() & "\Resources\REL2ON.png")
+                        Tasti(i).BackgroundImage = Image.FromFile(Directory.GetCurrentDirectory() & "/Resources/REL2ON.png")
 
-                        blocchi(i - 4).BackgroundImage = Image.FromFile(Directory.GetCurrentDirectory() & "\Resources\S-INGRANAGGI.png")
+                        blocchi(i - 4).BackgroundImage = Image.FromFile(Directory.GetCurrentDirectory() & "/Resources/S-INGRANAGGI.png")
                         ' Green marks an active channel. A type-1 relay lights two channels, type
                         ' 2 lights all four, and types 7, 8 and 9 light one.
                         Etichette_analog((i - 4) * 4 + 0).ForeColor = Color.Green
@@ -211,9 +211,9 @@ Partial Public Class Form_Gsm
                         Button_invia_id.Text = "Set ID"
                         Button_invia_id.ForeColor = Color.Orange
                         Button_invia_id.Visible = True
-                        Tasti(i).BackgroundImage = Image.FromFile(Directory.GetCurrentDirectory() & "\Resources\REL4-8ON.png")
+                        Tasti(i).BackgroundImage = Image.FromFile(Directory.GetCurrentDirectory() & "/Resources/REL4-8ON.png")
 
-                        blocchi(i - 4).BackgroundImage = Image.FromFile(Directory.GetCurrentDirectory() & "\Resources\S-INGRANAGGI.png")
+                        blocchi(i - 4).BackgroundImage = Image.FromFile(Directory.GetCurrentDirectory() & "/Resources/S-INGRANAGGI.png")
                         Etichette_analog((i - 4) * 4 + 0).ForeColor = Color.Green
                         Etichette_analog((i - 4) * 4 + 1).ForeColor = Color.Green
                         Etichette_analog((i - 4) * 4 + 2).ForeColor = Color.Green
@@ -227,9 +227,9 @@ Partial Public Class Form_Gsm
                         Button_invia_id.Text = "Set ID"
                         Button_invia_id.ForeColor = Color.Orange
                         Button_invia_id.Visible = True
-                        Tasti(i).BackgroundImage = Image.FromFile(Directory.GetCurrentDirectory() & "\Resources\AUTON.png")
+                        Tasti(i).BackgroundImage = Image.FromFile(Directory.GetCurrentDirectory() & "/Resources/AUTON.png")
 
-                        blocchi(i - 4).BackgroundImage = Image.FromFile(Directory.GetCurrentDirectory() & "\Resources\S-AUTOMAZIONE.png")
+                        blocchi(i - 4).BackgroundImage = Image.FromFile(Directory.GetCurrentDirectory() & "/Resources/S-AUTOMAZIONE.png")
                         Etichette_analog((i - 4) * 4 + 0).ForeColor = Color.Green
                         Etichette_analog((i - 4) * 4 + 1).ForeColor = Color.WhiteSmoke
                         Etichette_analog((i - 4) * 4 + 2).ForeColor = Color.WhiteSmoke
@@ -242,9 +242,9 @@ Partial Public Class Form_Gsm
                         Button_invia_id.Text = "Set ID"
                         Button_invia_id.ForeColor = Color.Orange
                         Button_invia_id.Visible = True
-                        Tasti(i).BackgroundImage = Image.FromFile(Directory.GetCurrentDirectory() & "\Resources\CLIMAON.png")
+                        Tasti(i).BackgroundImage = Image.FromFile(Directory.GetCurrentDirectory() & "/Resources/CLIMAON.png")
 
-                        blocchi(i - 4).BackgroundImage = Image.FromFile(Directory.GetCurrentDirectory() & "\Resources\S-CLIMA.png")
+                        blocchi(i - 4).BackgroundImage = Image.FromFile(Directory.GetCurrentDirectory() & "/Resources/S-CLIMA.png")
                         Etichette_analog((i - 4) * 4 + 0).ForeColor = Color.Green
                         Etichette_analog((i - 4) * 4 + 1).ForeColor = Color.WhiteSmoke
                         Etichette_analog((i - 4) * 4 + 2).ForeColor = Color.WhiteSmoke
@@ -257,9 +257,9 @@ Partial Public Class Form_Gsm
                         Button_invia_id.Text = "Set ID"
                         Button_invia_id.ForeColor = Color.Orange
                         Button_invia_id.Visible = True
-                        Tasti(i).BackgroundImage = Image.FromFile(Directory.GetCurrentDirectory() & "\Resources\GRADOON.png")
+                        Tasti(i).BackgroundImage = Image.FromFile(Directory.GetCurrentDirectory() & "/Resources/GRADOON.png")
 
-                        blocchi(i - 4).BackgroundImage = Image.FromFile(Directory.GetCurrentDirectory() & "\Resources\S-CLIMA.png")
+                        blocchi(i - 4).BackgroundImage = Image.FromFile(Directory.GetCurrentDirectory() & "/Resources/S-CLIMA.png")
                         Etichette_analog((i - 4) * 4 + 0).ForeColor = Color.Green
                         Etichette_analog((i - 4) * 4 + 1).ForeColor = Color.WhiteSmoke
                         Etichette_analog((i - 4) * 4 + 2).ForeColor = Color.WhiteSmoke
@@ -274,7 +274,7 @@ Partial Public Class Form_Gsm
                         Button_invia_id.Text = "Res ID"
                         Button_invia_id.ForeColor = Color.Red
                         Button_invia_id.Visible = True
-                        Tasti(i).BackgroundImage = Image.FromFile(Directory.GetCurrentDirectory() & "\Resources\REL2ON.png")
+                        Tasti(i).BackgroundImage = Image.FromFile(Directory.GetCurrentDirectory() & "/Resources/REL2ON.png")
 
                         blocchi(i - 4).BackgroundImage = Nothing
                         Etichette_analog((i - 4) * 4 + 0).ForeColor = Color.WhiteSmoke
@@ -288,7 +288,7 @@ Partial Public Class Form_Gsm
                         Button_invia_id.Text = "Res ID"
                         Button_invia_id.ForeColor = Color.Red
                         Button_invia_id.Visible = True
-                        Tasti(i).BackgroundImage = Image.FromFile(Directory.GetCurrentDirectory() & "\Resources\REL4-8ON.png")
+                        Tasti(i).BackgroundImage = Image.FromFile(Directory.GetCurrentDirectory() & "/Resources/REL4-8ON.png")
 
                         blocchi(i - 4).BackgroundImage = Nothing
                         Etichette_analog((i - 4) * 4 + 0).ForeColor = Color.WhiteSmoke
@@ -302,7 +302,7 @@ Partial Public Class Form_Gsm
                         Button_invia_id.Text = "Res ID"
                         Button_invia_id.ForeColor = Color.Red
                         Button_invia_id.Visible = True
-                        Tasti(i).BackgroundImage = Image.FromFile(Directory.GetCurrentDirectory() & "\Resources\AUTON.png")
+                        Tasti(i).BackgroundImage = Image.FromFile(Directory.GetCurrentDirectory() & "/Resources/AUTON.png")
 
                         blocchi(i - 4).BackgroundImage = Nothing
                         Etichette_analog((i - 4) * 4 + 0).ForeColor = Color.WhiteSmoke
@@ -316,7 +316,7 @@ Partial Public Class Form_Gsm
                         Button_invia_id.Text = "Res ID"
                         Button_invia_id.ForeColor = Color.Red
                         Button_invia_id.Visible = True
-                        Tasti(i).BackgroundImage = Image.FromFile(Directory.GetCurrentDirectory() & "\Resources\CLIMAON.png")
+                        Tasti(i).BackgroundImage = Image.FromFile(Directory.GetCurrentDirectory() & "/Resources/CLIMAON.png")
 
                         blocchi(i - 4).BackgroundImage = Nothing
                         Etichette_analog((i - 4) * 4 + 0).ForeColor = Color.WhiteSmoke
@@ -330,7 +330,7 @@ Partial Public Class Form_Gsm
                         Button_invia_id.Text = "Res ID"
                         Button_invia_id.ForeColor = Color.Red
                         Button_invia_id.Visible = True
-                        Tasti(i).BackgroundImage = Image.FromFile(Directory.GetCurrentDirectory() & "\Resources\GRADOON.png")
+                        Tasti(i).BackgroundImage = Image.FromFile(Directory.GetCurrentDirectory() & "/Resources/GRADOON.png")
 
                         blocchi(i - 4).BackgroundImage = Nothing
                         Etichette_analog((i - 4) * 4 + 0).ForeColor = Color.WhiteSmoke
@@ -406,7 +406,7 @@ L1:
         valore = 0
 
         ' The download image marks the selected slot as busy until the outcome is drawn.
-        Tasti(Tastiere_Tasto_Sel).BackgroundImage = Image.FromFile(Directory.GetCurrentDirectory() & "\Resources\download.png")
+        Tasti(Tastiere_Tasto_Sel).BackgroundImage = Image.FromFile(Directory.GetCurrentDirectory() & "/Resources/download.png")
         ' All slots are disabled so the selection in Tastiere_Tasto_Sel cannot change while the
         ' serial exchange runs.
         PictureBox_1.Enabled = False
@@ -454,26 +454,26 @@ L1:
         If presenza_periferica(valore_id) = True Then
 
             If Tastiere_TIPO(Tastiere_Tasto_Sel) = 1 Then
-                Tasti(Tastiere_Tasto_Sel).BackgroundImage = Image.FromFile(Directory.GetCurrentDirectory() & "\Resources\REL2ON.png")
+                Tasti(Tastiere_Tasto_Sel).BackgroundImage = Image.FromFile(Directory.GetCurrentDirectory() & "/Resources/REL2ON.png")
             End If
             If Tastiere_TIPO(Tastiere_Tasto_Sel) = 2 Then
-                Tasti(Tastiere_Tasto_Sel).BackgroundImage = Image.FromFile(Directory.GetCurrentDirectory() & "\Resources\REL4-8ON.png")
+                Tasti(Tastiere_Tasto_Sel).BackgroundImage = Image.FromFile(Directory.GetCurrentDirectory() & "/Resources/REL4-8ON.png")
             End If
             If Tastiere_TIPO(Tastiere_Tasto_Sel) = 7 Then
-                Tasti(Tastiere_Tasto_Sel).BackgroundImage = Image.FromFile(Directory.GetCurrentDirectory() & "\Resources\AUTON.png")
+                Tasti(Tastiere_Tasto_Sel).BackgroundImage = Image.FromFile(Directory.GetCurrentDirectory() & "/Resources/AUTON.png")
             End If
             If Tastiere_TIPO(Tastiere_Tasto_Sel) = 8 Then
-                Tasti(Tastiere_Tasto_Sel).BackgroundImage = Image.FromFile(Directory.GetCurrentDirectory() & "\Resources\CLIMAON.png")
+                Tasti(Tastiere_Tasto_Sel).BackgroundImage = Image.FromFile(Directory.GetCurrentDirectory() & "/Resources/CLIMAON.png")
             End If
             If Tastiere_TIPO(Tastiere_Tasto_Sel) = 9 Then
-                Tasti(Tastiere_Tasto_Sel).BackgroundImage = Image.FromFile(Directory.GetCurrentDirectory() & "\Resources\GRADOON.png")
+                Tasti(Tastiere_Tasto_Sel).BackgroundImage = Image.FromFile(Directory.GetCurrentDirectory() & "/Resources/GRADOON.png")
             End If
 
             If Tastiere_TIPO(Tastiere_Tasto_Sel) = 12 Then
-                Tasti(Tastiere_Tasto_Sel).BackgroundImage = Image.FromFile(Directory.GetCurrentDirectory() & "\Resources\LPEON.png")
+                Tasti(Tastiere_Tasto_Sel).BackgroundImage = Image.FromFile(Directory.GetCurrentDirectory() & "/Resources/LPEON.png")
             End If
             If Tastiere_TIPO(Tastiere_Tasto_Sel) = 15 Then
-                Tasti(Tastiere_Tasto_Sel).BackgroundImage = Image.FromFile(Directory.GetCurrentDirectory() & "\Resources\CODAON.png")
+                Tasti(Tastiere_Tasto_Sel).BackgroundImage = Image.FromFile(Directory.GetCurrentDirectory() & "/Resources/CODAON.png")
             End If
 
             ' Var_instring(2) is compared with the slot's type. A match confirms the device. A

@@ -34,7 +34,7 @@ Partial Public Class Form_Gsm
         For i = S_Inizio To S_Fine
             ' Paths are built from the current working directory, not the program folder, so if
             ' the process starts elsewhere FromFile throws and the error handler takes over.
-            W(i).BackgroundImage = Image.FromFile(Environment.CurrentDirectory & "\Resources\download.png")
+            W(i).BackgroundImage = Image.FromFile(Environment.CurrentDirectory & "/Resources/download.png")
             ' Only IDs 5, 7, 9 and 11 build a mask, from the Pass1 to Pass4 boxes in that order,
             ' into Settore_eprom entries 0 to 3.
             Select Case Tastiere_ID(i)
@@ -92,8 +92,8 @@ Partial Public Class Form_Gsm
 
             ' After the write only types 12 and 15 get their icon back and type 0 is cleared; any
             ' other type keeps the download icon.
-            If Tastiere_TIPO(i) = 12 Then W(i).BackgroundImage = Image.FromFile(Environment.CurrentDirectory & "\Resources\LPEON.png")
-            If Tastiere_TIPO(i) = 15 Then W(i).BackgroundImage = Image.FromFile(Environment.CurrentDirectory & "\Resources\CODAON.png")
+            If Tastiere_TIPO(i) = 12 Then W(i).BackgroundImage = Image.FromFile(Environment.CurrentDirectory & "/Resources/LPEON.png")
+            If Tastiere_TIPO(i) = 15 Then W(i).BackgroundImage = Image.FromFile(Environment.CurrentDirectory & "/Resources/CODAON.png")
             If Tastiere_TIPO(i) = 0 Then W(i).BackgroundImage = Nothing
 
             Thread.Sleep(100) 'Attendo 100 millisecondi
@@ -145,7 +145,7 @@ errore_portaseriale:
         Barra_download.Value = 0
         Stop_scansione.Focus()
         For ric_T = 0 To 7
-            w(ric_T).BackgroundImage = Image.FromFile(Environment.CurrentDirectory & "\Resources\download.png")
+            w(ric_T).BackgroundImage = Image.FromFile(Environment.CurrentDirectory & "/Resources/download.png")
             ' The stop flag is checked once per slot after the download icon is set, so the slot
             ' where the scan stops keeps that icon.
             If stop_scansione_periferiche = True Then Exit For
@@ -154,13 +154,13 @@ errore_portaseriale:
                 esiste_periferica = True
                 ' Var_instring(2) is read as the type code. Codes other than 1, 2, 7, 8, 9, 12 and
                 ' 15 leave Tastiere_TIPO unchanged and the download icon in place.
-                If Var_instring(2) = 1 Then Tastiere_TIPO(ric_T) = 1 : w(ric_T).BackgroundImage = Image.FromFile(Environment.CurrentDirectory & "\Resources\REL2ON.png")
-                If Var_instring(2) = 2 Then Tastiere_TIPO(ric_T) = 2 : w(ric_T).BackgroundImage = Image.FromFile(Environment.CurrentDirectory & "\Resources\REL4-8ON.png")
-                If Var_instring(2) = 7 Then Tastiere_TIPO(ric_T) = 7 : w(ric_T).BackgroundImage = Image.FromFile(Environment.CurrentDirectory & "\Resources\AUTON.png")
-                If Var_instring(2) = 8 Then Tastiere_TIPO(ric_T) = 8 : w(ric_T).BackgroundImage = Image.FromFile(Environment.CurrentDirectory & "\Resources\CLIMAON.png")
-                If Var_instring(2) = 9 Then Tastiere_TIPO(ric_T) = 9 : w(ric_T).BackgroundImage = Image.FromFile(Environment.CurrentDirectory & "\Resources\GRADOON.png")
-                If Var_instring(2) = 12 Then Tastiere_TIPO(ric_T) = 12 : w(ric_T).BackgroundImage = Image.FromFile(Environment.CurrentDirectory & "\Resources\LPEON.png")
-                If Var_instring(2) = 15 Then Tastiere_TIPO(ric_T) = 15 : w(ric_T).BackgroundImage = Image.FromFile(Environment.CurrentDirectory & "\Resources\CODAON.png")
+                If Var_instring(2) = 1 Then Tastiere_TIPO(ric_T) = 1 : w(ric_T).BackgroundImage = Image.FromFile(Environment.CurrentDirectory & "/Resources/REL2ON.png")
+                If Var_instring(2) = 2 Then Tastiere_TIPO(ric_T) = 2 : w(ric_T).BackgroundImage = Image.FromFile(Environment.CurrentDirectory & "/Resources/REL4-8ON.png")
+                If Var_instring(2) = 7 Then Tastiere_TIPO(ric_T) = 7 : w(ric_T).BackgroundImage = Image.FromFile(Environment.CurrentDirectory & "/Resources/AUTON.png")
+                If Var_instring(2) = 8 Then Tastiere_TIPO(ric_T) = 8 : w(ric_T).BackgroundImage = Image.FromFile(Environment.CurrentDirectory & "/Resources/CLIMAON.png")
+                If Var_instring(2) = 9 Then Tastiere_TIPO(ric_T) = 9 : w(ric_T).BackgroundImage = Image.FromFile(Environment.CurrentDirectory & "/Resources/GRADOON.png")
+                If Var_instring(2) = 12 Then Tastiere_TIPO(ric_T) = 12 : w(ric_T).BackgroundImage = Image.FromFile(Environment.CurrentDirectory & "/Resources/LPEON.png")
+                If Var_instring(2) = 15 Then Tastiere_TIPO(ric_T) = 15 : w(ric_T).BackgroundImage = Image.FromFile(Environment.CurrentDirectory & "/Resources/CODAON.png")
             Else
                 ' A silent slot only loses its icon; its stored Tastiere_TIPO is not reset.
                 w(ric_T).BackgroundImage = Nothing

@@ -1,6 +1,5 @@
 Imports System.Net.Sockets
 Imports System.Net
-Imports MTGCComboBox
 Imports System.IO
 Imports WelneRen.DataSet_Programmazione
 Imports WelneRen.DataSet_ProgrammazioneTableAdapters
@@ -325,10 +324,10 @@ Partial Public Class Form_Gsm
                         ' Image paths are built from the current working directory, not the
                         ' executable folder. A missing file raises and ends the load through
                         ' chiudi.
-                        Pic_profilo(cont1).BackgroundImage = Image.FromFile(System.IO.Directory.GetCurrentDirectory() & "\Resources\S-OROLOGIOOFF.png")
+                        Pic_profilo(cont1).BackgroundImage = Image.FromFile(System.IO.Directory.GetCurrentDirectory() & "/Resources/S-OROLOGIOOFF.png")
                     Else
                         Tipo_per = True
-                        Pic_profilo(cont1).BackgroundImage = Image.FromFile(System.IO.Directory.GetCurrentDirectory() & "\Resources\S-OROLOGIO.png")
+                        Pic_profilo(cont1).BackgroundImage = Image.FromFile(System.IO.Directory.GetCurrentDirectory() & "/Resources/S-OROLOGIO.png")
                     End If
                     '--------------
 
@@ -355,29 +354,29 @@ Partial Public Class Form_Gsm
                 ' voice, 3 SMS.
                 Select Case cont1
                     Case 0
-                        PicMemout4(cont1).BackgroundImage = Image.FromFile(System.IO.Directory.GetCurrentDirectory() & "\Resources\contattoreOFF.jpg")
-                        PicMemout3(cont1).BackgroundImage = Image.FromFile(System.IO.Directory.GetCurrentDirectory() & "\Resources\contattoreOFF.jpg")
-                        PicMemout2(cont1).BackgroundImage = Image.FromFile(System.IO.Directory.GetCurrentDirectory() & "\Resources\contattoreOFF.jpg")
-                        PicMemout1(cont1).BackgroundImage = Image.FromFile(System.IO.Directory.GetCurrentDirectory() & "\Resources\contattoreOFF.jpg")
+                        PicMemout4(cont1).BackgroundImage = Image.FromFile(System.IO.Directory.GetCurrentDirectory() & "/Resources/contattoreOFF.jpg")
+                        PicMemout3(cont1).BackgroundImage = Image.FromFile(System.IO.Directory.GetCurrentDirectory() & "/Resources/contattoreOFF.jpg")
+                        PicMemout2(cont1).BackgroundImage = Image.FromFile(System.IO.Directory.GetCurrentDirectory() & "/Resources/contattoreOFF.jpg")
+                        PicMemout1(cont1).BackgroundImage = Image.FromFile(System.IO.Directory.GetCurrentDirectory() & "/Resources/contattoreOFF.jpg")
 
                     Case 1
-                        PicMemout4(cont1).BackgroundImage = Image.FromFile(System.IO.Directory.GetCurrentDirectory() & "\Resources\AllarmOFF.png")
-                        PicMemout3(cont1).BackgroundImage = Image.FromFile(System.IO.Directory.GetCurrentDirectory() & "\Resources\AllarmOFF.png")
-                        PicMemout2(cont1).BackgroundImage = Image.FromFile(System.IO.Directory.GetCurrentDirectory() & "\Resources\AllarmOFF.png")
-                        PicMemout1(cont1).BackgroundImage = Image.FromFile(System.IO.Directory.GetCurrentDirectory() & "\Resources\AllarmOFF.png")
+                        PicMemout4(cont1).BackgroundImage = Image.FromFile(System.IO.Directory.GetCurrentDirectory() & "/Resources/AllarmOFF.png")
+                        PicMemout3(cont1).BackgroundImage = Image.FromFile(System.IO.Directory.GetCurrentDirectory() & "/Resources/AllarmOFF.png")
+                        PicMemout2(cont1).BackgroundImage = Image.FromFile(System.IO.Directory.GetCurrentDirectory() & "/Resources/AllarmOFF.png")
+                        PicMemout1(cont1).BackgroundImage = Image.FromFile(System.IO.Directory.GetCurrentDirectory() & "/Resources/AllarmOFF.png")
 
                     Case 2
-                        PicMemout4(cont1).BackgroundImage = Image.FromFile(System.IO.Directory.GetCurrentDirectory() & "\Resources\FoniaOFF.png")
-                        PicMemout3(cont1).BackgroundImage = Image.FromFile(System.IO.Directory.GetCurrentDirectory() & "\Resources\FoniaOFF.png")
-                        PicMemout2(cont1).BackgroundImage = Image.FromFile(System.IO.Directory.GetCurrentDirectory() & "\Resources\FoniaOFF.png")
-                        PicMemout1(cont1).BackgroundImage = Image.FromFile(System.IO.Directory.GetCurrentDirectory() & "\Resources\FoniaOFF.png")
+                        PicMemout4(cont1).BackgroundImage = Image.FromFile(System.IO.Directory.GetCurrentDirectory() & "/Resources/FoniaOFF.png")
+                        PicMemout3(cont1).BackgroundImage = Image.FromFile(System.IO.Directory.GetCurrentDirectory() & "/Resources/FoniaOFF.png")
+                        PicMemout2(cont1).BackgroundImage = Image.FromFile(System.IO.Directory.GetCurrentDirectory() & "/Resources/FoniaOFF.png")
+                        PicMemout1(cont1).BackgroundImage = Image.FromFile(System.IO.Directory.GetCurrentDirectory() & "/Resources/FoniaOFF.png")
 
 
                     Case 3
-                        PicMemout4(cont1).BackgroundImage = Image.FromFile(System.IO.Directory.GetCurrentDirectory() & "\Resources\SmsOFF.png")
-                        PicMemout3(cont1).BackgroundImage = Image.FromFile(System.IO.Directory.GetCurrentDirectory() & "\Resources\SmsOFF.png")
-                        PicMemout2(cont1).BackgroundImage = Image.FromFile(System.IO.Directory.GetCurrentDirectory() & "\Resources\SmsOFF.png")
-                        PicMemout1(cont1).BackgroundImage = Image.FromFile(System.IO.Directory.GetCurrentDirectory() & "\Resources\SmsOFF.png")
+                        PicMemout4(cont1).BackgroundImage = Image.FromFile(System.IO.Directory.GetCurrentDirectory() & "/Resources/SmsOFF.png")
+                        PicMemout3(cont1).BackgroundImage = Image.FromFile(System.IO.Directory.GetCurrentDirectory() & "/Resources/SmsOFF.png")
+                        PicMemout2(cont1).BackgroundImage = Image.FromFile(System.IO.Directory.GetCurrentDirectory() & "/Resources/SmsOFF.png")
+                        PicMemout1(cont1).BackgroundImage = Image.FromFile(System.IO.Directory.GetCurrentDirectory() & "/Resources/SmsOFF.png")
 
                 End Select
             Next
@@ -393,7 +392,7 @@ Partial Public Class Form_Gsm
                 text_sms_ON(cont1).Text = ""
                 text_mex_OFF(cont1).Text = ""
                 PicMemin(cont1).BackColor = Color.Transparent
-                PicMemin(cont1).BackgroundImage = Image.FromFile(System.IO.Directory.GetCurrentDirectory() & "\Resources\AllarmOFF.png")
+                PicMemin(cont1).BackgroundImage = Image.FromFile(System.IO.Directory.GetCurrentDirectory() & "/Resources/AllarmOFF.png")
 
                 ' When tabella_utenti_IN has any rows, it must hold at least eight, one per input.
                 If tabella_utenti_IN.Rows.Count > 0 Then
@@ -697,8 +696,8 @@ Partial Public Class Form_Gsm
 
 
                 ' Reset for every input on each load, whatever the stored data.
-                ButTel(cont1).BackgroundImage = Image.FromFile(System.IO.Directory.GetCurrentDirectory() & "\Resources\FoniaOFF.png")
-                ButSms(cont1).BackgroundImage = Image.FromFile(System.IO.Directory.GetCurrentDirectory() & "\Resources\SmsON.png")
+                ButTel(cont1).BackgroundImage = Image.FromFile(System.IO.Directory.GetCurrentDirectory() & "/Resources/FoniaOFF.png")
+                ButSms(cont1).BackgroundImage = Image.FromFile(System.IO.Directory.GetCurrentDirectory() & "/Resources/SmsON.png")
                 UtentiSMS(cont1) = True
 
                 ' The phone list is fetched again for each input and given a placeholder row at
@@ -753,8 +752,8 @@ Partial Public Class Form_Gsm
         Text_Apn_user.Text = ""
         Text_Apn_pass.Text = ""
 
-        Picture_presa.BackgroundImage = Image.FromFile(System.IO.Directory.GetCurrentDirectory() & "\Resources\presa220OFF.png")
-        PictureBatteria.BackgroundImage = Image.FromFile(System.IO.Directory.GetCurrentDirectory() & "\Resources\BatteriaOFF.png")
+        Picture_presa.BackgroundImage = Image.FromFile(System.IO.Directory.GetCurrentDirectory() & "/Resources/presa220OFF.png")
+        PictureBatteria.BackgroundImage = Image.FromFile(System.IO.Directory.GetCurrentDirectory() & "/Resources/BatteriaOFF.png")
 
         ''-------------ALIMENTO._______________________________________________________________________________
         '**************************************************************************************************
@@ -797,11 +796,11 @@ Partial Public Class Form_Gsm
 
 
                 Case 12 'lettore ID
-                    PicTastiere(cont1).BackgroundImage = Image.FromFile(System.IO.Directory.GetCurrentDirectory() & "\Resources\LPEON.png")
+                    PicTastiere(cont1).BackgroundImage = Image.FromFile(System.IO.Directory.GetCurrentDirectory() & "/Resources/LPEON.png")
                     Lista_out_in_comando(cont1).Text = "Lettore ID " & Format(Tastiere_ID(cont1), "")
 
                 Case 15 'tastiere
-                    PicTastiere(cont1).BackgroundImage = Image.FromFile(System.IO.Directory.GetCurrentDirectory() & "\Resources\CODAON.png")
+                    PicTastiere(cont1).BackgroundImage = Image.FromFile(System.IO.Directory.GetCurrentDirectory() & "/Resources/CODAON.png")
                     Lista_out_in_comando(cont1).Text = "Tastiera ID " & Format(Tastiere_ID(cont1), "")
 
 
@@ -809,8 +808,8 @@ Partial Public Class Form_Gsm
                 ' they must only appear in slots 5..8. In slots 1..4 the negative index raises and
                 ' ends the load through chiudi.
                 Case 1 'Rel02
-                    PicTastiere(cont1).BackgroundImage = Image.FromFile(System.IO.Directory.GetCurrentDirectory() & "\Resources\REL2ON.png")
-                    Pic_periferiche(cont1 - 4).BackgroundImage = Image.FromFile(System.IO.Directory.GetCurrentDirectory() & "\Resources\S-INGRANAGGI.png")
+                    PicTastiere(cont1).BackgroundImage = Image.FromFile(System.IO.Directory.GetCurrentDirectory() & "/Resources/REL2ON.png")
+                    Pic_periferiche(cont1 - 4).BackgroundImage = Image.FromFile(System.IO.Directory.GetCurrentDirectory() & "/Resources/S-INGRANAGGI.png")
                     ' Green marks the outputs the device provides: two for Rel 02, four for Rel
                     ' 04, and one for the automation and climate types.
                     PicMemList((cont1 - 4) * 4 + 0).ForeColor = Color.Green
@@ -820,8 +819,8 @@ Partial Public Class Form_Gsm
                     Lista_out_in_comando(cont1).Text = "Rel 02 ID " & Format(Tastiere_ID(cont1), "")
 
                 Case 2 'Rel04
-                    PicTastiere(cont1).BackgroundImage = Image.FromFile(System.IO.Directory.GetCurrentDirectory() & "\Resources\REL4-8ON.png")
-                    Pic_periferiche(cont1 - 4).BackgroundImage = Image.FromFile(System.IO.Directory.GetCurrentDirectory() & "\Resources\S-INGRANAGGI.png")
+                    PicTastiere(cont1).BackgroundImage = Image.FromFile(System.IO.Directory.GetCurrentDirectory() & "/Resources/REL4-8ON.png")
+                    Pic_periferiche(cont1 - 4).BackgroundImage = Image.FromFile(System.IO.Directory.GetCurrentDirectory() & "/Resources/S-INGRANAGGI.png")
                     PicMemList((cont1 - 4) * 4 + 0).ForeColor = Color.Green
                     PicMemList((cont1 - 4) * 4 + 1).ForeColor = Color.Green
                     PicMemList((cont1 - 4) * 4 + 2).ForeColor = Color.Green
@@ -830,8 +829,8 @@ Partial Public Class Form_Gsm
 
 
                 Case 7 'Aut1
-                    PicTastiere(cont1).BackgroundImage = Image.FromFile(System.IO.Directory.GetCurrentDirectory() & "\Resources\AUTON.png")
-                    Pic_periferiche(cont1 - 4).BackgroundImage = Image.FromFile(System.IO.Directory.GetCurrentDirectory() & "\Resources\S-AUTOMAZIONE.png")
+                    PicTastiere(cont1).BackgroundImage = Image.FromFile(System.IO.Directory.GetCurrentDirectory() & "/Resources/AUTON.png")
+                    Pic_periferiche(cont1 - 4).BackgroundImage = Image.FromFile(System.IO.Directory.GetCurrentDirectory() & "/Resources/S-AUTOMAZIONE.png")
                     PicMemList((cont1 - 4) * 4 + 0).ForeColor = Color.Green
                     PicMemList((cont1 - 4) * 4 + 1).ForeColor = Color.WhiteSmoke
                     PicMemList((cont1 - 4) * 4 + 2).ForeColor = Color.WhiteSmoke
@@ -839,8 +838,8 @@ Partial Public Class Form_Gsm
                     Lista_out_in_comando(cont1).Text = "Aut 02 ID " & Format(Tastiere_ID(cont1), "")
 
                 Case 8 'Clima
-                    PicTastiere(cont1).BackgroundImage = Image.FromFile(System.IO.Directory.GetCurrentDirectory() & "\Resources\CLIMAON.png")
-                    Pic_periferiche(cont1 - 4).BackgroundImage = Image.FromFile(System.IO.Directory.GetCurrentDirectory() & "\Resources\S-CLIMA.png")
+                    PicTastiere(cont1).BackgroundImage = Image.FromFile(System.IO.Directory.GetCurrentDirectory() & "/Resources/CLIMAON.png")
+                    Pic_periferiche(cont1 - 4).BackgroundImage = Image.FromFile(System.IO.Directory.GetCurrentDirectory() & "/Resources/S-CLIMA.png")
                     PicMemList((cont1 - 4) * 4 + 0).ForeColor = Color.Green
                     PicMemList((cont1 - 4) * 4 + 1).ForeColor = Color.WhiteSmoke
                     PicMemList((cont1 - 4) * 4 + 2).ForeColor = Color.WhiteSmoke
@@ -848,8 +847,8 @@ Partial Public Class Form_Gsm
                     Lista_out_in_comando(cont1).Text = "Clima 03 ID " & Format(Tastiere_ID(cont1), "")
 
                 Case 9 'Grado
-                    PicTastiere(cont1).BackgroundImage = Image.FromFile(System.IO.Directory.GetCurrentDirectory() & "\Resources\GRADOON.png")
-                    Pic_periferiche(cont1 - 4).BackgroundImage = Image.FromFile(System.IO.Directory.GetCurrentDirectory() & "\Resources\S-CLIMA.png")
+                    PicTastiere(cont1).BackgroundImage = Image.FromFile(System.IO.Directory.GetCurrentDirectory() & "/Resources/GRADOON.png")
+                    Pic_periferiche(cont1 - 4).BackgroundImage = Image.FromFile(System.IO.Directory.GetCurrentDirectory() & "/Resources/S-CLIMA.png")
                     PicMemList((cont1 - 4) * 4 + 0).ForeColor = Color.Green
                     PicMemList((cont1 - 4) * 4 + 1).ForeColor = Color.WhiteSmoke
                     PicMemList((cont1 - 4) * 4 + 2).ForeColor = Color.WhiteSmoke
@@ -1396,27 +1395,27 @@ Partial Public Class Form_Gsm
                     ' and other values leave the icon and hint unchanged.
                     Select Case tabella_mex_azioni_interne.Rows(cont1).Item("Tipo")
                         Case 0
-                            box_Bus_IN_OUT(cont1).BackgroundImage = Image.FromFile(System.IO.Directory.GetCurrentDirectory() & "\Resources\Messaggio.bmp")
+                            box_Bus_IN_OUT(cont1).BackgroundImage = Image.FromFile(System.IO.Directory.GetCurrentDirectory() & "/Resources/Messaggio.bmp")
                             box_Bus_comandi(cont1).Text = ""
 
                         Case 1
-                            box_Bus_IN_OUT(cont1).BackgroundImage = Image.FromFile(System.IO.Directory.GetCurrentDirectory() & "\Resources\S-INGRANAGGI.png")
+                            box_Bus_IN_OUT(cont1).BackgroundImage = Image.FromFile(System.IO.Directory.GetCurrentDirectory() & "/Resources/S-INGRANAGGI.png")
                             box_Bus_comandi(cont1).Text = "(ON)(OFF)(T0.1.2.3.4)(SET)"
                             Testo_alim_periferica &= " REL-02"
                         Case 2
-                            box_Bus_IN_OUT(cont1).BackgroundImage = Image.FromFile(System.IO.Directory.GetCurrentDirectory() & "\Resources\S-INGRANAGGI.png")
+                            box_Bus_IN_OUT(cont1).BackgroundImage = Image.FromFile(System.IO.Directory.GetCurrentDirectory() & "/Resources/S-INGRANAGGI.png")
                             box_Bus_comandi(cont1).Text = "(ON)(OFF)(T0.1.2.3.4)(SET)"
                             Testo_alim_periferica &= " REL-04"
                         Case 7
-                            box_Bus_IN_OUT(cont1).BackgroundImage = Image.FromFile(System.IO.Directory.GetCurrentDirectory() & "\Resources\S-AUTOMAZIONE.png")
+                            box_Bus_IN_OUT(cont1).BackgroundImage = Image.FromFile(System.IO.Directory.GetCurrentDirectory() & "/Resources/S-AUTOMAZIONE.png")
                             box_Bus_comandi(cont1).Text = "(APR)(CHI)(APT)(CHT)(SET) "
                             Testo_alim_periferica &= " AUT-TAP"
                         Case 8
-                            box_Bus_IN_OUT(cont1).BackgroundImage = Image.FromFile(System.IO.Directory.GetCurrentDirectory() & "\Resources\S-CLIMA.png")
+                            box_Bus_IN_OUT(cont1).BackgroundImage = Image.FromFile(System.IO.Directory.GetCurrentDirectory() & "/Resources/S-CLIMA.png")
                             box_Bus_comandi(cont1).Text = "(OFF)(AUT)(T18....30)(SET) "
                             Testo_alim_periferica &= " CLIMA-03"
                         Case 9
-                            box_Bus_IN_OUT(cont1).BackgroundImage = Image.FromFile(System.IO.Directory.GetCurrentDirectory() & "\Resources\S-CLIMA.png")
+                            box_Bus_IN_OUT(cont1).BackgroundImage = Image.FromFile(System.IO.Directory.GetCurrentDirectory() & "/Resources/S-CLIMA.png")
                             box_Bus_comandi(cont1).Text = "(OFF)(AUT)(PRG)(T18....30)(SET) "
                             Testo_alim_periferica &= " GRADO"
                     End Select

@@ -1,4 +1,4 @@
-Imports MTGCCombobox
+Imports CaricamentoCombo = MTGCComboBox.CaricamentoCombo
 
 Partial Public Class Form_Gsm
     Inherits System.Windows.Forms.Form
@@ -28,7 +28,7 @@ Partial Public Class Form_Gsm
         If Not stati_off_line Then
             If porta_rs232.IsOpen Then porta_rs232.Close()
             Label_ID_nodo.Text = "---"
-            Immagine_nodo.Image = Image.FromFile(System.IO.Directory.GetCurrentDirectory & "\Resources\connessioneoff.gif")
+            Immagine_nodo.Image = Image.FromFile(System.IO.Directory.GetCurrentDirectory & "/Resources/connessioneoff.gif")
 
             Serial_temp(0) = ""
             Serial_temp(1) = ""
@@ -64,11 +64,11 @@ Errore:
     End Sub
     Private Sub Esci_MouseEnter(sender As System.Object, e As System.EventArgs) Handles Esci.MouseEnter
         ' modifica immagine al passaggio mouse
-        Esci.BackgroundImage = System.Drawing.Bitmap.FromFile(System.IO.Directory.GetCurrentDirectory & "\Resources\EsciR.png")
+        Esci.BackgroundImage = System.Drawing.Bitmap.FromFile(System.IO.Directory.GetCurrentDirectory & "/Resources/EsciR.png")
     End Sub
     Private Sub Esci_MouseLeave(sender As System.Object, e As System.EventArgs) Handles Esci.MouseLeave
         ' modifica immagine al passaggio mouse
-        Esci.BackgroundImage = System.Drawing.Bitmap.FromFile(System.IO.Directory.GetCurrentDirectory & "\Resources\EsciN.png")
+        Esci.BackgroundImage = System.Drawing.Bitmap.FromFile(System.IO.Directory.GetCurrentDirectory & "/Resources/EsciN.png")
     End Sub
     Private Sub Tasto_nuovo_Click(sender As System.Object, e As System.EventArgs) Handles Tasto_nuovo.Click
         Nuovo_Inserimento()
@@ -291,10 +291,10 @@ Errore:
 
             If Valore Then
                 ' index_setting - 1 must stay in 0-3 to match the four pictures and buttons.
-                Picture_profilo_set(index_setting - 1).BackgroundImage = Image.FromFile(System.IO.Directory.GetCurrentDirectory & "\Resources\S-OROLOGIOOFF.png")
+                Picture_profilo_set(index_setting - 1).BackgroundImage = Image.FromFile(System.IO.Directory.GetCurrentDirectory & "/Resources/S-OROLOGIOOFF.png")
                 Button_profilo_set(index_setting - 1).BackColor = Color.Green
             Else
-                Picture_profilo_set(index_setting - 1).BackgroundImage = Image.FromFile(System.IO.Directory.GetCurrentDirectory & "\Resources\S-OROLOGIO.png")
+                Picture_profilo_set(index_setting - 1).BackgroundImage = Image.FromFile(System.IO.Directory.GetCurrentDirectory & "/Resources/S-OROLOGIO.png")
                 Button_profilo_set(index_setting - 1).BackColor = Color.Orange
             End If
 

@@ -3,7 +3,6 @@ Imports System.IO
 Imports System.Data.SqlClient
 Imports System.Security
 Imports System.ComponentModel
-Imports MTGCComboBox
 Imports System.Net.Sockets
 '-----------------------------------------------------------------------------------------------------------------------------
 Partial Public Class Form_Gsm
@@ -159,9 +158,9 @@ Fine:
             End If
         Next
         If flag_orario_sempre = False Then
-            vettore_picture(num - 1).BackgroundImage = Image.FromFile(System.IO.Directory.GetCurrentDirectory() + "\Resources\S-OROLOGIOOFF.png")
+            vettore_picture(num - 1).BackgroundImage = Image.FromFile(System.IO.Directory.GetCurrentDirectory() + "/Resources/S-OROLOGIOOFF.png")
         Else
-            vettore_picture(num - 1).BackgroundImage = Image.FromFile(System.IO.Directory.GetCurrentDirectory() + "\Resources\S-OROLOGIO.png")
+            vettore_picture(num - 1).BackgroundImage = Image.FromFile(System.IO.Directory.GetCurrentDirectory() + "/Resources/S-OROLOGIO.png")
         End If
 
         ' Only Green and Orange are swapped, following the flag; any other colour is left as it

@@ -49,7 +49,7 @@ Partial Class Form_Gsm
     Friend WithEvents Label94 As System.Windows.Forms.Label
     Friend WithEvents Tasto_salva As System.Windows.Forms.Button
     Friend WithEvents Button_orario As System.Windows.Forms.Button
-    Friend WithEvents Orario_accessi As MTGCCombobox.MTGCComboBox
+    Friend WithEvents Orario_accessi As MTGCComboBox
     Friend WithEvents PictureBox3 As System.Windows.Forms.PictureBox
     Friend WithEvents Contatori_utenti As System.Windows.Forms.Label
     Friend WithEvents Label_utenti As System.Windows.Forms.Label

@@ -83,7 +83,7 @@ Partial Public Class Form_Mappe
         AddHandler Dato_H_Edit1.SelectedIndexChanged, AddressOf Dato_H_Edit1_SelectedIndexChanged
         ' This marks the next save as an edit of the existing action ID held in azioni_ID_temp.
         azione_edit = "Modifica"
-        Sal_Elim_Azione.BackgroundImage = Image.FromFile(Directory.GetCurrentDirectory & "\Resources\Save.bmp")
+        Sal_Elim_Azione.BackgroundImage = Image.FromFile(Directory.GetCurrentDirectory & "/Resources/Save.bmp")
 
 Errore2:
         Exit Sub
@@ -506,7 +506,7 @@ Errore:
         modifica_database = True
 
         Form_MappeNodi.Button_Scrivi_generale.Visible = True
-        Form_MappeNodi.Controls("Pictur_nodo" & Format(Nodo_selezionato)).BackgroundImage = Image.FromFile(Directory.GetCurrentDirectory & "\Resources\interroga.png")
+        Form_MappeNodi.Controls("Pictur_nodo" & Format(Nodo_selezionato)).BackgroundImage = Image.FromFile(Directory.GetCurrentDirectory & "/Resources/interroga.png")
 
 Errore2:
         Exit Sub

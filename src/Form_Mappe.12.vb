@@ -38,7 +38,7 @@ Partial Public Class Form_Mappe
         ' and the panel restored.
         If stop_scansione_periferiche = True Then
             Label_periferica_test.Text = Periferica_principale(Periferiche_row("Numero"))
-            Imag_par1.BackgroundImage = System.Drawing.Image.FromFile(IO.Directory.GetCurrentDirectory() & "\Resources\" & Immag_Periferiche(Periferiche_row("Tipo")) & "ON.png")
+            Imag_par1.BackgroundImage = System.Drawing.Image.FromFile(IO.Directory.GetCurrentDirectory() & "/Resources/" & Immag_Periferiche(Periferiche_row("Tipo")) & "ON.png")
             Timer_Assegna_ID_Periferiche.Enabled = False
             Stop_scansione.Visible = False
             Barra_scan.Visible = False
@@ -75,7 +75,7 @@ Partial Public Class Form_Mappe
                         For I = 1 To quantita
                             Tipo_sotto_periferica1 = Tipo_sotto_periferica(Valore_tipo, I)
                             If I = 1 Then
-                                Me.Controls("Icona" & Microsoft.VisualBasic.Strings.Format(primario, "")).BackgroundImage = System.Drawing.Image.FromFile(IO.Directory.GetCurrentDirectory() & "\Resources\" & Immag_Periferiche(Periferiche_row("Tipo")) & Immagine1)
+                                Me.Controls("Icona" & Microsoft.VisualBasic.Strings.Format(primario, "")).BackgroundImage = System.Drawing.Image.FromFile(IO.Directory.GetCurrentDirectory() & "/Resources/" & Immag_Periferiche(Periferiche_row("Tipo")) & Immagine1)
                             Else
                                 letto_periferica = Tipo_sotto_periferica1
                                 ' Stops at the first missing icon, so a sub-device without a
@@ -83,16 +83,16 @@ Partial Public Class Form_Mappe
                                 If IsNothing(Me.Controls("Icona" & Microsoft.VisualBasic.Strings.Format(primario + (I - 1), ""))) Then
                                     Exit For
                                 Else
-                                    Me.Controls("Icona" & Microsoft.VisualBasic.Strings.Format(primario + (I - 1), "")).BackgroundImage = System.Drawing.Image.FromFile(IO.Directory.GetCurrentDirectory() & "\Resources\" & Immag_Periferiche(letto_periferica) & Immagine1)
+                                    Me.Controls("Icona" & Microsoft.VisualBasic.Strings.Format(primario + (I - 1), "")).BackgroundImage = System.Drawing.Image.FromFile(IO.Directory.GetCurrentDirectory() & "/Resources/" & Immag_Periferiche(letto_periferica) & Immagine1)
                                 End If
                             End If
                         Next
                     Else
 
-                        Me.Controls("Icona" & Microsoft.VisualBasic.Strings.Format(Periferiche_row.ID_Periferiche, "")).BackgroundImage = System.Drawing.Image.FromFile(IO.Directory.GetCurrentDirectory() & "\Resources\" & Immag_Periferiche(Periferiche_row("Tipo")) & Immagine1)
+                        Me.Controls("Icona" & Microsoft.VisualBasic.Strings.Format(Periferiche_row.ID_Periferiche, "")).BackgroundImage = System.Drawing.Image.FromFile(IO.Directory.GetCurrentDirectory() & "/Resources/" & Immag_Periferiche(Periferiche_row("Tipo")) & Immagine1)
 
                     End If
-                    Imag_par1.BackgroundImage = System.Drawing.Image.FromFile(IO.Directory.GetCurrentDirectory() & "\Resources\" & Immag_Periferiche(Periferiche_row("Tipo")) & Immagine1)
+                    Imag_par1.BackgroundImage = System.Drawing.Image.FromFile(IO.Directory.GetCurrentDirectory() & "/Resources/" & Immag_Periferiche(Periferiche_row("Tipo")) & Immagine1)
                     '****************************************************************
                     If accum <> "" Then MsgBox(accum)
                 End If
@@ -321,7 +321,7 @@ Errore:
             ' or node again from scratch.
             If porta_rs232.IsOpen Then porta_rs232.Close()
             Label_ID_nodo.Text = "---"
-            Immagine_nodo.Image = System.Drawing.Image.FromFile(IO.Directory.GetCurrentDirectory() & "\Resources\" & "connessioneoff.gif")
+            Immagine_nodo.Image = System.Drawing.Image.FromFile(IO.Directory.GetCurrentDirectory() & "/Resources/" & "connessioneoff.gif")
             Button_com.Visible = False
             seriale_setup.Visible = False
             Serial_temp(0) = ""

@@ -47,7 +47,7 @@ Partial Public Class Form_Mappe
         ' Offline: both test buttons are enabled and the saved serial information is cleared.
         If stati_off_line = True Then
             Label_ID_nodo.Text = "---"
-            Me.Immagine_nodo.Image = System.Drawing.Image.FromFile(System.IO.Directory.GetCurrentDirectory & "\Resources\connessioneoff.gif")
+            Me.Immagine_nodo.Image = System.Drawing.Image.FromFile(System.IO.Directory.GetCurrentDirectory & "/Resources/connessioneoff.gif")
             Serial_temp(0) = ""
             Serial_temp(1) = ""
             Button_test_nodo.Enabled = True
@@ -56,7 +56,7 @@ Partial Public Class Form_Mappe
             Button_test_nodo.BackColor = Color.Teal
             Button_test_master.BackColor = Color.CornflowerBlue
         Else
-            Me.Immagine_nodo.Image = System.Drawing.Image.FromFile(System.IO.Directory.GetCurrentDirectory & "\Resources\connessione.gif")
+            Me.Immagine_nodo.Image = System.Drawing.Image.FromFile(System.IO.Directory.GetCurrentDirectory & "/Resources/connessione.gif")
             ' Master connections label the node with the connection type only. Node connections
             ' below also append the node number. Any other value leaves Tasto_conn empty and the
             ' buttons as designed.
@@ -257,26 +257,26 @@ Partial Public Class Form_Mappe
                             If t_nodo.Rows(0).Item("A_In1") = True Then
                                 fileinp = "ON"
                             End If
-                            .BackgroundImage() = System.Drawing.Image.FromFile(System.IO.Directory.GetCurrentDirectory & "\Resources\Allarm" & fileinp & ".png")
+                            .BackgroundImage() = System.Drawing.Image.FromFile(System.IO.Directory.GetCurrentDirectory & "/Resources/Allarm" & fileinp & ".png")
                         Case "AL2NODO"
                             If t_nodo.Rows(0).Item("A_In2") = True Then
                                 fileinp = "ON"
                             End If
-                            .BackgroundImage() = System.Drawing.Image.FromFile(System.IO.Directory.GetCurrentDirectory & "\Resources\Allarm" & fileinp & ".png")
+                            .BackgroundImage() = System.Drawing.Image.FromFile(System.IO.Directory.GetCurrentDirectory & "/Resources/Allarm" & fileinp & ".png")
                         Case "AL3NODO"
                             If t_nodo.Rows(0).Item("A_In3") = True Then
                                 fileinp = "ON"
                             End If
-                            .BackgroundImage() = System.Drawing.Image.FromFile(System.IO.Directory.GetCurrentDirectory & "\Resources\Allarm" & fileinp & ".png")
+                            .BackgroundImage() = System.Drawing.Image.FromFile(System.IO.Directory.GetCurrentDirectory & "/Resources/Allarm" & fileinp & ".png")
                         Case "AL4NODO"
                             If t_nodo.Rows(0).Item("A_In4") = True Then
                                 fileinp = "ON"
                             End If
-                            .BackgroundImage() = System.Drawing.Image.FromFile(System.IO.Directory.GetCurrentDirectory & "\Resources\Allarm" & fileinp & ".png")
+                            .BackgroundImage() = System.Drawing.Image.FromFile(System.IO.Directory.GetCurrentDirectory & "/Resources/Allarm" & fileinp & ".png")
                         Case Else
                             ' Every other type always shows its ON image, named from
                             ' Immag_Periferiche(Tipo) followed by "ON.png".
-                            .BackgroundImage() = System.Drawing.Image.FromFile(System.IO.Directory.GetCurrentDirectory & "\Resources\" & Immag_Periferiche(Lista_Comandi.Rows(i).Cells("Tipo").Value) & "ON.png")
+                            .BackgroundImage() = System.Drawing.Image.FromFile(System.IO.Directory.GetCurrentDirectory & "/Resources/" & Immag_Periferiche(Lista_Comandi.Rows(i).Cells("Tipo").Value) & "ON.png")
                     End Select
                 End If
 

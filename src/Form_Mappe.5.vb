@@ -25,7 +25,7 @@ Partial Public Class Form_Mappe
                     Panel_Allarmi.Controls("Stato_ingresso" & Format(indice, "")).BackColor = Color.Orange
                     ' The color is set before the image loads. If the file is missing, the handler
                     ' shows the message and the command below is not sent.
-                    Panel_Allarmi.Controls("Stato_ingresso" & Format(indice, "")).BackgroundImage = Bitmap.FromFile(System.IO.Directory.GetCurrentDirectory + "\Resources\Delete.png")
+                    Panel_Allarmi.Controls("Stato_ingresso" & Format(indice, "")).BackgroundImage = Bitmap.FromFile(System.IO.Directory.GetCurrentDirectory + "/Resources/Delete.png")
                     Panel_Allarmi.Controls("Etichetta_Ingresso" & Format(indice, "")).ForeColor = Color.Gray
                     Esegui_Azione_Secca("DISABILITA ING.", Format(indice, ""), "")
                 End If

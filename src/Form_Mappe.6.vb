@@ -373,7 +373,7 @@ Errore_Generico:
                 seriale_setup.Visible = Rotolo
                 ' The path is relative to the current directory. A missing file throws and ends in
                 ' the error handler.
-                Immagine_nodo.Image = Image.FromFile(Directory.GetCurrentDirectory() & "\Resources\connessione.gif")
+                Immagine_nodo.Image = Image.FromFile(Directory.GetCurrentDirectory() & "/Resources/connessione.gif")
                 Button_test_master.Enabled = False
                 Button_test_nodo.Enabled = False
                 Button_test.Enabled = True

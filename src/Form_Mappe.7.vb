@@ -51,7 +51,7 @@ Partial Public Class Form_Mappe
                 Panel_Allarmi.Controls("Stato_ingresso" & Format(Indice)).BackColor = Color.Yellow
                 ' Icons are loaded by path relative to the current working directory, not the
                 ' executable's folder. A missing file raises an error and ends the refresh.
-                Panel_Allarmi.Controls("Stato_ingresso" & Format(Indice)).BackgroundImage = System.Drawing.Image.FromFile(System.IO.Directory.GetCurrentDirectory & "\Resources\Delete.png")
+                Panel_Allarmi.Controls("Stato_ingresso" & Format(Indice)).BackgroundImage = System.Drawing.Image.FromFile(System.IO.Directory.GetCurrentDirectory & "/Resources/Delete.png")
                 Panel_Allarmi.Controls("Etichetta_Ingresso" & Format(Indice)).ForeColor = Color.Gray
             Else
                 Panel_Allarmi.Controls("Stato_ingresso" & Format(Indice)).BackgroundImage = Nothing
@@ -61,7 +61,7 @@ Partial Public Class Form_Mappe
                 ' still active and light coral if only remembered.
                 If Ingressi_All_memoria(Indice - 1) Then
                     If Out_Allarme_generale Then
-                        Panel_Allarmi.Controls("Stato_ingresso" & Format(Indice)).BackgroundImage = System.Drawing.Image.FromFile(System.IO.Directory.GetCurrentDirectory & "\Resources\AllarmON.png")
+                        Panel_Allarmi.Controls("Stato_ingresso" & Format(Indice)).BackgroundImage = System.Drawing.Image.FromFile(System.IO.Directory.GetCurrentDirectory & "/Resources/AllarmON.png")
                         Panel_Allarmi.Controls("Etichetta_Ingresso" & Format(Indice)).ForeColor = Color.Red
                     Else
                         If Ingressi_All_stato(Indice - 1) Then
@@ -114,17 +114,17 @@ Partial Public Class Form_Mappe
         If Out_memAllarme_generale Then
             If Out_Allarme_generale Then
                 ReleAllarme.Visible = True
-                ReleAllarme.BackgroundImage = System.Drawing.Image.FromFile(System.IO.Directory.GetCurrentDirectory & "\Resources\AllarmON.png")
+                ReleAllarme.BackgroundImage = System.Drawing.Image.FromFile(System.IO.Directory.GetCurrentDirectory & "/Resources/AllarmON.png")
             Else
-                ReleAllarme.BackgroundImage = System.Drawing.Image.FromFile(System.IO.Directory.GetCurrentDirectory & "\Resources\AllarmON.png")
+                ReleAllarme.BackgroundImage = System.Drawing.Image.FromFile(System.IO.Directory.GetCurrentDirectory & "/Resources/AllarmON.png")
                 Timer_allarme.Enabled = True
             End If
         Else
             ReleAllarme.Visible = True
             If Out_Allarme_generale Then
-                ReleAllarme.BackgroundImage = System.Drawing.Image.FromFile(System.IO.Directory.GetCurrentDirectory & "\Resources\AllarmON.png")
+                ReleAllarme.BackgroundImage = System.Drawing.Image.FromFile(System.IO.Directory.GetCurrentDirectory & "/Resources/AllarmON.png")
             Else
-                ReleAllarme.BackgroundImage = System.Drawing.Image.FromFile(System.IO.Directory.GetCurrentDirectory & "\Resources\AllarmOFF.png")
+                ReleAllarme.BackgroundImage = System.Drawing.Image.FromFile(System.IO.Directory.GetCurrentDirectory & "/Resources/AllarmOFF.png")
             End If
         End If
 
@@ -133,31 +133,31 @@ Partial Public Class Form_Mappe
         If Out_memAllarme_manomissione Then
             If Anomalie_Tamper Then
                 Relemanomissione.Visible = True
-                Relemanomissione.BackgroundImage = System.Drawing.Image.FromFile(System.IO.Directory.GetCurrentDirectory & "\Resources\MANOMON.png")
+                Relemanomissione.BackgroundImage = System.Drawing.Image.FromFile(System.IO.Directory.GetCurrentDirectory & "/Resources/MANOMON.png")
             Else
-                Relemanomissione.BackgroundImage = System.Drawing.Image.FromFile(System.IO.Directory.GetCurrentDirectory & "\Resources\MANOMON.png")
+                Relemanomissione.BackgroundImage = System.Drawing.Image.FromFile(System.IO.Directory.GetCurrentDirectory & "/Resources/MANOMON.png")
                 Timer_Manomissione.Enabled = True
             End If
         Else
             Relemanomissione.Visible = True
             If Anomalie_Tamper Then
-                Relemanomissione.BackgroundImage = System.Drawing.Image.FromFile(System.IO.Directory.GetCurrentDirectory & "\Resources\MANOMON.png")
+                Relemanomissione.BackgroundImage = System.Drawing.Image.FromFile(System.IO.Directory.GetCurrentDirectory & "/Resources/MANOMON.png")
             Else
-                Relemanomissione.BackgroundImage = System.Drawing.Image.FromFile(System.IO.Directory.GetCurrentDirectory & "\Resources\MANOMOFF.png")
+                Relemanomissione.BackgroundImage = System.Drawing.Image.FromFile(System.IO.Directory.GetCurrentDirectory & "/Resources/MANOMOFF.png")
             End If
         End If
 
         '*** Batterie
         If Anomalie_Batteria Then
-            Batteria.BackgroundImage = System.Drawing.Image.FromFile(System.IO.Directory.GetCurrentDirectory & "\Resources\BatteriaOFF.png")
+            Batteria.BackgroundImage = System.Drawing.Image.FromFile(System.IO.Directory.GetCurrentDirectory & "/Resources/BatteriaOFF.png")
         Else
-            Batteria.BackgroundImage = System.Drawing.Image.FromFile(System.IO.Directory.GetCurrentDirectory & "\Resources\BatteriaON.png")
+            Batteria.BackgroundImage = System.Drawing.Image.FromFile(System.IO.Directory.GetCurrentDirectory & "/Resources/BatteriaON.png")
         End If
         '*** Rete
         If Anomalie_Rete Then
-            Rete220.BackgroundImage = System.Drawing.Image.FromFile(System.IO.Directory.GetCurrentDirectory & "\Resources\presa220OFF.png")
+            Rete220.BackgroundImage = System.Drawing.Image.FromFile(System.IO.Directory.GetCurrentDirectory & "/Resources/presa220OFF.png")
         Else
-            Rete220.BackgroundImage = System.Drawing.Image.FromFile(System.IO.Directory.GetCurrentDirectory & "\Resources\presa220ON.png")
+            Rete220.BackgroundImage = System.Drawing.Image.FromFile(System.IO.Directory.GetCurrentDirectory & "/Resources/presa220ON.png")
         End If
 
         ' The / result is converted to Integer with round-half-to-even. Form width 1024 and panel
@@ -297,9 +297,9 @@ Err_exit:
         If Not trovata_su_bus Then
             ' The icon file name is the device image name plus "EL.png" when the device was not
             ' found on the bus, or "ON.png" when it was.
-            Imag_par1.BackgroundImage = System.Drawing.Image.FromFile(System.IO.Directory.GetCurrentDirectory & "\Resources\" & Modulo.Immag_Periferiche(Periferiche_row("Tipo")) & "EL.png")
+            Imag_par1.BackgroundImage = System.Drawing.Image.FromFile(System.IO.Directory.GetCurrentDirectory & "/Resources/" & Modulo.Immag_Periferiche(Periferiche_row("Tipo")) & "EL.png")
         Else
-            Imag_par1.BackgroundImage = System.Drawing.Image.FromFile(System.IO.Directory.GetCurrentDirectory & "\Resources\" & Modulo.Immag_Periferiche(Periferiche_row("Tipo")) & "ON.png")
+            Imag_par1.BackgroundImage = System.Drawing.Image.FromFile(System.IO.Directory.GetCurrentDirectory & "/Resources/" & Modulo.Immag_Periferiche(Periferiche_row("Tipo")) & "ON.png")
         End If
         AddHandler Dato_H_Edit_Test.SelectedIndexChanged, AddressOf Dato_H_Edit_Test_SelectedIndexChanged
 

@@ -194,7 +194,7 @@ Err:
                     .Visible = True
                     ' A missing image file under Resources raises an error after the row has
                     ' already been saved.
-                    .BackgroundImage = System.Drawing.Image.FromFile(Directory.GetCurrentDirectory & "\Resources\" & Immag_Periferiche(Periferiche_row("Tipo")) & "ON.png")
+                    .BackgroundImage = System.Drawing.Image.FromFile(Directory.GetCurrentDirectory & "/Resources/" & Immag_Periferiche(Periferiche_row("Tipo")) & "ON.png")
                     .BackgroundImageLayout = ImageLayout.Stretch
                 End With
 

@@ -124,9 +124,9 @@ Partial Public Class Form_Mappe
                         ' control for this ID therefore raises an error here, and the handler
                         ' shows it.
                         nome_ogg = Me.Controls(nome_stringa)
-                        nome_ogg.BackgroundImage = System.Drawing.Image.FromFile(System.IO.Directory.GetCurrentDirectory & "\Resources\" & Immag_Periferiche(Periferiche_row.Item("Tipo")) & "ON.png")
+                        nome_ogg.BackgroundImage = System.Drawing.Image.FromFile(System.IO.Directory.GetCurrentDirectory & "/Resources/" & Immag_Periferiche(Periferiche_row.Item("Tipo")) & "ON.png")
 
-                        Imag_par1.BackgroundImage = System.Drawing.Image.FromFile(System.IO.Directory.GetCurrentDirectory & "\Resources\" & Immag_Periferiche(Periferiche_row.Item("Tipo")) & "ON.png")
+                        Imag_par1.BackgroundImage = System.Drawing.Image.FromFile(System.IO.Directory.GetCurrentDirectory & "/Resources/" & Immag_Periferiche(Periferiche_row.Item("Tipo")) & "ON.png")
 
                         Load_Pannello_Allarmi()
                         Pannello_allarmi()
@@ -244,7 +244,7 @@ Partial Public Class Form_Mappe
                         tipo_ce = "----"
                         mostra_parametri_dati_elmo_nodo(tipo_ce)
                         Centrale_tipo.Text = tipo_ce
-                        Imag_par1.BackgroundImage = System.Drawing.Image.FromFile(System.IO.Directory.GetCurrentDirectory & "\Resources\" & Immag_Periferiche(Periferiche_row.Item("Tipo")) & "ON.png")
+                        Imag_par1.BackgroundImage = System.Drawing.Image.FromFile(System.IO.Directory.GetCurrentDirectory & "/Resources/" & Immag_Periferiche(Periferiche_row.Item("Tipo")) & "ON.png")
                         Load_Pannello_Allarmi()
                         Pannello_allarmi()
                     Else
@@ -261,7 +261,7 @@ Partial Public Class Form_Mappe
                         If Type_id = Periferica_principale(Periferiche_row.Item("Tipo")) Then
                             mostra_paramaetri_periferica(p1_a, p2_a, p3_a, p4_a, p5_a, p6_a, p7_a, p8_a)
                             Pannello_Periferiche_avanzato(style_p, p1_a, p2_a, p3_a, p4_a, p5_a, p6_a, p7_a, p8_a, Periferiche_row.Descrizione, True)
-                            Imag_par1.BackgroundImage = System.Drawing.Image.FromFile(System.IO.Directory.GetCurrentDirectory & "\Resources\" & Immag_Periferiche(Periferiche_row.Item("Tipo")) & "ON.png")
+                            Imag_par1.BackgroundImage = System.Drawing.Image.FromFile(System.IO.Directory.GetCurrentDirectory & "/Resources/" & Immag_Periferiche(Periferiche_row.Item("Tipo")) & "ON.png")
                             MessaggioComunicazione("Connessione riuscita! OK ", False, True, 2000)
                         Else
                             MessaggioComunicazione("Il Tipo Periferica Interrogata non Coincide !!! Il Tipo rilevato è " & converti_tipo_periferica_stringa(Var_instring(6)), True, True, 3000)
@@ -325,10 +325,10 @@ causerr:
         Resume closeupp
     End Sub
     Private Sub Esci_MouseEnter(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Esci.MouseEnter
-        Esci.BackgroundImage = System.Drawing.Image.FromFile(System.IO.Directory.GetCurrentDirectory & "\Resources\" & "EsciR.png")
+        Esci.BackgroundImage = System.Drawing.Image.FromFile(System.IO.Directory.GetCurrentDirectory & "/Resources/" & "EsciR.png")
     End Sub
     Private Sub Esci_MouseLeave(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Esci.MouseLeave
-        Esci.BackgroundImage = System.Drawing.Image.FromFile(System.IO.Directory.GetCurrentDirectory & "\Resources\" & "EsciN.png")
+        Esci.BackgroundImage = System.Drawing.Image.FromFile(System.IO.Directory.GetCurrentDirectory & "/Resources/" & "EsciN.png")
     End Sub
     Private Sub Chiudi_pannello_sic_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles Chiudi_pannello_sic.Click
         On Error GoTo causerr
@@ -503,7 +503,7 @@ errore:
             Modifica_Elim_Azione.Visible = False
             Nodo_edit1.Enabled = True
             azione_edit = "Salva"
-            Sal_Elim_Azione.BackgroundImage = System.Drawing.Image.FromFile(System.IO.Directory.GetCurrentDirectory & "\Resources\" & "Save.bmp")
+            Sal_Elim_Azione.BackgroundImage = System.Drawing.Image.FromFile(System.IO.Directory.GetCurrentDirectory & "/Resources/" & "Save.bmp")
         Else
             Modifica_Elim_Azione.Visible = True
             Nodo_edit1.Enabled = False
@@ -511,7 +511,7 @@ errore:
             Dato_H_Edit1.Enabled = False
             Dato_L_Edit1.Enabled = False
             azione_edit = "Elimina"
-            Sal_Elim_Azione.BackgroundImage = System.Drawing.Image.FromFile(System.IO.Directory.GetCurrentDirectory & "\Resources\" & "Delete.png")
+            Sal_Elim_Azione.BackgroundImage = System.Drawing.Image.FromFile(System.IO.Directory.GetCurrentDirectory & "/Resources/" & "Delete.png")
         End If
         ' Rows past azione_max leave the arrows and combos where they are. azione_sel and the save
         ' or delete mode have already been set by this point.

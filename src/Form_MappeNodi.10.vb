@@ -621,11 +621,11 @@ Partial Public Class Form_MappeNodi
 
                 If tt = "Utente" Then
                     ' The image path is built from the current working directory.
-                    Me.Controls("Pictur_nodo" & Format(Nodo_selezionato, "")).BackgroundImage = Image.FromFile(Directory.GetCurrentDirectory + "\Resources\Nodo_grigio.jpg")
+                    Me.Controls("Pictur_nodo" & Format(Nodo_selezionato, "")).BackgroundImage = Image.FromFile(Directory.GetCurrentDirectory + "/Resources/Nodo_grigio.jpg")
                 End If
 
                 If tt = "Tecnico" Then
-                    Me.Controls("Pictur_nodo" & Format(Nodo_selezionato, "")).BackgroundImage = Image.FromFile(Directory.GetCurrentDirectory + "\Resources\Tecnico_grigio.jpg")
+                    Me.Controls("Pictur_nodo" & Format(Nodo_selezionato, "")).BackgroundImage = Image.FromFile(Directory.GetCurrentDirectory + "/Resources/Tecnico_grigio.jpg")
                 End If
 
                 MessaggioComunicazione("Connessione riuscita! OK ", False, True)

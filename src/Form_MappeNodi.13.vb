@@ -398,37 +398,37 @@ err_:
                             ' Icons are loaded from Resources under the current working directory.
                             ' If a file is missing, an error jumps to the handler and the port is
                             ' closed at esci.
-                            All_Button1.BackgroundImage = Image.FromFile(Directory.GetCurrentDirectory() & "\Resources\AllarmOFF.png")
+                            All_Button1.BackgroundImage = Image.FromFile(Directory.GetCurrentDirectory() & "/Resources/AllarmOFF.png")
                             Allarme1 = False
                         Else
-                            All_Button1.BackgroundImage = Image.FromFile(Directory.GetCurrentDirectory() & "\Resources\AllarmON.png")
+                            All_Button1.BackgroundImage = Image.FromFile(Directory.GetCurrentDirectory() & "/Resources/AllarmON.png")
                             Allarme1 = True
                         End If
                     Case 1
 
                         If y = 0 Then
-                            All_Button2.BackgroundImage = Image.FromFile(Directory.GetCurrentDirectory() & "\Resources\AllarmOFF.png")
+                            All_Button2.BackgroundImage = Image.FromFile(Directory.GetCurrentDirectory() & "/Resources/AllarmOFF.png")
                             Allarme2 = False
                         Else
-                            All_Button2.BackgroundImage = Image.FromFile(Directory.GetCurrentDirectory() & "\Resources\AllarmON.png")
+                            All_Button2.BackgroundImage = Image.FromFile(Directory.GetCurrentDirectory() & "/Resources/AllarmON.png")
                             Allarme2 = True
                         End If
                     Case 2
 
                         If y = 0 Then
-                            All_Button3.BackgroundImage = Image.FromFile(Directory.GetCurrentDirectory() & "\Resources\AllarmOFF.png")
+                            All_Button3.BackgroundImage = Image.FromFile(Directory.GetCurrentDirectory() & "/Resources/AllarmOFF.png")
                             Allarme3 = False
                         Else
-                            All_Button3.BackgroundImage = Image.FromFile(Directory.GetCurrentDirectory() & "\Resources\AllarmON.png")
+                            All_Button3.BackgroundImage = Image.FromFile(Directory.GetCurrentDirectory() & "/Resources/AllarmON.png")
                             Allarme3 = True
                         End If
                     Case 3
 
                         If y = 0 Then
-                            All_Button4.BackgroundImage = Image.FromFile(Directory.GetCurrentDirectory() & "\Resources\AllarmOFF.png")
+                            All_Button4.BackgroundImage = Image.FromFile(Directory.GetCurrentDirectory() & "/Resources/AllarmOFF.png")
                             Allarme4 = False
                         Else
-                            All_Button4.BackgroundImage = Image.FromFile(Directory.GetCurrentDirectory() & "\Resources\AllarmON.png")
+                            All_Button4.BackgroundImage = Image.FromFile(Directory.GetCurrentDirectory() & "/Resources/AllarmON.png")
                             Allarme4 = True
                         End If
                 End Select
@@ -538,7 +538,7 @@ err_:
 
         'rinomino lo screen con il suo nome e reset campi
 
-        Me.Controls("Pictur_nodo" & Format(Nodo_selezionato, "")).BackgroundImage = Image.FromFile(Directory.GetCurrentDirectory() & "\Resources\interroga.png")
+        Me.Controls("Pictur_nodo" & Format(Nodo_selezionato, "")).BackgroundImage = Image.FromFile(Directory.GetCurrentDirectory() & "/Resources/interroga.png")
         ' The node's picture and label are found by name with the node number appended, for
         ' example "Etichetta_nodo3". If no direct child control has that name, the handler reports
         ' an error after the database has already been updated.

@@ -209,8 +209,8 @@ Partial Public Class Form_MappeNodi
         ' failure jumps past this line.
         modifica_nodi_set = False
         Controls.Item("Etichetta_nodo" & Format(Nodo_selezionato, "")).Text = Parametri.Rows(0).Item("Descrizione")
-        If Parametri.Rows(0).Item("Tipo_Nodo") = "Utente" Then Controls.Item("Pictur_nodo" & Format(Nodo_selezionato, "")).BackgroundImage = Image.FromFile(System.IO.Directory.GetCurrentDirectory() & "\Resources\Nodo_grigio.jpg")
-        If Parametri.Rows(0).Item("Tipo_Nodo") = "Tecnico" Then Controls.Item("Pictur_nodo" & Format(Nodo_selezionato, "")).BackgroundImage = Image.FromFile(System.IO.Directory.GetCurrentDirectory() & "\Resources\Tecnico_grigio.jpg")
+        If Parametri.Rows(0).Item("Tipo_Nodo") = "Utente" Then Controls.Item("Pictur_nodo" & Format(Nodo_selezionato, "")).BackgroundImage = Image.FromFile(System.IO.Directory.GetCurrentDirectory() & "/Resources/Nodo_grigio.jpg")
+        If Parametri.Rows(0).Item("Tipo_Nodo") = "Tecnico" Then Controls.Item("Pictur_nodo" & Format(Nodo_selezionato, "")).BackgroundImage = Image.FromFile(System.IO.Directory.GetCurrentDirectory() & "/Resources/Tecnico_grigio.jpg")
         MessaggioComunicazione("Parametri Inviati !!! OK ", False, True)
 ' Every exit, including errors through Resume, passes here, so the port is closed and the progress
 ' bar hidden.
@@ -336,29 +336,29 @@ errore:
                 Select Case Indice
                     ' Icon paths resolve against the current working directory, not the
                     ' executable's folder.
-                    Case "Luce" : e.Value = Image.FromFile(System.IO.Directory.GetCurrentDirectory & "\Resources\S-LUCE.png")
-                    Case "Clima" : e.Value = Image.FromFile(System.IO.Directory.GetCurrentDirectory & "\Resources\S-CLIMA.png")
-                    Case "Automazione" : e.Value = Image.FromFile(System.IO.Directory.GetCurrentDirectory & "\Resources\S-AUTOMAZIONE.png")
-                    Case "Tecnologico" : e.Value = Image.FromFile(System.IO.Directory.GetCurrentDirectory & "\Resources\S-INGRANAGGI.png")
-                    Case "Sicurezza" : e.Value = Image.FromFile(System.IO.Directory.GetCurrentDirectory & "\Resources\S-SICUREZZA.png")
-                    Case Else : e.Value = Image.FromFile(System.IO.Directory.GetCurrentDirectory & "\Resources\icona sinottico.png")
+                    Case "Luce" : e.Value = Image.FromFile(System.IO.Directory.GetCurrentDirectory & "/Resources/S-LUCE.png")
+                    Case "Clima" : e.Value = Image.FromFile(System.IO.Directory.GetCurrentDirectory & "/Resources/S-CLIMA.png")
+                    Case "Automazione" : e.Value = Image.FromFile(System.IO.Directory.GetCurrentDirectory & "/Resources/S-AUTOMAZIONE.png")
+                    Case "Tecnologico" : e.Value = Image.FromFile(System.IO.Directory.GetCurrentDirectory & "/Resources/S-INGRANAGGI.png")
+                    Case "Sicurezza" : e.Value = Image.FromFile(System.IO.Directory.GetCurrentDirectory & "/Resources/S-SICUREZZA.png")
+                    Case Else : e.Value = Image.FromFile(System.IO.Directory.GetCurrentDirectory & "/Resources/icona sinottico.png")
                 End Select
             Else
-                e.Value = Image.FromFile(System.IO.Directory.GetCurrentDirectory & "\Resources\icona sinottico.png")
+                e.Value = Image.FromFile(System.IO.Directory.GetCurrentDirectory & "/Resources/icona sinottico.png")
             End If
         End If
         If (Lista_Periferiche_Sinottico.Columns(e.ColumnIndex).Name = "Abilita_pass_imag") Then
             If Lista_Periferiche_Sinottico.Rows(e.RowIndex).Cells("Password").Value = True Then
-                e.Value = Image.FromFile(System.IO.Directory.GetCurrentDirectory & "\Resources\KeyAccedi.png")
+                e.Value = Image.FromFile(System.IO.Directory.GetCurrentDirectory & "/Resources/KeyAccedi.png")
             Else
-                e.Value = Image.FromFile(System.IO.Directory.GetCurrentDirectory & "\Resources\KeyAccedioff.png")
+                e.Value = Image.FromFile(System.IO.Directory.GetCurrentDirectory & "/Resources/KeyAccedioff.png")
             End If
         End If
         If (Lista_Periferiche_Sinottico.Columns(e.ColumnIndex).Name = "Abilita_badge_imag") Then
             If Lista_Periferiche_Sinottico.Rows(e.RowIndex).Cells("Abilita_Badge").Value = True Then
-                e.Value = Image.FromFile(System.IO.Directory.GetCurrentDirectory & "\Resources\S-BADGE-ON.png")
+                e.Value = Image.FromFile(System.IO.Directory.GetCurrentDirectory & "/Resources/S-BADGE-ON.png")
             Else
-                e.Value = Image.FromFile(System.IO.Directory.GetCurrentDirectory & "\Resources\S-BADGE-OFF.png")
+                e.Value = Image.FromFile(System.IO.Directory.GetCurrentDirectory & "/Resources/S-BADGE-OFF.png")
             End If
         End If
 fine:

@@ -72,37 +72,37 @@ Partial Public Class Form_MappeNodi
                         Lista_Periferiche_Sinottico.CurrentRow.Cells("Classe").Value = ""
                         ' Icons are read from Resources under the current working directory. If
                         ' that directory changes, FromFile fails and the handler shows the error.
-                        Lista_Periferiche_Sinottico.CurrentRow.Cells("Classe_imag").Value = System.Drawing.Image.FromFile(IO.Directory.GetCurrentDirectory & "\Resources\icona sinottico.png")
+                        Lista_Periferiche_Sinottico.CurrentRow.Cells("Classe_imag").Value = System.Drawing.Image.FromFile(IO.Directory.GetCurrentDirectory & "/Resources/icona sinottico.png")
                         Cambio_Immag = Cambio_Immag + 1
 
                     Case 1
 
                         Lista_Periferiche_Sinottico.CurrentRow.Cells("Classe").Value = "Luce"
-                        Lista_Periferiche_Sinottico.CurrentRow.Cells("Classe_imag").Value = System.Drawing.Image.FromFile(IO.Directory.GetCurrentDirectory & "\Resources\S-LUCE.png")
+                        Lista_Periferiche_Sinottico.CurrentRow.Cells("Classe_imag").Value = System.Drawing.Image.FromFile(IO.Directory.GetCurrentDirectory & "/Resources/S-LUCE.png")
                         Cambio_Immag = Cambio_Immag + 1
 
                     Case 2
 
                         Lista_Periferiche_Sinottico.CurrentRow.Cells("Classe").Value = "Clima"
-                        Lista_Periferiche_Sinottico.CurrentRow.Cells("Classe_imag").Value = System.Drawing.Image.FromFile(IO.Directory.GetCurrentDirectory & "\Resources\S-CLIMA.png")
+                        Lista_Periferiche_Sinottico.CurrentRow.Cells("Classe_imag").Value = System.Drawing.Image.FromFile(IO.Directory.GetCurrentDirectory & "/Resources/S-CLIMA.png")
                         Cambio_Immag = Cambio_Immag + 1
 
                     Case 3
 
                         Lista_Periferiche_Sinottico.CurrentRow.Cells("Classe").Value = "Automazione"
-                        Lista_Periferiche_Sinottico.CurrentRow.Cells("Classe_imag").Value = System.Drawing.Image.FromFile(IO.Directory.GetCurrentDirectory & "\Resources\S-AUTOMAZIONE.png")
+                        Lista_Periferiche_Sinottico.CurrentRow.Cells("Classe_imag").Value = System.Drawing.Image.FromFile(IO.Directory.GetCurrentDirectory & "/Resources/S-AUTOMAZIONE.png")
                         Cambio_Immag = Cambio_Immag + 1
 
                     Case 4
 
                         Lista_Periferiche_Sinottico.CurrentRow.Cells("Classe").Value = "Tecnologico"
-                        Lista_Periferiche_Sinottico.CurrentRow.Cells("Classe_imag").Value = System.Drawing.Image.FromFile(IO.Directory.GetCurrentDirectory & "\Resources\S-INGRANAGGI.png")
+                        Lista_Periferiche_Sinottico.CurrentRow.Cells("Classe_imag").Value = System.Drawing.Image.FromFile(IO.Directory.GetCurrentDirectory & "/Resources/S-INGRANAGGI.png")
                         Cambio_Immag = Cambio_Immag + 1
 
                     Case 5
 
                         Lista_Periferiche_Sinottico.CurrentRow.Cells("Classe").Value = "Sicurezza"
-                        Lista_Periferiche_Sinottico.CurrentRow.Cells("Classe_imag").Value = System.Drawing.Image.FromFile(IO.Directory.GetCurrentDirectory & "\Resources\S-SICUREZZA.png")
+                        Lista_Periferiche_Sinottico.CurrentRow.Cells("Classe_imag").Value = System.Drawing.Image.FromFile(IO.Directory.GetCurrentDirectory & "/Resources/S-SICUREZZA.png")
                         Cambio_Immag = Cambio_Immag + 1
 
                 End Select
@@ -118,12 +118,12 @@ Partial Public Class Form_MappeNodi
                     If Lista_Periferiche_Sinottico.CurrentRow.Cells("Password").Value = False Then
 
                         Lista_Periferiche_Sinottico.CurrentRow.Cells("Password").Value = True
-                        Lista_Periferiche_Sinottico.CurrentRow.Cells("Abilita_pass_imag").Value = System.Drawing.Image.FromFile(IO.Directory.GetCurrentDirectory & "\Resources\KeyAccedi.png")
+                        Lista_Periferiche_Sinottico.CurrentRow.Cells("Abilita_pass_imag").Value = System.Drawing.Image.FromFile(IO.Directory.GetCurrentDirectory & "/Resources/KeyAccedi.png")
 
                     Else
 
                         Lista_Periferiche_Sinottico.CurrentRow.Cells("Password").Value = False
-                        Lista_Periferiche_Sinottico.CurrentRow.Cells("Abilita_pass_imag").Value = System.Drawing.Image.FromFile(IO.Directory.GetCurrentDirectory & "\Resources\KeyAccedioff.png")
+                        Lista_Periferiche_Sinottico.CurrentRow.Cells("Abilita_pass_imag").Value = System.Drawing.Image.FromFile(IO.Directory.GetCurrentDirectory & "/Resources/KeyAccedioff.png")
 
                     End If
 
@@ -138,12 +138,12 @@ Partial Public Class Form_MappeNodi
                     If Lista_Periferiche_Sinottico.CurrentRow.Cells("Abilita_Badge").Value = False Then
 
                         Lista_Periferiche_Sinottico.CurrentRow.Cells("Abilita_Badge").Value = True
-                        Lista_Periferiche_Sinottico.CurrentRow.Cells("Abilita_badge_imag").Value = System.Drawing.Image.FromFile(IO.Directory.GetCurrentDirectory & "\Resources\S-BADGE-ON.png")
+                        Lista_Periferiche_Sinottico.CurrentRow.Cells("Abilita_badge_imag").Value = System.Drawing.Image.FromFile(IO.Directory.GetCurrentDirectory & "/Resources/S-BADGE-ON.png")
 
                     Else
 
                         Lista_Periferiche_Sinottico.CurrentRow.Cells("Abilita_Badge").Value = False
-                        Lista_Periferiche_Sinottico.CurrentRow.Cells("Abilita_badge_imag").Value = System.Drawing.Image.FromFile(IO.Directory.GetCurrentDirectory & "\Resources\S-BADGE-OFF.png")
+                        Lista_Periferiche_Sinottico.CurrentRow.Cells("Abilita_badge_imag").Value = System.Drawing.Image.FromFile(IO.Directory.GetCurrentDirectory & "/Resources/S-BADGE-OFF.png")
 
                     End If
                 End If

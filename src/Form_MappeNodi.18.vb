@@ -568,29 +568,29 @@ errore:
                         ' Paths are relative to the current working directory, not the program
                         ' folder. A missing file makes Image.FromFile throw, and the error is
                         ' shown in a message box.
-                        e.Value = Image.FromFile(Directory.GetCurrentDirectory() & "\Resources\KeyAccedioff.png")
+                        e.Value = Image.FromFile(Directory.GetCurrentDirectory() & "/Resources/KeyAccedioff.png")
                     Case "Badge"
-                        e.Value = Image.FromFile(Directory.GetCurrentDirectory() & "\Resources\S-BADGE-ON.png")
+                        e.Value = Image.FromFile(Directory.GetCurrentDirectory() & "/Resources/S-BADGE-ON.png")
                     Case "Telecomando"
-                        e.Value = Image.FromFile(Directory.GetCurrentDirectory() & "\Resources\S-CLIMA.png")
+                        e.Value = Image.FromFile(Directory.GetCurrentDirectory() & "/Resources/S-CLIMA.png")
                     Case "Impronta"
-                        e.Value = Image.FromFile(Directory.GetCurrentDirectory() & "\Resources\S-AUTOMAZIONE.png")
+                        e.Value = Image.FromFile(Directory.GetCurrentDirectory() & "/Resources/S-AUTOMAZIONE.png")
                     Case "Gsm"
-                        e.Value = Image.FromFile(Directory.GetCurrentDirectory() & "\Resources\S-INGRANAGGI.png")
+                        e.Value = Image.FromFile(Directory.GetCurrentDirectory() & "/Resources/S-INGRANAGGI.png")
                     Case "Magnetico"
-                        e.Value = Image.FromFile(Directory.GetCurrentDirectory() & "\Resources\S-SICUREZZA.png")
+                        e.Value = Image.FromFile(Directory.GetCurrentDirectory() & "/Resources/S-SICUREZZA.png")
                     Case Else
                         ' Unlisted types starting with a space get KeyAccedi.png, and any other
                         ' text gets S-SCENARI.png.
                         If Mid(Lista_badge.Rows(e.RowIndex).Cells("Tipo").Value, 1, 1) = " " Then
-                            e.Value = Image.FromFile(Directory.GetCurrentDirectory() & "\Resources\KeyAccedi.png")
+                            e.Value = Image.FromFile(Directory.GetCurrentDirectory() & "/Resources/KeyAccedi.png")
                         Else
-                            e.Value = Image.FromFile(Directory.GetCurrentDirectory() & "\Resources\S-SCENARI.png")
+                            e.Value = Image.FromFile(Directory.GetCurrentDirectory() & "/Resources/S-SCENARI.png")
                         End If
                 End Select
             Else
                 ' A null Tipo shows icona sinottico.png.
-                e.Value = Image.FromFile(Directory.GetCurrentDirectory() & "\Resources\icona sinottico.png")
+                e.Value = Image.FromFile(Directory.GetCurrentDirectory() & "/Resources/icona sinottico.png")
             End If
         End If
 fine:

@@ -90,7 +90,7 @@ Errore:
             Label_ID_nodo.Text = "---"
             ' The image is loaded from the current working directory. If the file is missing, the
             ' error skips the remaining resets and stati_off_line stays False.
-            Immagine_nodo.Image = Image.FromFile(Directory.GetCurrentDirectory() + "\Resources\connessioneoff.gif")
+            Immagine_nodo.Image = Image.FromFile(Directory.GetCurrentDirectory() + "/Resources/connessioneoff.gif")
             ' Both Serial_temp entries are emptied so that no serial data from this connection is
             ' kept after closing.
             Serial_temp(0) = ""

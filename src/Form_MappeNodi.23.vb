@@ -154,23 +154,23 @@ Errore:
                         ' Each formatting call loads a new image from the Resources folder under
                         ' the current working directory, not the executable's folder. A missing
                         ' file raises an error that is reported once per formatted cell.
-                        e.Value = Image.FromFile(Directory.GetCurrentDirectory & "\Resources\S-LUCE.png")
+                        e.Value = Image.FromFile(Directory.GetCurrentDirectory & "/Resources/S-LUCE.png")
                     Case "Clima"
-                        e.Value = Image.FromFile(Directory.GetCurrentDirectory & "\Resources\S-CLIMA.png")
+                        e.Value = Image.FromFile(Directory.GetCurrentDirectory & "/Resources/S-CLIMA.png")
                     Case "Automazione"
-                        e.Value = Image.FromFile(Directory.GetCurrentDirectory & "\Resources\S-AUTOMAZIONE.png")
+                        e.Value = Image.FromFile(Directory.GetCurrentDirectory & "/Resources/S-AUTOMAZIONE.png")
                     Case "Tecnologico"
-                        e.Value = Image.FromFile(Directory.GetCurrentDirectory & "\Resources\S-INGRANAGGI.png")
+                        e.Value = Image.FromFile(Directory.GetCurrentDirectory & "/Resources/S-INGRANAGGI.png")
                     Case "Sicurezza"
-                        e.Value = Image.FromFile(Directory.GetCurrentDirectory & "\Resources\S-SICUREZZA.png")
+                        e.Value = Image.FromFile(Directory.GetCurrentDirectory & "/Resources/S-SICUREZZA.png")
 
                     Case Else
-                        e.Value = Image.FromFile(Directory.GetCurrentDirectory & "\Resources\Azione.png")
+                        e.Value = Image.FromFile(Directory.GetCurrentDirectory & "/Resources/Azione.png")
 
                 End Select
             Else
                 ' Rows with a null Classe get the generic icon.
-                e.Value = Image.FromFile(Directory.GetCurrentDirectory & "\Resources\icona sinottico.png")
+                e.Value = Image.FromFile(Directory.GetCurrentDirectory & "/Resources/icona sinottico.png")
             End If
         End If
 Fine:
@@ -190,16 +190,16 @@ Errore:
                 Select Case Lista_Set_Master.Rows(e.RowIndex).Cells("Classe").Value
 
                     Case "Tecnologico"
-                        e.Value = Image.FromFile(Directory.GetCurrentDirectory & "\Resources\S-INGRANAGGI.png")
+                        e.Value = Image.FromFile(Directory.GetCurrentDirectory & "/Resources/S-INGRANAGGI.png")
                     Case "Sicurezza"
-                        e.Value = Image.FromFile(Directory.GetCurrentDirectory & "\Resources\S-SICUREZZA.png")
+                        e.Value = Image.FromFile(Directory.GetCurrentDirectory & "/Resources/S-SICUREZZA.png")
 
                     Case Else
-                        e.Value = Image.FromFile(Directory.GetCurrentDirectory & "\Resources\Azione.png")
+                        e.Value = Image.FromFile(Directory.GetCurrentDirectory & "/Resources/Azione.png")
 
                 End Select
             Else
-                e.Value = Image.FromFile(Directory.GetCurrentDirectory & "\Resources\icona sinottico.png")
+                e.Value = Image.FromFile(Directory.GetCurrentDirectory & "/Resources/icona sinottico.png")
             End If
         End If
 Fine:

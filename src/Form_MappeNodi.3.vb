@@ -46,7 +46,7 @@ Partial Public Class Form_MappeNodi
         ' The path is built from the current working directory, not the executable's folder. If
         ' the file is missing there, an exception goes to Errore. Image.FromFile keeps the file
         ' locked while the image is in use.
-        Immagine_nodo.Image = Image.FromFile(System.IO.Directory.GetCurrentDirectory() & "\Resources\connessioneoff.gif")
+        Immagine_nodo.Image = Image.FromFile(System.IO.Directory.GetCurrentDirectory() & "/Resources/connessioneoff.gif")
         ' ##############################################################################################
         ' ###########   AZZERAMENTO NODI AGGIORNATI SUL SERIALE AL CARICAMENTO DELLA FORM #############
         ' ##############################################################################################

@@ -312,13 +312,13 @@ Errore:
 
         ' The image path is built from the current working directory, so the Resources folder must
         ' sit under it for FromFile to find the file.
-        Esci.BackgroundImage = Image.FromFile(Directory.GetCurrentDirectory & "\Resources\EsciR.png")
+        Esci.BackgroundImage = Image.FromFile(Directory.GetCurrentDirectory & "/Resources/EsciR.png")
 
     End Sub
 
     Private Sub Esci_MouseLeave(ByVal sender As Object, ByVal e As System.EventArgs) Handles Esci.MouseLeave
 
-        Esci.BackgroundImage = Image.FromFile(Directory.GetCurrentDirectory & "\Resources\EsciN.png")
+        Esci.BackgroundImage = Image.FromFile(Directory.GetCurrentDirectory & "/Resources/EsciN.png")
 
     End Sub
 

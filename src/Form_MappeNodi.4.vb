@@ -1,7 +1,6 @@
 Imports System.Data.OleDb
 Imports System.IO.Ports
 Imports System.IO
-Imports MTGCComboBox
 Imports System.Data
 Imports System.Drawing
 Imports System.Windows.Forms
@@ -397,10 +396,10 @@ errore:
                 ' none. The path depends on the current directory. A missing file raises an error
                 ' that ends the loop, so later nodes are not created.
                 If tabella_nodi.Rows(Indice - 1).Item("Tipo_Nodo").ToString = "Utente" Then
-                    .BackgroundImage = Image.FromFile(Directory.GetCurrentDirectory + "\Resources\Nodo_grigio.jpg")
+                    .BackgroundImage = Image.FromFile(Directory.GetCurrentDirectory + "/Resources/Nodo_grigio.jpg")
                 End If
                 If tabella_nodi.Rows(Indice - 1).Item("Tipo_Nodo").ToString = "Tecnico" Then
-                    .BackgroundImage = Image.FromFile(Directory.GetCurrentDirectory + "\Resources\Tecnico_grigio.jpg")
+                    .BackgroundImage = Image.FromFile(Directory.GetCurrentDirectory + "/Resources/Tecnico_grigio.jpg")
                 End If
             End With
             AddHandler icona(Indice).Click, New EventHandler(AddressOf Pictur_nodo_Click)
@@ -434,46 +433,46 @@ errore:
         ' Returned paths are relative with a leading backslash, the same form
         ' Carica_etichette_nodi appends to the current directory. Unknown types fall back to this
         ' value.
-        Elabora_Simboli = "\Resources\Nodo_grigio.jpg"
+        Elabora_Simboli = "/Resources/Nodo_grigio.jpg"
         ' Without bus the alarm flags are ignored, and only the grey or black icon for the type is
         ' returned.
         If bus = False Then
             Select Case tipo
                 Case "Utente"
-                    Elabora_Simboli = "\Resources\Nodo_grigio.jpg"
+                    Elabora_Simboli = "/Resources/Nodo_grigio.jpg"
                 Case "Tecnico"
-                    Elabora_Simboli = "\Resources\Tecnico_grigio.jpg"
+                    Elabora_Simboli = "/Resources/Tecnico_grigio.jpg"
                 Case "Sinottico"
-                    Elabora_Simboli = "\Resources\Sinottico_nero.jpg"
+                    Elabora_Simboli = "/Resources/Sinottico_nero.jpg"
                 Case Else
-                    Elabora_Simboli = "\Resources\Nodo_grigio.jpg"
+                    Elabora_Simboli = "/Resources/Nodo_grigio.jpg"
             End Select
         Else
             Select Case tipo
                 Case "Utente"
-                    Elabora_Simboli = "\Resources\Nodo_nero.jpg"
+                    Elabora_Simboli = "/Resources/Nodo_nero.jpg"
                     If allarme_1 Then
-                        Elabora_Simboli = "\Resources\Nodo_verde.jpg"
+                        Elabora_Simboli = "/Resources/Nodo_verde.jpg"
                     End If
-                    If allarme_2 Then Elabora_Simboli = "\Resources\Nodo_blu.jpg"
-                    If allarme_3 Then Elabora_Simboli = "\Resources\Nodo_giallo.jpg"
+                    If allarme_2 Then Elabora_Simboli = "/Resources/Nodo_blu.jpg"
+                    If allarme_3 Then Elabora_Simboli = "/Resources/Nodo_giallo.jpg"
                     ' The checks run in order and the last true flag wins: allarme_4 red beats
                     ' allarme_3 yellow, which beats allarme_2 blue, which beats allarme_1 green.
-                    If allarme_4 Then Elabora_Simboli = "\Resources\Nodo_rosso.jpg"
+                    If allarme_4 Then Elabora_Simboli = "/Resources/Nodo_rosso.jpg"
                 Case "Tecnico"
-                    Elabora_Simboli = "\Resources\Tecnico_nero.jpg"
+                    Elabora_Simboli = "/Resources/Tecnico_nero.jpg"
                     ' A Tecnico node has a single alarm colour: any of the four flags turns it
                     ' red.
-                    If allarme_1 Or allarme_2 Or allarme_3 Or allarme_4 Then Elabora_Simboli = "\Resources\Tecnico_rosso.jpg"
+                    If allarme_1 Or allarme_2 Or allarme_3 Or allarme_4 Then Elabora_Simboli = "/Resources/Tecnico_rosso.jpg"
                 ' Sinottico and unknown types on the bus use the same colours as Utente.
                 Case Else
-                    Elabora_Simboli = "\Resources\Nodo_nero.jpg"
+                    Elabora_Simboli = "/Resources/Nodo_nero.jpg"
                     If allarme_1 Then
-                        Elabora_Simboli = "\Resources\Nodo_verde.jpg"
+                        Elabora_Simboli = "/Resources/Nodo_verde.jpg"
                     End If
-                    If allarme_2 Then Elabora_Simboli = "\Resources\Nodo_blu.jpg"
-                    If allarme_3 Then Elabora_Simboli = "\Resources\Nodo_giallo.jpg"
-                    If allarme_4 Then Elabora_Simboli = "\Resources\Nodo_rosso.jpg"
+                    If allarme_2 Then Elabora_Simboli = "/Resources/Nodo_blu.jpg"
+                    If allarme_3 Then Elabora_Simboli = "/Resources/Nodo_giallo.jpg"
+                    If allarme_4 Then Elabora_Simboli = "/Resources/Nodo_rosso.jpg"
             End Select
 
         End If

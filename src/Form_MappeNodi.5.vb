@@ -111,7 +111,7 @@ ERR_BN_Sedi:
                 ' A null COM marks an unused site. The slot is hidden and labelled "Non Use", and
                 ' the other methods test that exact text.
                 If Not IsDBNull(Tabella.Rows(i).Item("COM")) Then
-                    NumeroSedi(i).BackgroundImage = System.Drawing.Image.FromFile(IO.Directory.GetCurrentDirectory & "\Resources\PBXON.png")
+                    NumeroSedi(i).BackgroundImage = System.Drawing.Image.FromFile(IO.Directory.GetCurrentDirectory & "/Resources/PBXON.png")
                     Label_sede(i).Text = Tabella.Rows(i).Item("Sede")
                     ' Centres the label under its button. For example, a 40 wide button at X 100
                     ' with an 80 wide label gives X 100 - (80 - 40) / 2 = 80. The label sits 55
@@ -122,7 +122,7 @@ ERR_BN_Sedi:
                 Else
                     NumeroSedi(i).Visible = False
                     Label_sede(i).Visible = False
-                    NumeroSedi(i).BackgroundImage = System.Drawing.Image.FromFile(IO.Directory.GetCurrentDirectory & "\Resources\PBXEL.png")
+                    NumeroSedi(i).BackgroundImage = System.Drawing.Image.FromFile(IO.Directory.GetCurrentDirectory & "/Resources/PBXEL.png")
                     Label_sede(i).Text = "Non Use"
                     Label_sede(i).Location = New System.Drawing.Point(CInt(NumeroSedi(i).Location.X - (Label_sede(i).Width - NumeroSedi(i).Width) / 2), NumeroSedi(i).Location.Y + 55)
                 End If
@@ -240,14 +240,14 @@ ERR_carica_sedi:
                         ' leaves no site chosen.
                         Scegli_sedi.Text = ""
                         Scegli_sedi.Items.Clear()
-                        Scegli_sedi.LoadingType = MTGCCombobox.MTGCComboBox.CaricamentoCombo.DatoDiTabella
+                        Scegli_sedi.LoadingType = MTGCComboBox.CaricamentoCombo.DatoDiTabella
                         Scegli_sedi.SourceDataString = New String() {"Sede", "Com", "Id_Sede"}
                         Scegli_sedi.SourceDataTable = SediTableAdapter.Sedi_AbilitateGetDataBy
                         Scegli_sedi.ValueMember = "Sede"
                         Scegli_sedi.SelectedIndex = -1
                         AddHandler Scegli_sedi.SelectedIndexChanged, AddressOf Scegli_sedi_SelectedIndexChanged
                         'fine della gestione della combo schema setup
-                        NumeroSedi(Indice_sede).BackgroundImage = System.Drawing.Image.FromFile(IO.Directory.GetCurrentDirectory & "\Resources\PBXON.png")
+                        NumeroSedi(Indice_sede).BackgroundImage = System.Drawing.Image.FromFile(IO.Directory.GetCurrentDirectory & "/Resources/PBXON.png")
                         Label_sede(Indice_sede).Text = valore_sede
                         Label_sede(Indice_sede).Location = New System.Drawing.Point(CInt(NumeroSedi(Indice_sede).Location.X - (Label_sede(Indice_sede).Width - NumeroSedi(Indice_sede).Width) / 2), NumeroSedi(Indice_sede).Location.Y + 55)
                 End Select
@@ -255,10 +255,10 @@ ERR_carica_sedi:
 
             ' Only the chosen site keeps the active image, and every other slot is redrawn as
             ' inactive.
-            NumeroSedi(Indice_sede).BackgroundImage = System.Drawing.Image.FromFile(IO.Directory.GetCurrentDirectory & "\Resources\PBXON.png")
+            NumeroSedi(Indice_sede).BackgroundImage = System.Drawing.Image.FromFile(IO.Directory.GetCurrentDirectory & "/Resources/PBXON.png")
             For i = 0 To 9
                 If i <> Indice_sede Then
-                    NumeroSedi(i).BackgroundImage = System.Drawing.Image.FromFile(IO.Directory.GetCurrentDirectory & "\Resources\PBXEL.png")
+                    NumeroSedi(i).BackgroundImage = System.Drawing.Image.FromFile(IO.Directory.GetCurrentDirectory & "/Resources/PBXEL.png")
                 End If
             Next
 
@@ -270,10 +270,10 @@ ERR_carica_sedi:
                         If tabella_nodi.Rows(i).Item("Sedi") = Indice_sede + 1 Then
                             ' The node pictures are found by name. Format with an empty pattern
                             ' gives the plain number, for example "Pictur_nodo12".
-                            Controls("Pictur_nodo" & Format(tabella_nodi.Rows(i).Item("Numero"), "")).BackgroundImage = System.Drawing.Image.FromFile(IO.Directory.GetCurrentDirectory & "\Resources\NODOON.png")
+                            Controls("Pictur_nodo" & Format(tabella_nodi.Rows(i).Item("Numero"), "")).BackgroundImage = System.Drawing.Image.FromFile(IO.Directory.GetCurrentDirectory & "/Resources/NODOON.png")
                             Controls("Pictur_nodo" & Format(tabella_nodi.Rows(i).Item("Numero"), "")).Enabled = True
                         Else
-                            Controls("Pictur_nodo" & Format(tabella_nodi.Rows(i).Item("Numero"), "")).BackgroundImage = System.Drawing.Image.FromFile(IO.Directory.GetCurrentDirectory & "\Resources\Nodo_grigio.jpg")
+                            Controls("Pictur_nodo" & Format(tabella_nodi.Rows(i).Item("Numero"), "")).BackgroundImage = System.Drawing.Image.FromFile(IO.Directory.GetCurrentDirectory & "/Resources/Nodo_grigio.jpg")
                             Controls("Pictur_nodo" & Format(tabella_nodi.Rows(i).Item("Numero"), "")).Enabled = False
                         End If
                     End If

@@ -32,7 +32,7 @@ Partial Class Form_MappeNodi
     Friend WithEvents LineaOR As System.Windows.Forms.Panel
     Friend WithEvents Azioni_BindingSource As System.Windows.Forms.BindingSource
     Friend WithEvents AzioneTableAdapter As WelneRen.DatiDataSetTableAdapters.AzioneTableAdapter
-    Friend WithEvents Nodi_abilitati As MTGCCombobox.MTGCComboBox
+    Friend WithEvents Nodi_abilitati As MTGCComboBox
     Friend WithEvents Testo_allarme_tipo As System.Windows.Forms.Label
     Friend WithEvents Testo_allarme_nodo As System.Windows.Forms.Label
     Friend WithEvents Button_esci_parametri As System.Windows.Forms.Button

@@ -157,8 +157,8 @@ Partial Public Class Form_MappeNodi
                 .Location = New Point(S_x, S_y)
                 .BackgroundImageLayout = ImageLayout.Stretch
                 .BackColor = Color.Transparent
-                If Tipo = "Utente" Then .BackgroundImage = Image.FromFile(Directory.GetCurrentDirectory() & "\Resources\Nodo_grigio.jpg")
-                If Tipo = "Tecnico" Then .BackgroundImage = Image.FromFile(Directory.GetCurrentDirectory() & "\Resources\Tecnico_grigio.jpg")
+                If Tipo = "Utente" Then .BackgroundImage = Image.FromFile(Directory.GetCurrentDirectory() & "/Resources/Nodo_grigio.jpg")
+                If Tipo = "Tecnico" Then .BackgroundImage = Image.FromFile(Directory.GetCurrentDirectory() & "/Resources/Tecnico_grigio.jpg")
             End With
             AddHandler pannel(Nodo_selezionato).Click, AddressOf Pictur_nodo_Click 'gestisce il click dei pulsanti
             Me.Controls.Add(pannel(Nodo_selezionato))
@@ -280,7 +280,7 @@ Errore:
                 If IsDBNull(tabella_nodi.Rows(i - 1).Item("Tipo_Nodo")) = True Or tabella_nodi.Rows(i - 1).Item("Tipo_Nodo") = "Non in Uso" Or stati_off_line = True Then
                     ' The icon is grey for a node with no type, one marked "Non in Uso", or any
                     ' node while stati_off_line is set, whatever its status bits say.
-                    Me.Controls.Item("Pictur_nodo" & Format(i, "")).BackgroundImage = Image.FromFile(Directory.GetCurrentDirectory() & "\Resources\Nodo_grigio.jpg")
+                    Me.Controls.Item("Pictur_nodo" & Format(i, "")).BackgroundImage = Image.FromFile(Directory.GetCurrentDirectory() & "/Resources/Nodo_grigio.jpg")
                     Me.Controls.Item("Pictur_nodo" & Format(i, "")).Enabled = True
 
                 Else

@@ -325,7 +325,7 @@ Errore:
 
                         ' The image path is built from the current working directory, so Resources
                         ' must sit under it.
-                        Controls("Pictur_nodo" & Format(Nodo_selezionato, "")).BackgroundImage = System.Drawing.Image.FromFile(System.IO.Directory.GetCurrentDirectory() & "\Resources\interroga.png")
+                        Controls("Pictur_nodo" & Format(Nodo_selezionato, "")).BackgroundImage = System.Drawing.Image.FromFile(System.IO.Directory.GetCurrentDirectory() & "/Resources/interroga.png")
                         Controls("Etichetta_nodo" & Format(Nodo_selezionato, "")).Text = Nuova_descrizione
                     End If
 

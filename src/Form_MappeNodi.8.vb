@@ -42,10 +42,10 @@ Partial Public Class Form_MappeNodi
 
         ' All four alarm images are reset to OFF first. A node with no row, or an alarm set to
         ' False, then shows OFF.
-        All_Button1.BackgroundImage = Image.FromFile(Directory.GetCurrentDirectory + "\Resources\AllarmOFF.png")
-        All_Button2.BackgroundImage = Image.FromFile(Directory.GetCurrentDirectory + "\Resources\AllarmOFF.png")
-        All_Button3.BackgroundImage = Image.FromFile(Directory.GetCurrentDirectory + "\Resources\AllarmOFF.png")
-        All_Button4.BackgroundImage = Image.FromFile(Directory.GetCurrentDirectory + "\Resources\AllarmOFF.png")
+        All_Button1.BackgroundImage = Image.FromFile(Directory.GetCurrentDirectory + "/Resources/AllarmOFF.png")
+        All_Button2.BackgroundImage = Image.FromFile(Directory.GetCurrentDirectory + "/Resources/AllarmOFF.png")
+        All_Button3.BackgroundImage = Image.FromFile(Directory.GetCurrentDirectory + "/Resources/AllarmOFF.png")
+        All_Button4.BackgroundImage = Image.FromFile(Directory.GetCurrentDirectory + "/Resources/AllarmOFF.png")
 
         ' Only the first row is used. With no rows, every field stays empty and the site list is
         ' not reloaded.
@@ -89,10 +89,10 @@ Partial Public Class Form_MappeNodi
             Allarme3 = tabelletta.Rows(0).Item("A_In3")
             Allarme4 = tabelletta.Rows(0).Item("A_In4")
 
-            If Allarme1 Then All_Button1.BackgroundImage = Image.FromFile(Directory.GetCurrentDirectory + "\Resources\AllarmON.png")
-            If Allarme2 Then All_Button2.BackgroundImage = Image.FromFile(Directory.GetCurrentDirectory + "\Resources\AllarmON.png")
-            If Allarme3 Then All_Button3.BackgroundImage = Image.FromFile(Directory.GetCurrentDirectory + "\Resources\AllarmON.png")
-            If Allarme4 Then All_Button4.BackgroundImage = Image.FromFile(Directory.GetCurrentDirectory + "\Resources\AllarmON.png")
+            If Allarme1 Then All_Button1.BackgroundImage = Image.FromFile(Directory.GetCurrentDirectory + "/Resources/AllarmON.png")
+            If Allarme2 Then All_Button2.BackgroundImage = Image.FromFile(Directory.GetCurrentDirectory + "/Resources/AllarmON.png")
+            If Allarme3 Then All_Button3.BackgroundImage = Image.FromFile(Directory.GetCurrentDirectory + "/Resources/AllarmON.png")
+            If Allarme4 Then All_Button4.BackgroundImage = Image.FromFile(Directory.GetCurrentDirectory + "/Resources/AllarmON.png")
         End If
 
         AddHandler Scegli_sedi.SelectedIndexChanged, AddressOf Scegli_sedi_SelectedIndexChanged
@@ -272,7 +272,7 @@ Errore:
                     Button_com.Visible = Rotolo
                     seriale_setup.Visible = Rotolo
 
-                    Immagine_nodo.Image = Image.FromFile(Directory.GetCurrentDirectory + "\Resources\connessione.gif")
+                    Immagine_nodo.Image = Image.FromFile(Directory.GetCurrentDirectory + "/Resources/connessione.gif")
 
                     If Serial_temp(1) = "Master Usb" Or Serial_temp(1) = "Master Lan" Or Serial_temp(1) = "Master Generico" Then
                         Label_ID_nodo.Text = Serial_temp(1)

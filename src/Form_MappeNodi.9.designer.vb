@@ -22,8 +22,8 @@ Partial Class Form_MappeNodi
     Friend WithEvents Ip_posta1 As System.Windows.Forms.TextBox
     Friend WithEvents TabPage7 As System.Windows.Forms.TabPage
     Friend WithEvents Panel_Parametri As System.Windows.Forms.Panel
-    Friend WithEvents Nodi_Abilitati_tx As MTGCCombobox.MTGCComboBox
-    Friend WithEvents Nodi_Abilitati_rx As MTGCCombobox.MTGCComboBox
+    Friend WithEvents Nodi_Abilitati_tx As MTGCComboBox
+    Friend WithEvents Nodi_Abilitati_rx As MTGCComboBox
     Friend WithEvents Label_app_tx_rx As System.Windows.Forms.Label
     Friend WithEvents Label_Profili_orari As System.Windows.Forms.Label
     Friend WithEvents Button_scen_archiviati As System.Windows.Forms.Button

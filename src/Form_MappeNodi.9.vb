@@ -183,10 +183,10 @@ lblerr:
             Allarme1 = True
             ' The image path depends on the current directory, not the executable's folder. If the
             ' working directory changes, loading the image fails.
-            All_Button1.BackgroundImage = Image.FromFile(Directory.GetCurrentDirectory & "\Resources\AllarmON.png")
+            All_Button1.BackgroundImage = Image.FromFile(Directory.GetCurrentDirectory & "/Resources/AllarmON.png")
         Else
             Allarme1 = False
-            All_Button1.BackgroundImage = Image.FromFile(Directory.GetCurrentDirectory & "\Resources\AllarmOFF.png")
+            All_Button1.BackgroundImage = Image.FromFile(Directory.GetCurrentDirectory & "/Resources/AllarmOFF.png")
         End If
         ' Any edit shows Save and hides Send, so data can be sent again only after it has been
         ' saved.
@@ -197,10 +197,10 @@ lblerr:
         Handles All_Button2.Click
         If Allarme2 = False Then
             Allarme2 = True
-            All_Button2.BackgroundImage = Image.FromFile(Directory.GetCurrentDirectory & "\Resources\AllarmON.png")
+            All_Button2.BackgroundImage = Image.FromFile(Directory.GetCurrentDirectory & "/Resources/AllarmON.png")
         Else
             Allarme2 = False
-            All_Button2.BackgroundImage = Image.FromFile(Directory.GetCurrentDirectory & "\Resources\AllarmOFF.png")
+            All_Button2.BackgroundImage = Image.FromFile(Directory.GetCurrentDirectory & "/Resources/AllarmOFF.png")
         End If
         Button_salva_set.Visible = True
         Invia_Dati.Visible = False
@@ -209,10 +209,10 @@ lblerr:
         Handles All_Button3.Click
         If Allarme3 = False Then
             Allarme3 = True
-            All_Button3.BackgroundImage = Image.FromFile(Directory.GetCurrentDirectory & "\Resources\AllarmON.png")
+            All_Button3.BackgroundImage = Image.FromFile(Directory.GetCurrentDirectory & "/Resources/AllarmON.png")
         Else
             Allarme3 = False
-            All_Button3.BackgroundImage = Image.FromFile(Directory.GetCurrentDirectory & "\Resources\AllarmOFF.png")
+            All_Button3.BackgroundImage = Image.FromFile(Directory.GetCurrentDirectory & "/Resources/AllarmOFF.png")
         End If
         Button_salva_set.Visible = True
         Invia_Dati.Visible = False
@@ -221,10 +221,10 @@ lblerr:
         Handles All_Button4.Click
         If Allarme4 = False Then
             Allarme4 = True
-            All_Button4.BackgroundImage = Image.FromFile(Directory.GetCurrentDirectory & "\Resources\AllarmON.png")
+            All_Button4.BackgroundImage = Image.FromFile(Directory.GetCurrentDirectory & "/Resources/AllarmON.png")
         Else
             Allarme4 = False
-            All_Button4.BackgroundImage = Image.FromFile(Directory.GetCurrentDirectory & "\Resources\AllarmOFF.png")
+            All_Button4.BackgroundImage = Image.FromFile(Directory.GetCurrentDirectory & "/Resources/AllarmOFF.png")
         End If
         Button_salva_set.Visible = True
         Invia_Dati.Visible = False

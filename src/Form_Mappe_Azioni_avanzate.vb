@@ -25,7 +25,7 @@ Partial Public Class Form_Mappe
         Ricevi_invia_periferiche.Enabled = False
         Chiudi_pannello_periferica.Enabled = False
         Imag_par1.BackgroundImage = Image.FromFile(Directory.GetCurrentDirectory() + _
-                        "\Resources\download.png")
+                        "/Resources/download.png")
         ' The port is opened here and closed at fine only while valore is 0.
         If Not porta_rs232.IsOpen Then
             porta_rs232.Open()
@@ -101,7 +101,7 @@ Partial Public Class Form_Mappe
                                         Aggiorna_icone_Periferica(Ris_Scansione)
 
                                         Imag_par1.BackgroundImage = Image.FromFile(Directory.GetCurrentDirectory() + _
-                                        "\Resources\" & Immag_Periferiche(Periferiche_row.Item("Tipo")) & "EL.png")
+                                        "/Resources/" & Immag_Periferiche(Periferiche_row.Item("Tipo")) & "EL.png")
 
                                         vnomedato = "ID default di Fabbrica "
 
@@ -114,7 +114,7 @@ Partial Public Class Form_Mappe
                                     vnomedato = "Periferica " + Periferiche_row.Item("Tipo") + " ID " + _
                                     Periferiche_row.Item("Numero").ToString + "     Non trovata !!"
                                     Imag_par1.BackgroundImage = Image.FromFile(Directory.GetCurrentDirectory() + _
-                                             "\Resources\" & Immag_Periferiche(Periferiche_row.Item("Tipo")) & "EL.png")
+                                             "/Resources/" & Immag_Periferiche(Periferiche_row.Item("Tipo")) & "EL.png")
 
                                 End If
 
@@ -170,7 +170,7 @@ Partial Public Class Form_Mappe
                                         Aggiorna_icone_Periferica(Ris_Scansione)
 
                                         Imag_par1.BackgroundImage = Image.FromFile(Directory.GetCurrentDirectory() + _
-                                        "\Resources\" & Immag_Periferiche(Periferiche_row.Item("Tipo")) & "ON.png")
+                                        "/Resources/" & Immag_Periferiche(Periferiche_row.Item("Tipo")) & "ON.png")
                                         ' The list is updated only after the frame has been
                                         ' written. A type mismatch or a missing device leaves it
                                         ' unchanged.
@@ -184,7 +184,7 @@ Partial Public Class Form_Mappe
                                     vnomedato = "Periferica " + Periferiche_row.Item("Tipo") + " ID " + _
                                     Periferiche_row.Item("Numero").ToString + "     Non trovata !!"
                                     Imag_par1.BackgroundImage = Image.FromFile(Directory.GetCurrentDirectory() + _
-                                             "\Resources\" & Immag_Periferiche(Periferiche_row.Item("Tipo")) & "EL.png")
+                                             "/Resources/" & Immag_Periferiche(Periferiche_row.Item("Tipo")) & "EL.png")
 
 
                                 End If
@@ -227,7 +227,7 @@ Partial Public Class Form_Mappe
                             End If
                             Aggiorna_icone_Periferica(Ris_Scansione)
                             Imag_par1.BackgroundImage = Image.FromFile(Directory.GetCurrentDirectory() + _
-                                                       "\Resources\" & Immag_Periferiche(Periferiche_row.Item("Tipo")) & Ris_Scansione)
+                                                       "/Resources/" & Immag_Periferiche(Periferiche_row.Item("Tipo")) & Ris_Scansione)
                             If vnomedato <> "" Then MsgBox(vnomedato)
                         Else
                             ' The ID does not answer yet, so assignment starts. valore = 10 is the
@@ -261,7 +261,7 @@ Partial Public Class Form_Mappe
                         End If
                         Aggiorna_icone_Periferica(Ris_Scansione)
                         Imag_par1.BackgroundImage = Image.FromFile(Directory.GetCurrentDirectory() + _
-                                                      "\Resources\" & Immag_Periferiche(Periferiche_row.Item("Tipo")) & Ris_Scansione)
+                                                      "/Resources/" & Immag_Periferiche(Periferiche_row.Item("Tipo")) & Ris_Scansione)
                         If vnomedato <> "" Then MsgBox(vnomedato)
                     Case "SCANTIPO-ID"
                         Barra_scan.Value = 0
@@ -381,10 +381,10 @@ errore:
                         ' result.
                         If Consenti_Interogazzione_Periferica(tipo_ico) Then
                             Me.Controls("Icona" & Format(n_ico, "")).BackgroundImage = Image.FromFile(Directory.GetCurrentDirectory() + _
-                            "\Resources\" & Immag_Periferiche(tipo_ico) & Ris_Scansione)
+                            "/Resources/" & Immag_Periferiche(tipo_ico) & Ris_Scansione)
                         Else
                             Me.Controls("Icona" & Format(n_ico, "")).BackgroundImage = Image.FromFile(Directory.GetCurrentDirectory() + _
-                            "\Resources\" & Immag_Periferiche(tipo_ico) & "ON.png")
+                            "/Resources/" & Immag_Periferiche(tipo_ico) & "ON.png")
                         End If
                     End If
 

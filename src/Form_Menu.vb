@@ -440,11 +440,11 @@ ERR1:
     Private Sub Esci_MouseEnter(ByVal sender As Object, ByVal e As System.EventArgs) Handles Esci.MouseEnter
         ' Loaded from the Resources folder under the working directory on every hover, not from
         ' the embedded resources.
-        Esci.BackgroundImage = Image.FromFile(System.IO.Directory.GetCurrentDirectory() & "\Resources\EsciR.png")
+        Esci.BackgroundImage = Image.FromFile(System.IO.Directory.GetCurrentDirectory() & "/Resources/EsciR.png")
 
     End Sub
     Private Sub Esci_MouseLeave(ByVal sender As Object, ByVal e As System.EventArgs) Handles Esci.MouseLeave
-        Esci.BackgroundImage = Image.FromFile(System.IO.Directory.GetCurrentDirectory() & "\Resources\EsciN.png")
+        Esci.BackgroundImage = Image.FromFile(System.IO.Directory.GetCurrentDirectory() & "/Resources/EsciN.png")
 
     End Sub
 End Class

@@ -87,7 +87,7 @@ err_:
         Label_ID_nodo.Text = "---"
         ' Image files are loaded relative to the current working directory, not the executable's
         ' folder, so they are not found if the process starts elsewhere.
-        Immagine_nodo.Image = Image.FromFile(Directory.GetCurrentDirectory() & "\Resources\connessioneoff.gif")
+        Immagine_nodo.Image = Image.FromFile(Directory.GetCurrentDirectory() & "/Resources/connessioneoff.gif")
         Serial_temp(0) = ""
         Serial_temp(1) = ""
         stati_off_line = True
@@ -458,11 +458,11 @@ err_:
     End Sub
 
     Private Sub Esci_MouseEnter(sender As Object, e As EventArgs) Handles Esci.MouseEnter
-        Esci.BackgroundImage = Image.FromFile(Directory.GetCurrentDirectory() & "\Resources\EsciR.png")
+        Esci.BackgroundImage = Image.FromFile(Directory.GetCurrentDirectory() & "/Resources/EsciR.png")
     End Sub
 
     Private Sub Esci_MouseLeave(sender As Object, e As EventArgs) Handles Esci.MouseLeave
-        Esci.BackgroundImage = Image.FromFile(Directory.GetCurrentDirectory() & "\Resources\EsciN.png")
+        Esci.BackgroundImage = Image.FromFile(Directory.GetCurrentDirectory() & "/Resources/EsciN.png")
     End Sub
 
     '-------------------------------------------------------------------
@@ -504,7 +504,7 @@ err_:
                 ' Rotolo decides whether the port picker and its button are shown.
                 Button_com.Visible = Rotolo
                 seriale_setup.Visible = Rotolo
-                Immagine_nodo.Image = Image.FromFile(Directory.GetCurrentDirectory() & "\Resources\connessione.gif")
+                Immagine_nodo.Image = Image.FromFile(Directory.GetCurrentDirectory() & "/Resources/connessione.gif")
             End If
         Else
 
@@ -545,7 +545,7 @@ err_:
         ' at form load.
         If stati_off_line = False Then
             Label_ID_nodo.Text = "---"
-            Immagine_nodo.Image = Image.FromFile(Directory.GetCurrentDirectory() & "\Resources\connessioneoff.gif")
+            Immagine_nodo.Image = Image.FromFile(Directory.GetCurrentDirectory() & "/Resources/connessioneoff.gif")
             Serial_temp(0) = ""
             Serial_temp(1) = ""
             stati_off_line = True

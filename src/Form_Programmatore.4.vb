@@ -37,7 +37,7 @@ Partial Public Class Form_Programmatore
 
         ' The image path is relative to the current directory, not the executable folder. A
         ' missing file raises an error that jumps to the handler.
-        Picture_Badge.Image = Image.FromFile(System.IO.Directory.GetCurrentDirectory & "\Resources\Badge.png")
+        Picture_Badge.Image = Image.FromFile(System.IO.Directory.GetCurrentDirectory & "/Resources/Badge.png")
 
         If Scrivi = True Then
             Panel_scrivi.Visible = False
@@ -212,12 +212,12 @@ Partial Public Class Form_Programmatore
                 End If
                 If CInt(Var_instring(9)) * 256 + CInt(Var_instring(10)) = 0 Then
                     App_5c_leggi_testo.Text = "No Prog"
-                    WelneRen.Enabled = False
+                    Button_Azzera_card_nel5.Enabled = False
                 Else
                     If CInt(Var_instring(9)) * 256 + CInt(Var_instring(10)) > 0 Then
                         App_5c_leggi.Text = CInt(Var_instring(9)) * 256 + CInt(Var_instring(10))
                         App_5c_leggi.BackColor = System.Drawing.Color.Yellow
-                        WelneRen.Enabled = True
+                        Button_Azzera_card_nel5.Enabled = True
                         tabellaRecord = Me.ImpiantiTableAdapter.Codice_GetDataBy(Val(App_5c_leggi.Text))
                         If tabellaRecord.Rows.Count <> 0 Then
                             App_5c_leggi_testo.Text = tabellaRecord.Rows(0)("Impianto")
@@ -589,7 +589,7 @@ Partial Public Class Form_Programmatore
                         If CInt(Var_instring(9)) * 256 + CInt(Var_instring(10)) > 0 Then
                             App_5c_leggi.Text = CInt(Var_instring(9)) * 256 + CInt(Var_instring(10))
                             App_5c_leggi.BackColor = System.Drawing.Color.Yellow
-                            WelneRen.Enabled = True
+                            Button_Azzera_card_nel5.Enabled = True
                             tabellaRecord = Me.ImpiantiTableAdapter.Codice_GetDataBy(Val(App_5c_leggi.Text))
                             If tabellaRecord.Rows.Count <> 0 Then
                                 App_5c_leggi_testo.Text = tabellaRecord.Rows(0)("Impianto")
@@ -612,7 +612,7 @@ pippo:
         End If
 
 
-        Picture_Badge.Image = Image.FromFile(System.IO.Directory.GetCurrentDirectory & "\Resources\BadgeOFF.png")
+        Picture_Badge.Image = Image.FromFile(System.IO.Directory.GetCurrentDirectory & "/Resources/BadgeOFF.png")
         Exit Sub
 pippo1:
         MsgBox(Err.Description)

@@ -34,7 +34,7 @@ Partial Public Class Form_Programmatore
         ButtonAzzeraTel.Visible = False
         ' The TELEC image marks an exchange in progress, and Esci always switches it back to
         ' TELECOFF.
-        Picture_Tele.Image = Image.FromFile(Directory.GetCurrentDirectory & "\Resources\TELEC.png")
+        Picture_Tele.Image = Image.FromFile(Directory.GetCurrentDirectory & "/Resources/TELEC.png")
         'da rivedere i controlli sugli ingressi ho modificato a sinistra la riga e vedere in caso di problemi  MODIFICA AREA PROFILI CON SERVICE
         'controlli integrativi prima della scrittura
         If Scrivi = True Then
@@ -853,7 +853,7 @@ Partial Public Class Form_Programmatore
 
 Esci:
         If porta_rs232.IsOpen = True Then stop_lettura("Programmatore")
-        Picture_Tele.Image = Image.FromFile(Directory.GetCurrentDirectory & "\Resources\TELECOFF.png")
+        Picture_Tele.Image = Image.FromFile(Directory.GetCurrentDirectory & "/Resources/TELECOFF.png")
         Exit Sub
 err_:
         MsgBox(Err.Description)

@@ -1,6 +1,5 @@
 Imports WelneRen.Modulo
 Imports System.IO
-Imports MTGCCombobox
 
 Partial Public Class Form_Programmatore
     Inherits System.Windows.Forms.Form
@@ -29,9 +28,9 @@ Partial Public Class Form_Programmatore
         If App > 0 And App < 6 Then
             ' The path is built from the working directory, so the Resources folder must sit under
             ' whatever directory the process was started in.
-            Picture_Badge.Image = System.Drawing.Bitmap.FromFile(System.IO.Directory.GetCurrentDirectory & "\Resources\Cardservice.jpg")
+            Picture_Badge.Image = System.Drawing.Bitmap.FromFile(System.IO.Directory.GetCurrentDirectory & "/Resources/Cardservice.jpg")
         Else
-            Picture_Tele.Image = System.Drawing.Bitmap.FromFile(System.IO.Directory.GetCurrentDirectory & "\Resources\Cardservice.jpg")
+            Picture_Tele.Image = System.Drawing.Bitmap.FromFile(System.IO.Directory.GetCurrentDirectory & "/Resources/Cardservice.jpg")
         End If
         Descrizione_impianto = ""
         MessaggioComunicazione("Avvicinare la CardService al programmatore!", False, True)
@@ -151,9 +150,9 @@ Err_Routine:
         End If
 
         If App > 0 And App < 6 Then
-            Picture_Badge.Image = System.Drawing.Bitmap.FromFile(System.IO.Directory.GetCurrentDirectory & "\Resources\BadgeOFF.png")
+            Picture_Badge.Image = System.Drawing.Bitmap.FromFile(System.IO.Directory.GetCurrentDirectory & "/Resources/BadgeOFF.png")
         Else
-            Picture_Tele.Image = System.Drawing.Bitmap.FromFile(System.IO.Directory.GetCurrentDirectory & "\Resources\TELECOFF.png")
+            Picture_Tele.Image = System.Drawing.Bitmap.FromFile(System.IO.Directory.GetCurrentDirectory & "/Resources/TELECOFF.png")
         End If
 
         Exit Sub
@@ -248,7 +247,7 @@ Gestione_Errore:
         Call Verifica_Connessione("Programmatore", "Badge-Scrivi", 4)
     End Sub
 
-    Private Sub Button_Azzera_card_nel5_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles WelneRen.Click
+    Private Sub Button_Azzera_card_nel5_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button_Azzera_card_nel5.Click
         Call Verifica_Connessione("Programmatore", "Badge-Scrivi", 5)
     End Sub
 
@@ -521,7 +520,7 @@ Gestione_Errore:
         Dim Prog_ok1 As Boolean = False             'false = errore vero= ok
         Dim valY As Integer
 
-        Picture_Badge.Image = System.Drawing.Bitmap.FromFile(System.IO.Directory.GetCurrentDirectory & "\Resources\Badge.png")
+        Picture_Badge.Image = System.Drawing.Bitmap.FromFile(System.IO.Directory.GetCurrentDirectory & "/Resources/Badge.png")
 
         Call Programmatore_campi("Pulisci")
         ' DoEvents lets the cleared fields and the message repaint before the blocking serial
@@ -724,7 +723,7 @@ Gestione_Errore:
                         ElseIf Var_instring(9) * 256 + Var_instring(10) > 0 Then
                             App_5c_leggi.Text = (Var_instring(9) * 256) + Var_instring(10)
                             App_5c_leggi.BackColor = System.Drawing.Color.Yellow
-                            WelneRen.Enabled = True
+                            Button_Azzera_card_nel5.Enabled = True
 
                             'cerca descrizione impianto
                             impiantiDataTable = ImpiantiTableAdapter.Codice_GetDataBy(Val(ValoreCodice))
@@ -752,7 +751,7 @@ Err_Routine:
         If porta_rs232.IsOpen Then
             Call stop_lettura("Programmatore")
         End If
-        Picture_Badge.Image = System.Drawing.Bitmap.FromFile(System.IO.Directory.GetCurrentDirectory & "\Resources\BadgeOFF.png")
+        Picture_Badge.Image = System.Drawing.Bitmap.FromFile(System.IO.Directory.GetCurrentDirectory & "/Resources/BadgeOFF.png")
         Exit Sub
 Gestione_Errore:
 

@@ -19,7 +19,7 @@ Partial Public Class Form_Programmatore
     ButtonAzzeraTel.Visible = False
     ' The image path is relative to the current directory. If the file is missing, the error
     ' handler takes over before anything is sent.
-    Picture_Tele.Image = Image.FromFile(System.IO.Directory.GetCurrentDirectory() & "\Resources\TELEC.png")
+    Picture_Tele.Image = Image.FromFile(System.IO.Directory.GetCurrentDirectory() & "/Resources/TELEC.png")
     ' "-" means nothing has been read yet, so there is no key to work on.
     If Me.Label_Tasto.Text = "-" Then
       MessaggioComunicazione("Nessun dato letto !!! ", False, True)
@@ -243,7 +243,7 @@ passwordescape:
     ' stop_lettura is called only while the port is open, because the early exits can come before
     ' any port use.
     If porta_rs232.IsOpen = True Then stop_lettura("Programmatore")
-    Picture_Tele.Image = Image.FromFile(System.IO.Directory.GetCurrentDirectory() & "\Resources\TELECOFF.png")
+    Picture_Tele.Image = Image.FromFile(System.IO.Directory.GetCurrentDirectory() & "/Resources/TELECOFF.png")
 
     Exit Sub
 passwordErr:

@@ -32,7 +32,7 @@ Partial Public Class Form_Scenari
         If stati_off_line = True Then
 
             Label_ID_nodo.Text = "---"
-            Immagine_nodo.Image = Image.FromFile(IO.Directory.GetCurrentDirectory & "\Resources\connessioneoff.gif")
+            Immagine_nodo.Image = Image.FromFile(IO.Directory.GetCurrentDirectory & "/Resources/connessioneoff.gif")
             Serial_temp(0) = ""
             Serial_temp(1) = ""
             Button_test_nodo.Enabled = True
@@ -42,7 +42,7 @@ Partial Public Class Form_Scenari
 
         Else
             'Evidenzia pulsante com e immagine di connessione
-            Immagine_nodo.Image = Image.FromFile(IO.Directory.GetCurrentDirectory & "\Resources\connessione.gif")
+            Immagine_nodo.Image = Image.FromFile(IO.Directory.GetCurrentDirectory & "/Resources/connessione.gif")
 
             'LEGGO TIPO DI NODO CONNESSO
             'DISABILITO PULSANTI DA NON UTILIZZARE
@@ -562,32 +562,32 @@ Errore:
                     ' Image paths are relative to the current working directory, not to the
                     ' executable folder. A missing file raises an error that ends the whole
                     ' refresh through the handler.
-                    Lista_Time.Item(kk).BackgroundImage = Image.FromFile(IO.Directory.GetCurrentDirectory & "\Resources\orologio.jpg")
+                    Lista_Time.Item(kk).BackgroundImage = Image.FromFile(IO.Directory.GetCurrentDirectory & "/Resources/orologio.jpg")
                     Lista_lbl_data_etichetta(kk).ForeColor = Color.Red
                     Lista_lbl_data_etichetta(kk).BackColor = Color.Transparent
                 Else
-                    Lista_Time.Item(kk).BackgroundImage = Image.FromFile(IO.Directory.GetCurrentDirectory & "\Resources\orologiooff.jpg")
+                    Lista_Time.Item(kk).BackgroundImage = Image.FromFile(IO.Directory.GetCurrentDirectory & "/Resources/orologiooff.jpg")
                     Lista_lbl_data_etichetta(kk).ForeColor = Color.Gray
                     Lista_lbl_data_etichetta(kk).BackColor = Color.Transparent
                 End If
 
                 If Lista_Scenari.Rows(kk)("Web") = True Then
-                    Lista_Parole_Chiave.Item(kk).BackgroundImage = Image.FromFile(IO.Directory.GetCurrentDirectory & "\Resources\web.png")
+                    Lista_Parole_Chiave.Item(kk).BackgroundImage = Image.FromFile(IO.Directory.GetCurrentDirectory & "/Resources/web.png")
                 Else
-                    Lista_Parole_Chiave.Item(kk).BackgroundImage = Image.FromFile(IO.Directory.GetCurrentDirectory & "\Resources\weboff.png")
+                    Lista_Parole_Chiave.Item(kk).BackgroundImage = Image.FromFile(IO.Directory.GetCurrentDirectory & "/Resources/weboff.png")
                 End If
 
                 If Lista_Scenari.Rows(kk)("Password") = True Then
-                    Lista_Password.Item(kk).BackgroundImage = Image.FromFile(IO.Directory.GetCurrentDirectory & "\Resources\KeyAccedi.png")
+                    Lista_Password.Item(kk).BackgroundImage = Image.FromFile(IO.Directory.GetCurrentDirectory & "/Resources/KeyAccedi.png")
                 Else
-                    Lista_Password.Item(kk).BackgroundImage = Image.FromFile(IO.Directory.GetCurrentDirectory & "\Resources\KeyAccedioff.png")
+                    Lista_Password.Item(kk).BackgroundImage = Image.FromFile(IO.Directory.GetCurrentDirectory & "/Resources/KeyAccedioff.png")
                 End If
 
 
                 If Lista_Scenari.Rows(kk)("Abilita_Badge") = True Then
-                    Lista_abilita_Badge.Item(kk).BackgroundImage = Image.FromFile(IO.Directory.GetCurrentDirectory & "\Resources\S-Badge-ON.png")
+                    Lista_abilita_Badge.Item(kk).BackgroundImage = Image.FromFile(IO.Directory.GetCurrentDirectory & "/Resources/S-Badge-ON.png")
                 Else
-                    Lista_abilita_Badge.Item(kk).BackgroundImage = Image.FromFile(IO.Directory.GetCurrentDirectory & "\Resources\S-Badge-Off.png")
+                    Lista_abilita_Badge.Item(kk).BackgroundImage = Image.FromFile(IO.Directory.GetCurrentDirectory & "/Resources/S-Badge-Off.png")
 
                 End If
 
@@ -596,15 +596,15 @@ Errore:
                 ' A type not listed here leaves the previous image on the button.
                 Select Case Lista_Scenari.Rows(kk)("Tipo")
                     Case "Automazione"
-                        Lista_Tipo(kk).BackgroundImage = Image.FromFile(IO.Directory.GetCurrentDirectory & "\Resources\S-AUTOMAZIONE.png")
+                        Lista_Tipo(kk).BackgroundImage = Image.FromFile(IO.Directory.GetCurrentDirectory & "/Resources/S-AUTOMAZIONE.png")
                     Case "Clima"
-                        Lista_Tipo(kk).BackgroundImage = Image.FromFile(IO.Directory.GetCurrentDirectory & "\Resources\S-CLIMA.png")
+                        Lista_Tipo(kk).BackgroundImage = Image.FromFile(IO.Directory.GetCurrentDirectory & "/Resources/S-CLIMA.png")
                     Case "Luce"
-                        Lista_Tipo(kk).BackgroundImage = Image.FromFile(IO.Directory.GetCurrentDirectory & "\Resources\S-LUCE.png")
+                        Lista_Tipo(kk).BackgroundImage = Image.FromFile(IO.Directory.GetCurrentDirectory & "/Resources/S-LUCE.png")
                     Case "Sicurezza"
-                        Lista_Tipo(kk).BackgroundImage = Image.FromFile(IO.Directory.GetCurrentDirectory & "\Resources\S-SICUREZZA.png")
+                        Lista_Tipo(kk).BackgroundImage = Image.FromFile(IO.Directory.GetCurrentDirectory & "/Resources/S-SICUREZZA.png")
                     Case "Tecnologico"
-                        Lista_Tipo(kk).BackgroundImage = Image.FromFile(IO.Directory.GetCurrentDirectory & "\Resources\S-INGRANAGGI.png")
+                        Lista_Tipo(kk).BackgroundImage = Image.FromFile(IO.Directory.GetCurrentDirectory & "/Resources/S-INGRANAGGI.png")
                 End Select
 
                 ' Example result: "09:05   L  -  -  -  V  -  - ".

@@ -125,7 +125,7 @@ errore:
                         RigaCorrente.Item("Web") = True
                         ' The button is found from Contatore_scenario, not from indice, so callers
                         ' pass the selected scenario's index.
-                        CType(Me.Controls("Button_web" & Format(Contatore_scenario + 1, "")), Button).BackgroundImage = Image.FromFile(System.IO.Directory.GetCurrentDirectory & ("\Resources\web.png"))
+                        CType(Me.Controls("Button_web" & Format(Contatore_scenario + 1, "")), Button).BackgroundImage = Image.FromFile(System.IO.Directory.GetCurrentDirectory & ("/Resources/web.png"))
 
                     Else
                         MessaggioComunicazione("Hai superato il numero Max di 5 scenari per tipologia di scenario", False)
@@ -134,7 +134,7 @@ errore:
                     End If
                 Else
                     RigaCorrente.Item("Web") = False
-                    CType(Me.Controls("Button_web" & Format(Contatore_scenario + 1, "")), Button).BackgroundImage = Image.FromFile(System.IO.Directory.GetCurrentDirectory & ("\Resources\weboff.png"))
+                    CType(Me.Controls("Button_web" & Format(Contatore_scenario + 1, "")), Button).BackgroundImage = Image.FromFile(System.IO.Directory.GetCurrentDirectory & ("/Resources/weboff.png"))
 
                 End If
 
@@ -142,11 +142,11 @@ errore:
 
                 If RigaCorrente.Item("Abilita_Badge") = False Then
                     RigaCorrente.Item("Abilita_Badge") = True
-                    CType(Me.Controls("Button_Badge" & Format(Contatore_scenario + 1, "")), Button).BackgroundImage = Image.FromFile(System.IO.Directory.GetCurrentDirectory & ("\Resources\S-BADGE-ON.png"))
+                    CType(Me.Controls("Button_Badge" & Format(Contatore_scenario + 1, "")), Button).BackgroundImage = Image.FromFile(System.IO.Directory.GetCurrentDirectory & ("/Resources/S-BADGE-ON.png"))
 
                 Else
                     RigaCorrente.Item("Abilita_Badge") = False
-                    CType(Me.Controls("Button_Badge" & Format(Contatore_scenario + 1, "")), Button).BackgroundImage = Image.FromFile(System.IO.Directory.GetCurrentDirectory & ("\Resources\S-BADGE-OFF.png"))
+                    CType(Me.Controls("Button_Badge" & Format(Contatore_scenario + 1, "")), Button).BackgroundImage = Image.FromFile(System.IO.Directory.GetCurrentDirectory & ("/Resources/S-BADGE-OFF.png"))
 
                 End If
 
@@ -154,11 +154,11 @@ errore:
 
                 If RigaCorrente.Item("Password") = False Then
                     RigaCorrente.Item("Password") = True
-                    CType(Me.Controls("Button_Password" & Format(Contatore_scenario + 1, "")), Button).BackgroundImage = Image.FromFile(System.IO.Directory.GetCurrentDirectory & ("\Resources\KeyAccedi.png"))
+                    CType(Me.Controls("Button_Password" & Format(Contatore_scenario + 1, "")), Button).BackgroundImage = Image.FromFile(System.IO.Directory.GetCurrentDirectory & ("/Resources/KeyAccedi.png"))
 
                 Else
                     RigaCorrente.Item("Password") = False
-                    CType(Me.Controls("Button_Password" & Format(Contatore_scenario + 1, "")), Button).BackgroundImage = Image.FromFile(System.IO.Directory.GetCurrentDirectory & ("\Resources\KeyAccedioff.png"))
+                    CType(Me.Controls("Button_Password" & Format(Contatore_scenario + 1, "")), Button).BackgroundImage = Image.FromFile(System.IO.Directory.GetCurrentDirectory & ("/Resources/KeyAccedioff.png"))
 
                 End If
 
@@ -458,14 +458,14 @@ errore:
 
                 RigaCorrente.Item("Time") = True
                 CType(Me.Controls("Label_data_Etichetta" & Format(Contatore_scenario + 1, "")), Label).ForeColor = Color.Red
-                CType(Me.Controls("Button_time" & Format(Contatore_scenario + 1, "")), Button).BackgroundImage = Image.FromFile(System.IO.Directory.GetCurrentDirectory & ("\Resources\orologio.jpg"))
+                CType(Me.Controls("Button_time" & Format(Contatore_scenario + 1, "")), Button).BackgroundImage = Image.FromFile(System.IO.Directory.GetCurrentDirectory & ("/Resources/orologio.jpg"))
 
             Case "SPEGNI"
 
                 RigaCorrente.Item("Time") = False
                 CType(Me.Controls("Label_data_Etichetta" & Format(Contatore_scenario + 1, "")), Label).ForeColor = Color.Gray
                 CType(Me.Controls("Label_data_Etichetta" & Format(Contatore_scenario + 1, "")), Label).BackColor = Color.Transparent
-                CType(Me.Controls("Button_time" & Format(Contatore_scenario + 1, "")), Button).BackgroundImage = Image.FromFile(System.IO.Directory.GetCurrentDirectory & ("\Resources\orologiooff.jpg"))
+                CType(Me.Controls("Button_time" & Format(Contatore_scenario + 1, "")), Button).BackgroundImage = Image.FromFile(System.IO.Directory.GetCurrentDirectory & ("/Resources/orologiooff.jpg"))
 
         End Select
 

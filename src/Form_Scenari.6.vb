@@ -76,12 +76,12 @@ Err_:
             ' Images are read from Resources under the current working directory, which may differ
             ' from the program folder. A missing file raises an error that is shown in a message
             ' box.
-            Form_MappeNodi.Immagine_nodo.Image = Image.FromFile(IO.Directory.GetCurrentDirectory & "\Resources\connessioneoff.gif")
+            Form_MappeNodi.Immagine_nodo.Image = Image.FromFile(IO.Directory.GetCurrentDirectory & "/Resources/connessioneoff.gif")
             Serial_temp(0) = ""
             Serial_temp(1) = ""
         Else
             Form_MappeNodi.Label_ID_nodo.Text = Label_ID_nodo.Text
-            Form_MappeNodi.Immagine_nodo.Image = Image.FromFile(IO.Directory.GetCurrentDirectory & "\Resources\connessione.gif")
+            Form_MappeNodi.Immagine_nodo.Image = Image.FromFile(IO.Directory.GetCurrentDirectory & "/Resources/connessione.gif")
         End If
         Me.Close()
 Uscita:
@@ -92,11 +92,11 @@ Credenziali_err:
     End Sub
     Private Sub Esci_MouseEnter(sender As Object, e As EventArgs) Handles Esci.MouseEnter
         ' Image.FromFile keeps the file open for as long as the image exists.
-        Me.Esci.BackgroundImage = Image.FromFile(IO.Directory.GetCurrentDirectory & "\Resources\EsciR.png")
+        Me.Esci.BackgroundImage = Image.FromFile(IO.Directory.GetCurrentDirectory & "/Resources/EsciR.png")
     End Sub
 
     Private Sub Esci_MouseLeave(sender As Object, e As EventArgs) Handles Esci.MouseLeave
-        Me.Esci.BackgroundImage = Image.FromFile(IO.Directory.GetCurrentDirectory & "\Resources\EsciN.png")
+        Me.Esci.BackgroundImage = Image.FromFile(IO.Directory.GetCurrentDirectory & "/Resources/EsciN.png")
     End Sub
 
     ''' <summary>
@@ -204,7 +204,7 @@ Credenziali_err:
         AddHandler Dato_H_Edit1.SelectedIndexChanged, AddressOf Dato_H_Edit1_SelectedIndexChanged
         ' Marks the edit as a change of an existing action and shows the save icon.
         azione_edit = "Modifica"
-        Sal_Elim_Azione.BackgroundImage = Image.FromFile(IO.Directory.GetCurrentDirectory & "\Resources\Save.bmp")
+        Sal_Elim_Azione.BackgroundImage = Image.FromFile(IO.Directory.GetCurrentDirectory & "/Resources/Save.bmp")
 
 
 Uscita:
@@ -269,22 +269,22 @@ err_:
         Select Case Me.DatiDataSet.Scenari.Rows.Item(Contatore_scenario).Item("Tipo")
             Case "Non in Uso"
                 ComboBox_tipo_scenario.SelectedIndex = 0
-                Imag_tipo_scen.BackgroundImage = Image.FromFile(IO.Directory.GetCurrentDirectory & "\Resources\icona sinottico.png")
+                Imag_tipo_scen.BackgroundImage = Image.FromFile(IO.Directory.GetCurrentDirectory & "/Resources/icona sinottico.png")
             Case "Automazione"
                 ComboBox_tipo_scenario.SelectedIndex = 1
-                Imag_tipo_scen.BackgroundImage = Image.FromFile(IO.Directory.GetCurrentDirectory & "\Resources\S-AUTOMAZIONE.png")
+                Imag_tipo_scen.BackgroundImage = Image.FromFile(IO.Directory.GetCurrentDirectory & "/Resources/S-AUTOMAZIONE.png")
             Case "Clima"
                 ComboBox_tipo_scenario.SelectedIndex = 2
-                Imag_tipo_scen.BackgroundImage = Image.FromFile(IO.Directory.GetCurrentDirectory & "\Resources\S-CLIMA.png")
+                Imag_tipo_scen.BackgroundImage = Image.FromFile(IO.Directory.GetCurrentDirectory & "/Resources/S-CLIMA.png")
             Case "Luce"
                 ComboBox_tipo_scenario.SelectedIndex = 3
-                Imag_tipo_scen.BackgroundImage = Image.FromFile(IO.Directory.GetCurrentDirectory & "\Resources\S-LUCE.png")
+                Imag_tipo_scen.BackgroundImage = Image.FromFile(IO.Directory.GetCurrentDirectory & "/Resources/S-LUCE.png")
             Case "Sicurezza"
                 ComboBox_tipo_scenario.SelectedIndex = 4
-                Imag_tipo_scen.BackgroundImage = Image.FromFile(IO.Directory.GetCurrentDirectory & "\Resources\S-SICUREZZA.png")
+                Imag_tipo_scen.BackgroundImage = Image.FromFile(IO.Directory.GetCurrentDirectory & "/Resources/S-SICUREZZA.png")
             Case "Tecnologico"
                 ComboBox_tipo_scenario.SelectedIndex = 5
-                Imag_tipo_scen.BackgroundImage = Image.FromFile(IO.Directory.GetCurrentDirectory & "\Resources\S-INGRANAGGI.png")
+                Imag_tipo_scen.BackgroundImage = Image.FromFile(IO.Directory.GetCurrentDirectory & "/Resources/S-INGRANAGGI.png")
         End Select
 
         AddHandler Etichetta_Scenario.TextChanged, AddressOf Etichetta_Scenario_TextChanged

@@ -29,7 +29,7 @@ Partial Public Class Form_Scenari
             azione_edit = "Salva"
             ' The icon is loaded from Resources under the current working directory, not the
             ' executable folder. A missing file raises an error that goes to Errore.
-            Sal_Elim_Azione.BackgroundImage = System.Drawing.Image.FromFile(String.Concat(Directory.GetCurrentDirectory(), "\Resources\Save.bmp"))
+            Sal_Elim_Azione.BackgroundImage = System.Drawing.Image.FromFile(String.Concat(Directory.GetCurrentDirectory(), "/Resources/Save.bmp"))
         Else
             Modifica_Elim_Azione.Visible = True
             Nodo_edit1.Enabled = False
@@ -37,7 +37,7 @@ Partial Public Class Form_Scenari
             Dato_H_Edit1.Enabled = False
             Dato_L_Edit1.Enabled = False
             azione_edit = "Elimina"
-            Sal_Elim_Azione.BackgroundImage = System.Drawing.Image.FromFile(String.Concat(Directory.GetCurrentDirectory(), "\Resources\Delete.png"))
+            Sal_Elim_Azione.BackgroundImage = System.Drawing.Image.FromFile(String.Concat(Directory.GetCurrentDirectory(), "/Resources/Delete.png"))
         End If
         ' For integers the second test adds nothing. Any row past azione_max returns here with the
         ' mode and icon already set, but the row buttons and editors keep their previous colours

@@ -21,23 +21,23 @@ Partial Public Class Form_Scenari
                     Case MsgBoxResult.Yes
                         ' Images load from the current directory, not the program folder. A
                         ' missing file shows its error and skips the rest of the handler.
-                        Imag_tipo_scen.BackgroundImage = Image.FromFile(Directory.GetCurrentDirectory & "\Resources\icona sinottico.png")
+                        Imag_tipo_scen.BackgroundImage = Image.FromFile(Directory.GetCurrentDirectory & "/Resources/icona sinottico.png")
                         Salva_Elimina_Scenario("DisattivaSalvaScenari")
                 End Select
             Case 1
-                Imag_tipo_scen.BackgroundImage = Image.FromFile(Directory.GetCurrentDirectory & "\Resources\S-AUTOMAZIONE.png")
+                Imag_tipo_scen.BackgroundImage = Image.FromFile(Directory.GetCurrentDirectory & "/Resources/S-AUTOMAZIONE.png")
                 ButtonSalva_scenario.Visible = True
             Case 2
-                Imag_tipo_scen.BackgroundImage = Image.FromFile(Directory.GetCurrentDirectory & "\Resources\S-CLIMA.png")
+                Imag_tipo_scen.BackgroundImage = Image.FromFile(Directory.GetCurrentDirectory & "/Resources/S-CLIMA.png")
                 ButtonSalva_scenario.Visible = True
             Case 3
-                Imag_tipo_scen.BackgroundImage = Image.FromFile(Directory.GetCurrentDirectory & "\Resources\S-LUCE.png")
+                Imag_tipo_scen.BackgroundImage = Image.FromFile(Directory.GetCurrentDirectory & "/Resources/S-LUCE.png")
                 ButtonSalva_scenario.Visible = True
             Case 4
-                Imag_tipo_scen.BackgroundImage = Image.FromFile(Directory.GetCurrentDirectory & "\Resources\S-SICUREZZA.png")
+                Imag_tipo_scen.BackgroundImage = Image.FromFile(Directory.GetCurrentDirectory & "/Resources/S-SICUREZZA.png")
                 ButtonSalva_scenario.Visible = True
             Case 5
-                Imag_tipo_scen.BackgroundImage = Image.FromFile(Directory.GetCurrentDirectory & "\Resources\S-INGRANAGGI.png")
+                Imag_tipo_scen.BackgroundImage = Image.FromFile(Directory.GetCurrentDirectory & "/Resources/S-INGRANAGGI.png")
                 ButtonSalva_scenario.Visible = True
         End Select
         ' Every selection, including a cancelled deactivation, marks the scenario as changed, so
@@ -131,7 +131,7 @@ fine:
                 If Serial_temp(0) <> "" Then init_com(Serial_temp(0), 38400)
                 Button_com.Visible = Rotolo
                 seriale_setup.Visible = Rotolo
-                Immagine_nodo.Image = Image.FromFile(Directory.GetCurrentDirectory & "\Resources\connessione.gif")
+                Immagine_nodo.Image = Image.FromFile(Directory.GetCurrentDirectory & "/Resources/connessione.gif")
                 Button_test_master.Enabled = False
                 Button_test_nodo.Enabled = False
                 If Serial_temp(1) = "Nodo Usb" Or Serial_temp(1) = "Nodo Generico" Then
@@ -211,7 +211,7 @@ fine:
         If stati_off_line = False Then
             If porta_rs232.IsOpen = True Then porta_rs232.Close()
             Label_ID_nodo.Text = "---"
-            Immagine_nodo.Image = Image.FromFile(Directory.GetCurrentDirectory & "\Resources\connessioneoff.gif")
+            Immagine_nodo.Image = Image.FromFile(Directory.GetCurrentDirectory & "/Resources/connessioneoff.gif")
             Button_com.Visible = False
             seriale_setup.Visible = False
             Serial_temp(0) = ""

@@ -1277,6 +1277,13 @@ Namespace My.Resources
             End Get
         End Property
         
+        Public ReadOnly Property vimag_trasp() As System.Drawing.Bitmap
+            Get
+                Dim obj As Object = ResourceManager.GetObject("vimag_trasp", resourceCulture)
+                Return CType(obj,System.Drawing.Bitmap)
+            End Get
+        End Property
+        
         Public ReadOnly Property web() As System.Drawing.Bitmap
             Get
                 Dim obj As Object = ResourceManager.GetObject("web", resourceCulture)

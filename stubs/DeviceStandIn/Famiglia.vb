@@ -1,0 +1,16 @@
+' Device stand-in: the frames of a device family. A type with no family yet answers nothing.
+Public Class Famiglia
+
+    ''' <summary>The reply to the frame received so far: Nothing while it goes on, an empty array for a frame ended with no reply.</summary>
+    Public Overridable Function Rispondi(frame As List(Of Byte)) As Byte()
+        Return Nothing
+    End Function
+
+    Public Shared Function Crea(tipo As String) As Famiglia
+        Select Case tipo
+            Case "ND" : Return New Nodo
+            Case Else : Return New Famiglia
+        End Select
+    End Function
+
+End Class
