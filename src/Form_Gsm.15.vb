@@ -450,7 +450,7 @@ errore:
         ' gets the minute.
         minuto = Hour(CDate(Ora_gsm.Text))
         ora = Minute(CDate(Ora_gsm.Text))
-        giorno_mese = Day(CDate(Data_gsm.Text))
+        giorno_mese = CDate(Data_gsm.Text).Day
         ' SelectedIndex 0 goes out as 1.
         giorno_settimana = Scegli_settimana.SelectedIndex + 1
         mese = Month(CDate(Data_gsm.Text))

@@ -47,6 +47,7 @@ Module Program
             frame.Add(CByte(b))
             Dim risposta = dispositivo.Rispondi(frame)
             If risposta IsNot Nothing Then
+                Thread.Sleep(10) ' a device's turnaround: the program empties its input right after writing
                 uscita.Write(risposta, 0, risposta.Length)
                 uscita.Flush()
                 frame.Clear()
