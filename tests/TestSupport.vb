@@ -1,9 +1,15 @@
 <Assembly: CollectionBehavior(DisableTestParallelization:=True)>
 
-''' <summary>What every test starts from: a fresh Dati.mdb, made from src/Dati.sql, in a folder of its own that becomes the working directory, with the connection string that Form_Menu sets.</summary>
+''' <summary>What every test starts from: a fresh Dati.mdb, made from src/Dati.sql, in a folder of its own that becomes the working directory, with the connection string that Form_Menu sets; message boxes answered and kept; device stand-ins.</summary>
 Public Module TestSupport
 
     Public ReadOnly SourceDir As String = Path.GetFullPath(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "../../../../src"))
+    Public ReadOnly StandInExe As String = Path.GetFullPath(Path.Combine(SourceDir, "../stubs/DeviceStandIn/bin/Debug/net48/DeviceStandIn.exe"))
+
+    ''' <summary>The texts of the message boxes shown since FreshFolder, each answered with Risposta.</summary>
+    Public ReadOnly Messaggi As New List(Of String)
+    Public Risposta As MsgBoxResult = MsgBoxResult.Ok
+    Private WithEvents Risponditore As Timer
 
     Public Function FreshFolder() As String
         Dim folder = Path.Combine(Path.GetTempPath(), "welneren-" & Guid.NewGuid().ToString("N"))
@@ -13,7 +19,40 @@ Public Module TestSupport
         End Using
         Directory.SetCurrentDirectory(folder)
         WelneRen.My.MySettings.Default("DatiConnectionString") = "Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & folder & "\Dati.mdb;Jet OLEDB:Database Password=DB_PASSWORD_PLACEHOLDER"
+        Messaggi.Clear()
+        Risposta = MsgBoxResult.Ok
+        If Risponditore IsNot Nothing Then Risponditore.Dispose()
+        Risponditore = New Timer With {.Interval = 50, .Enabled = True}
         Return folder
     End Function
+
+    Private Sub Risponditore_Tick(sender As Object, e As EventArgs) Handles Risponditore.Tick
+        For Each f In Application.OpenForms.Cast(Of Form)().Where(Function(x) x.GetType().Name = "MessageBoxForm").ToList()
+            Messaggi.Add(CStr(f.GetType().GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(f)))
+            f.DialogResult = CType(Risposta, DialogResult)
+            f.Close()
+        Next
+    End Sub
+
+    ''' <summary>Lets the forms' events and timers run for ms milliseconds, or until done() holds.</summary>
+    Public Sub Attendi(ms As Integer, Optional done As Func(Of Boolean) = Nothing)
+        Dim fine = Date.Now.AddMilliseconds(ms)
+        Do While Date.Now < fine AndAlso (done Is Nothing OrElse Not done())
+            Application.DoEvents()
+            Threading.Thread.Sleep(10)
+        Loop
+    End Sub
+
+    ''' <summary>Starts the device stand-in of type tipo (ND, MS, GS, AL, PR, ...) on port (COMn in the working directory, or host:port).</summary>
+    Public Function AvviaDispositivo(tipo As String, porta As String) As Process
+        Dim p = Process.Start(New ProcessStartInfo("mono", """" & StandInExe & """ " & tipo & " " & porta) With {.WorkingDirectory = Directory.GetCurrentDirectory(), .UseShellExecute = False, .RedirectStandardInput = True, .RedirectStandardOutput = True})
+        Assert.Equal("ready", p.StandardOutput.ReadLine())
+        Return p
+    End Function
+
+    Public Sub FermaDispositivo(p As Process)
+        p.StandardInput.Close()
+        p.WaitForExit(5000)
+    End Sub
 
 End Module

@@ -11,6 +11,7 @@ if [ -n "$need" ]; then
     apt-get update && DEBIAN_FRONTEND=noninteractive apt-get install -y $need
 fi
 dotnet build tests/WelneRen.Tests.vbproj -nologo -v q
+dotnet build stubs/DeviceStandIn/DeviceStandIn.vbproj -nologo -v q
 packages=$(dotnet nuget locals global-packages -l | sed 's/^global-packages: //')
 export MONO_IOMAP=all
-xvfb-run -a -s "-screen 0 1280x1024x24" mono "$packages/xunit.runner.console/2.9.3/tools/net472/xunit.console.exe" tests/bin/Debug/net48/WelneRen.Tests.dll "$@"
+xvfb-run -a -s "-screen 0 1280x1024x24" stubs/mono-serial.sh mono "$packages/xunit.runner.console/2.9.3/tools/net472/xunit.console.exe" tests/bin/Debug/net48/WelneRen.Tests.dll "$@"
