@@ -43,7 +43,7 @@ Namespace DatiDataSetTableAdapters
         End Function
 
         Public Overridable Function Update(ByVal dataTable As T) As Integer
-            Using connection As SqliteConnection = Open(), adapter As New SqliteDataAdapter(Me._selectCommandText, connection), builder As New SqliteCommandBuilder(adapter)
+            Using connection As SqliteConnection = Open(), command As SqliteCommand = NewCommand(connection, Me._selectCommandText), adapter As New SqliteDataAdapter(command), builder As New SqliteCommandBuilder(adapter)
                 builder.ConflictOption = Global.System.Data.ConflictOption.OverwriteChanges
                 Return adapter.Update(dataTable)
             End Using
@@ -81,7 +81,7 @@ Namespace DatiDataSetTableAdapters
         End Function
 
         Private Shared Function Load(ByVal dataTable As Global.System.Data.DataTable, ByVal commandText As String, ByVal ParamArray values() As Object) As Integer
-            Using connection As SqliteConnection = Open(), adapter As New SqliteDataAdapter(NewCommand(connection, commandText, values))
+            Using connection As SqliteConnection = Open(), command As SqliteCommand = NewCommand(connection, commandText, values), adapter As New SqliteDataAdapter(command)
                 Return adapter.Fill(dataTable)
             End Using
         End Function
@@ -92,7 +92,7 @@ Namespace DatiDataSetTableAdapters
             Return connection
         End Function
 
-        Private Shared Function NewCommand(ByVal connection As SqliteConnection, ByVal commandText As String, ByVal values() As Object) As SqliteCommand
+        Private Shared Function NewCommand(ByVal connection As SqliteConnection, ByVal commandText As String, ByVal ParamArray values() As Object) As SqliteCommand
             Dim command As New SqliteCommand(commandText, connection)
             For Each value As Object In values
                 command.Parameters.Add(New SqliteParameter() With {.Value = If(value, Global.System.DBNull.Value)})

@@ -1,6 +1,6 @@
 <Assembly: CollectionBehavior(DisableTestParallelization:=True)>
 
-''' <summary>What every test starts from: a fresh Dati.mdb, made from src/Dati.sql, in a folder of its own that becomes the working directory, with the connection string that Form_Menu sets; message boxes answered and kept; device stand-ins.</summary>
+''' <summary>What every test starts from: a fresh Dati.mdb, made from src/Dati.sql, and the program's Resources folder, in a folder of its own that becomes the working directory, with the connection string that Form_Menu sets; message boxes answered and kept; device stand-ins.</summary>
 Public Module TestSupport
 
     Public ReadOnly SourceDir As String = Path.GetFullPath(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "../../../../src"))
@@ -14,7 +14,7 @@ Public Module TestSupport
     Public Function FreshFolder() As String
         Dim folder = Path.Combine(Path.GetTempPath(), "welneren-" & Guid.NewGuid().ToString("N"))
         Directory.CreateDirectory(folder)
-        Using p = Process.Start(New ProcessStartInfo("sh", "-c ""sqlite3 Dati.mdb < '" & Path.Combine(SourceDir, "Dati.sql") & "'""") With {.WorkingDirectory = folder, .UseShellExecute = False})
+        Using p = Process.Start(New ProcessStartInfo("sh", "-c ""sqlite3 Dati.mdb < '" & Path.Combine(SourceDir, "Dati.sql") & "'; ln -s '" & Path.Combine(SourceDir, "bin/Debug/net48/Resources") & "' Resources""") With {.WorkingDirectory = folder, .UseShellExecute = False})
             p.WaitForExit()
         End Using
         Directory.SetCurrentDirectory(folder)

@@ -9,6 +9,8 @@ Public Class Famiglia
     Public Shared Function Crea(tipo As String) As Famiglia
         Select Case tipo
             Case "ND" : Return New Nodo
+            Case "PR" : Return New Programmatore
+            Case "GS", "AL" : Return New Gsm
             Case Else : Return New Famiglia
         End Select
     End Function

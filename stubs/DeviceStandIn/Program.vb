@@ -2,16 +2,20 @@
 ' mono DeviceStandIn.exe TYPE COMn: serves a pty ./COMn (made with socat) and writes ./COMn.wmi for the WMI stand-in.
 ' mono DeviceStandIn.exe TYPE HOST:PORT: connects to the program's TCP listener ("TCP - App Remoto").
 ' Prints "ready" once the link is up; stops (and removes COMn) when its standard input closes.
+' Logs each frame it answers ("< 01 04 0A 0F") and each reply ("> 01 04 0A 0F") to ./COMn.log (tcp.log for TCP).
 Imports System.IO
 Imports System.Net.Sockets
 Imports System.Threading
 
 Module Program
 
+    Private registro As String
+
     Sub Main(args As String())
         Dim tipo = args(0), porta = args(1)
         Dim dispositivo = Famiglia.Crea(tipo)
         Dim ingresso, uscita As Stream
+        registro = If(porta.StartsWith("COM"), porta, "tcp") & ".log"
         Dim socat As Process = Nothing
         If porta.StartsWith("COM") Then
             socat = Process.Start(New ProcessStartInfo("socat", "PTY,link=" & porta & ",raw,echo=0 STDIO") With {.UseShellExecute = False, .RedirectStandardInput = True, .RedirectStandardOutput = True})
@@ -47,12 +51,18 @@ Module Program
             frame.Add(CByte(b))
             Dim risposta = dispositivo.Rispondi(frame)
             If risposta IsNot Nothing Then
+                Registra("<", frame)
+                If risposta.Length > 0 Then Registra(">", risposta)
                 Thread.Sleep(10) ' a device's turnaround: the program empties its input right after writing
                 uscita.Write(risposta, 0, risposta.Length)
                 uscita.Flush()
                 frame.Clear()
             End If
         Loop
+    End Sub
+
+    Private Sub Registra(verso As String, dati As IEnumerable(Of Byte))
+        File.AppendAllText(registro, verso & " " & String.Join(" ", dati.Select(Function(b) b.ToString("X2"))) & vbLf)
     End Sub
 
 End Module

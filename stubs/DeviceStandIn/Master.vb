@@ -1,0 +1,93 @@
+' Device stand-in: the bus master (Master Usb, Master Lan) with the nodes 0-249 behind it, each a Scheda. A wake byte 00 or 66
+' is answered FA 03 00; then frames [FD,len,FA|FC (FC = WebServer),cmd,...], len = all its bytes, no checksum, answered
+' [FA,len,...]. A Master Lan first echoes a frame to FC with one byte more and answers it a moment later.
+Public Class Master
+    Inherits Famiglia
+
+    Private ReadOnly lan As Boolean
+    Private ReadOnly memoria As Byte() = Enumerable.Repeat(CByte(&HFF), &H10000).ToArray()
+    Private ReadOnly storico As Byte() = Enumerable.Repeat(CByte(&HFF), 125 * 64).ToArray()
+    Private ReadOnly orologio(6) As Byte
+    Private ReadOnly nodi As New Dictionary(Of Integer, Scheda)
+    Private eventi As Integer
+
+    Public Sub New(lan As Boolean)
+        Me.lan = lan
+    End Sub
+
+    Public Overrides Function Rispondi(frame As List(Of Byte)) As Byte()
+        If frame.Count = 1 AndAlso (frame(0) = 0 OrElse frame(0) = &H66) Then Return Risposta(3)
+        If frame(0) <> &HFD Then Return {}
+        If frame.Count < 4 OrElse frame.Count < frame(1) Then Return Nothing
+        Dim f = frame.ToArray(), r = If(Esegui(f), {})
+        If Not lan OrElse f(2) <> &HFC OrElse r.Length = 0 Then Return r
+        Poi(r, 200)
+        Return f.Concat({CByte(0)}).ToArray()
+    End Function
+
+    ''' <summary>The reply to master frame f, Nothing for none (a node that is not there, a command it does not know).</summary>
+    Private Function Esegui(f As Byte()) As Byte()
+        Dim indirizzo = f(4) * 256 + f(5)
+        Select Case f(3)
+            Case &H55 : Return Risposta(67, 2, memoria.Skip(indirizzo).Take(64))
+            Case &H50 : Array.Copy(f, 6, memoria, indirizzo, f.Length - 6) : Return Risposta(3)
+            Case &H64, &H69 ' clock [sec?, min, hour, weekday, day, month, year]
+                If f(3) = &H69 Then Array.Copy(f, 4, orologio, 0, 7)
+                Return Risposta(11, 3, orologio)
+            Case &H7D, &H96 : Return Risposta(If(f(3) = &H7D, 10, 3)) ' clock taken, scenario run
+            Case &H46 ' node states, block f(4) of 50
+                If f(4) = 4 Then Allarmi()
+                Return Risposta(53, 2, Enumerable.Range(f(4) * 50, 50).Select(Function(n) If(n < 250, Nodo(n).Uscite, CByte(&HC0))))
+            Case &H4B : Return Risposta(67, 2, storico.Skip(f(4) * 64).Take(64)) ' log page f(4)
+        End Select
+        If f(4) <> 251 AndAlso Nodo(f(4)) Is Nothing Then Return Nothing
+        Select Case f(3) ' to node f(4)
+            Case &HB4 : Return Risposta(72, 7, Nodo(f(4)).Leggi(f(6) * 256 + f(7), f(5)))
+            Case &HBE
+                For Each n In If(f(4) = 251, Enumerable.Range(0, 250), {CInt(f(4))})
+                    Nodo(n).Scrivi(f(6) * 256 + f(7), f, 8, f(5))
+                Next
+                Return Risposta(9, 7, {CByte(&HC8)})
+            Case &H6E ' [node, 1E status | 0A command, node, peripheral, H, L]
+                If f(5) = &H1E Then Return If(Nodo(f(4)).Stato(f(7)) Is Nothing, Nothing, Risposta(8, 2, Nodo(f(4)).Stato(f(7))))
+                Dim prima = Nodo(f(4)).Uscite
+                Nodo(f(4)).Comanda(f(7), f(8), f(9))
+                If Nodo(f(4)).Uscite <> prima Then Registra(f(4))
+                Return Risposta(3)
+            Case &HC8 ' alarm unit status [node, peripheral, FA, FF]
+                Dim s = Nodo(f(4)).Stato(f(5))
+                Return If(s Is Nothing OrElse s.Length < 33, Nothing, Risposta(38, 4, s))
+            Case &HD2 : Return Risposta(9, 7, {CByte(&HC8)}) ' alarm unit user code
+        End Select
+        Return Nothing
+    End Function
+
+    Private Function Nodo(n As Integer) As Scheda
+        If n > 249 Then Return Nothing
+        If Not nodi.ContainsKey(n) Then nodi(n) = New Scheda
+        Return nodi(n)
+    End Function
+
+    Private Function Risposta(n As Integer, Optional da As Integer = 0, Optional dati As IEnumerable(Of Byte) = Nothing) As Byte()
+        Dim r(n - 1) As Byte
+        If dati IsNot Nothing Then dati.ToArray().CopyTo(r, da)
+        r(0) = &HFA
+        r(1) = CByte(n)
+        Return r
+    End Function
+
+    ''' <summary>Logs a change of node n's outputs: [status, node, year, month, day, hour, minute, second of the clock].</summary>
+    Private Sub Registra(n As Byte)
+        If eventi < storico.Length \ 8 Then
+            Array.Copy({Nodo(n).Uscite, n, orologio(6), orologio(5), orologio(4), orologio(2), orologio(1), orologio(0)}, 0, storico, eventi * 8, 8)
+            eventi += 1
+        End If
+    End Sub
+
+    ''' <summary>After a poll, the 12-byte frame [FA,0C,status,node,...,inputs in use @10] of each node not at rest.</summary>
+    Private Sub Allarmi()
+        Dim frames = nodi.Where(Function(n) n.Value.Uscite <> 0).SelectMany(Function(n) Risposta(12, 2, {n.Value.Uscite, CByte(n.Key), 0, 0, 0, 0, 0, 0, CByte(n.Value.Esegui({0, 0, &HA})(0) And &HF)})).ToArray()
+        If frames.Length > 0 Then Poi(frames, 1000)
+    End Sub
+
+End Class
