@@ -9,6 +9,7 @@ Public Class Famiglia
     Public Shared Function Crea(tipo As String) As Famiglia
         Select Case tipo
             Case "ND" : Return New Nodo
+            Case "MS", "LAN" : Return New Master(tipo = "LAN")
             Case "PR" : Return New Programmatore
             Case "GS", "AL" : Return New Gsm
             Case Else : Return New Famiglia

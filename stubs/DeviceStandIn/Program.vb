@@ -10,11 +10,12 @@ Imports System.Threading
 Module Program
 
     Private registro As String
+    Private uscita As Stream
 
     Sub Main(args As String())
         Dim tipo = args(0), porta = args(1)
         Dim dispositivo = Famiglia.Crea(tipo)
-        Dim ingresso, uscita As Stream
+        Dim ingresso As Stream
         registro = If(porta.StartsWith("COM"), porta, "tcp") & ".log"
         Dim socat As Process = Nothing
         If porta.StartsWith("COM") Then
@@ -59,6 +60,16 @@ Module Program
                 frame.Clear()
             End If
         Loop
+    End Sub
+
+    ''' <summary>Sends bytes to the program ms milliseconds from now, outside a reply: a reply's later part, an unsolicited frame.</summary>
+    Public Sub Poi(dati As Byte(), ms As Integer)
+        ThreadPool.QueueUserWorkItem(Sub(o)
+                                         Thread.Sleep(ms)
+                                         Registra(">", dati)
+                                         uscita.Write(dati, 0, dati.Length)
+                                         uscita.Flush()
+                                     End Sub)
     End Sub
 
     Private Sub Registra(verso As String, dati As IEnumerable(Of Byte))
