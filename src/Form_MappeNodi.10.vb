@@ -474,9 +474,9 @@ Partial Public Class Form_MappeNodi
                         riga_append("Seriale") = DBNull.Value
                         riga_append("Nuovo_Inserimento") = False
 
-                        ' The peripheral description comes from bytes 40 to 55 of the setup reply.
+                        ' The peripheral description comes from bytes 42 to 57 of the setup reply, where ScriviDATI writes it.
                         ' An empty text is stored as "---".
-                        descrizione = Converi_Stringa_Rs232(40, 55)
+                        descrizione = Converi_Stringa_Rs232(42, 57)
 
                         If descrizione = "" Then
                             descrizione = "---"
@@ -519,7 +519,7 @@ Partial Public Class Form_MappeNodi
                 For i = 0 To array_periferiche.Rows.Count - 1
                     'non rileggere REL 251 252
 
-                    If array_periferiche.Rows(i)("Numero") = 251 Or array_periferiche.Rows(i)("Numero") = 252 Then
+                    If array_periferiche.Rows(i)("Numero") = 0 Or array_periferiche.Rows(i)("Numero") = 251 Or array_periferiche.Rows(i)("Numero") = 252 Then
 
                     Else
 

@@ -63,7 +63,7 @@ Partial Module Modulo
         Select Case tipo_p
             Case "REL1NODO" : Return 251
             Case "REL2NODO" : Return 252
-            Case "REL-02" : Return 1
+            Case "REL-02", "REL-02-I1", "REL-02-I2" : Return 1
             Case "REL-04" : Return 2
             Case "REL-08" : Return 3
             Case "LUX-02" : Return 4
@@ -82,11 +82,11 @@ Partial Module Modulo
             Case "PABX", "PABX-U" : Return 17
             Case "GSMVOX", "GSM-SMS", "GSM-U" : Return 18
             Case "AKITA08", "AKITA08-U", "AKITA08-SMS" : Return 21
-            Case "F-PRINT" : Return 22
+            Case "F-PRINT", "F-PRINT-I" : Return 22
             Case "AUT-PS", "AUT-PS-A2" : Return 25
             Case "IN05-TC" : Return 26
-            Case "LET03-TC" : Return 27
-            Case "LET06-TC" : Return 28
+            Case "LET03-TC", "LET03-TC-I1" : Return 27
+            Case "LET06-TC", "LET06-TC-I1" : Return 28
             ' Any unlisted code, including Nothing or an empty string, yields 255.
             Case Else : Return 255
         End Select

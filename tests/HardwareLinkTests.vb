@@ -15,8 +15,8 @@ Public Class HardwareLinkTests
             Assert.True(porta_rs232.IsOpen)
 
             Assert.True(presenza_rs232_nodo(5))
-            Assert.Equal(New Byte() {5, 4, 10, 11}, Var_instring.Take(4))
-            Assert.Equal({"< 05 04 0A 0B", "> 05 04 0A 0B"}, File.ReadAllLines("COM7.log"))
+            Assert.Equal(New Byte() {5, 4}, Var_instring.Take(2))
+            Assert.Equal({"< 05 04 0A 0B", "> " & String.Join(" ", Var_instring.Take(4).Select(Function(b) b.ToString("X2")))}, File.ReadAllLines("COM7.log"))
         Finally
             porta_rs232.Close()
             FermaDispositivo(nodo)

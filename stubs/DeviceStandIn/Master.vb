@@ -27,7 +27,7 @@ Public Class Master
 
     ''' <summary>The reply to master frame f, Nothing for none (a node that is not there, a command it does not know).</summary>
     Private Function Esegui(f As Byte()) As Byte()
-        Dim indirizzo = f(4) * 256 + f(5)
+        Dim indirizzo = If(f.Length > 5, f(4) * 256 + f(5), 0)
         Select Case f(3)
             Case &H55 : Return Risposta(67, 2, memoria.Skip(indirizzo).Take(64))
             Case &H50 : Array.Copy(f, 6, memoria, indirizzo, f.Length - 6) : Return Risposta(3)
@@ -37,7 +37,7 @@ Public Class Master
             Case &H7D, &H96 : Return Risposta(If(f(3) = &H7D, 10, 3)) ' clock taken, scenario run
             Case &H46 ' node states, block f(4) of 50
                 If f(4) = 4 Then Allarmi()
-                Return Risposta(53, 2, Enumerable.Range(f(4) * 50, 50).Select(Function(n) If(n < 250, Nodo(n).Uscite, CByte(&HC0))))
+                Return Risposta(53, 2, Enumerable.Range(f(4) * 50, 50).Select(Function(n) Nodo(n).Uscite))
             Case &H4B : Return Risposta(67, 2, storico.Skip(f(4) * 64).Take(64)) ' log page f(4)
         End Select
         If f(4) <> 251 AndAlso Nodo(f(4)) Is Nothing Then Return Nothing

@@ -82,7 +82,8 @@ Public Class Scheda
     Public Function Stato(p As Integer) As Byte()
         If p >= &HFB Then Return {0, Uscite, 0, 0, CByte(p)}
         If Centrale(p) IsNot Nothing Then Return {CByte(0)}.Concat(Centrale(p)).ToArray()
-        Return If(Tipo(p) = &HFF, Nothing, {0, 0, 0, 0, Tipo(p)})
+        If Tipo(p) = &HFF Then Return Nothing
+        Return {0, 0, 0, 0, Tipo(p)}
     End Function
 
     ''' <summary>Command h (with value l) to peripheral p. The node's relays (FB, FC: 1 on, 2 off, 5 switch) and the alarm units
