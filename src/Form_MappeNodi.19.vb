@@ -151,7 +151,7 @@ Errore:
                     Verifica_Connessione("Nodo", "N/Nodo-Leggi-ProfiliOrari", Nodo_selezionato)
                 Case 4
                     Verifica_Connessione("Nodo", "N/Nodo-Leggi-Scenari", Nodo_selezionato)
-                Case 6
+                Case 5
                     Verifica_Connessione("Nodo", "N/Nodo-Leggi-ArchiviNodo", Nodo_selezionato)
             End Select
         End If

@@ -112,7 +112,6 @@ Partial Public Class Form_MappeNodi
             End Select
             Aggiorna_Barra(Barra_par, 0, 100, scenario, 39)
         Next
-        MessaggioComunicazione("Scenari inviati !!!", False, True)
 
 Fine_invio:
         Barra_par.Visible = False
