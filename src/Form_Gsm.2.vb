@@ -255,7 +255,7 @@ Errore:
         Data_Utenti.Columns("Display_Citotel").DisplayIndex = 20
         Data_Utenti.Columns("Numero_Amministratore").DisplayIndex = 21
         Data_Utenti.Columns("Interno_Centralino").DisplayIndex = 22
-        Data_Utenti.Columns("Numero_Richiamata").DisplayIndex = 23
+        Data_Utenti.Columns("Numero_richiamata").DisplayIndex = 23
         Data_Utenti.Columns("Etichetta").DisplayIndex = 24
         Data_Utenti.Columns("Immagine").DisplayIndex = 25
 
@@ -282,7 +282,7 @@ Errore:
         Data_Utenti.Columns("Amministratore").Width = 30
         Data_Utenti.Columns("Display_Citotel").Visible = False
         Data_Utenti.Columns("Interno_Centralino").Visible = False
-        Data_Utenti.Columns("Numero_Richiamata").Visible = False
+        Data_Utenti.Columns("Numero_richiamata").Visible = False
         Data_Utenti.Columns("Etichetta").Width = 100
         Data_Utenti.Columns("Immagine").Width = 50
         Data_Utenti.Columns("Telefono").HeaderText = "Telefono"

@@ -195,6 +195,7 @@ Partial Public Class Form_MappeNodi
                         Valore_testo(2) = Indirizzo_App
                         Valore_testo(3) = 80
                         Valore_testo(4) = Comando \ 256
+                        Valore_testo(5) = Comando Mod 256
                         porta_rs232.DiscardInBuffer()
                         porta_rs232.Write(Valore_testo, 0, 70)
                         If App_ask Then
@@ -259,7 +260,7 @@ Partial Public Class Form_MappeNodi
                             Next i
                             For m = 0 To 3
                                 ' puntatore counts the descriptions found so far in this loop.
-                                If puntatore > Tabella_sic_in.Rows.Count Then
+                                If Tabella_sic_in Is Nothing OrElse puntatore > Tabella_sic_in.Rows.Count Then
                                 Else
                                     ' An input with no row leaves its slot filled with 255, and
                                     ' the loop goes on with the next slot.
@@ -313,7 +314,7 @@ fuori:
                                 Valore_testo(i) = 255
                             Next i
                             For m = 0 To 3
-                                If puntatore > Tabella_sic_set.Rows.Count Then
+                                If Tabella_sic_set Is Nothing OrElse puntatore > Tabella_sic_set.Rows.Count Then
                                 Else
 
                                     If BS_tab_set.Find("Settore", (j * 4 + m + 1)) > -1 Then

@@ -110,36 +110,35 @@ ERR1:
         Dim mioDirectory, strProvider, stringaIN As String
 
         mioDirectory = "c:\swvimag\Domotecnico"
-        ' Dir returns an empty string when the folder does not exist. MkDir raises an error on an
-        ' existing folder, so each MkDir needs this check.
-        If Dir(mioDirectory, FileAttribute.Directory) = vbNullString Then
+        ' MkDir raises an error on an existing folder, so each MkDir needs this check.
+        If Not IO.Directory.Exists(mioDirectory) Then
             MkDir(mioDirectory)
         End If
 
         ' No step creates Proget on its own, so the first of these MkDir calls has to create that
         ' parent folder as well.
         mioDirectory = "c:\swvimag\Domotecnico\Proget\Gsmcontrol"
-        If Dir(mioDirectory, FileAttribute.Directory) = vbNullString Then
+        If Not IO.Directory.Exists(mioDirectory) Then
             MkDir(mioDirectory)
         End If
 
         mioDirectory = "c:\swvimag\Domotecnico\Proget\Gsmaccess"
-        If Dir(mioDirectory, FileAttribute.Directory) = vbNullString Then
+        If Not IO.Directory.Exists(mioDirectory) Then
             MkDir(mioDirectory)
         End If
 
         mioDirectory = "c:\swvimag\Domotecnico\Proget\Gsmcitotel"
-        If Dir(mioDirectory, FileAttribute.Directory) = vbNullString Then
+        If Not IO.Directory.Exists(mioDirectory) Then
             MkDir(mioDirectory)
         End If
 
         mioDirectory = "c:\swvimag\Domotecnico\Proget\Pabxcitotel"
-        If Dir(mioDirectory, FileAttribute.Directory) = vbNullString Then
+        If Not IO.Directory.Exists(mioDirectory) Then
             MkDir(mioDirectory)
         End If
 
         mioDirectory = "c:\swvimag\Domotecnico\Proget\Domocontrol"
-        If Dir(mioDirectory, FileAttribute.Directory) = vbNullString Then
+        If Not IO.Directory.Exists(mioDirectory) Then
             MkDir(mioDirectory)
         End If
         ' Dati.mdb is looked up in the current working directory, not in the executable's folder,

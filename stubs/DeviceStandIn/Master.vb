@@ -54,9 +54,7 @@ Public Class Master
                 Nodo(f(4)).Comanda(f(7), f(8), f(9))
                 If Nodo(f(4)).Uscite <> prima Then Registra(f(4))
                 Return Risposta(3)
-            Case &HC8 ' alarm unit status [node, peripheral, FA, FF]
-                Dim s = Nodo(f(4)).Stato(f(5))
-                Return If(s Is Nothing OrElse s.Length < 33, Nothing, Risposta(38, 4, s))
+            Case &HC8 : Return Risposta(38, 5, Nodo(f(4)).Centrale(f(5), True)) ' alarm unit status [node, peripheral, FA, FF]
             Case &HD2 : Return Risposta(9, 7, {CByte(&HC8)}) ' alarm unit user code
         End Select
         Return Nothing

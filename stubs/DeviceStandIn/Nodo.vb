@@ -68,14 +68,16 @@ Public Class Scheda
         Return If(memoria(Slot0 + 64 * p + 57) < &HC0, memoria(Slot0 + 64 * p + 57), CByte(p))
     End Function
 
-    ''' <summary>The state block of the alarm unit (SIC-ELMO, AKITA08) whose group ends at p, Nothing for any other peripheral:
-    ''' model (100 = AKITA08), inputs alarmed, in memory, excluded (8 bytes each, input 1 = top bit), outputs, their memory,
-    ''' sectors armed (sector 1 = top bit), 3 spare bytes, faults.</summary>
-    Private Function Centrale(p As Integer) As Byte()
+    ''' <summary>The state block of the alarm unit (SIC-ELMO, AKITA08) whose group ends at p (any p when the master asks
+    ''' one there), Nothing for any other peripheral: model (100 = AKITA08), inputs alarmed, in memory, excluded (8 bytes each,
+    ''' input 1 = top bit), outputs, their memory, sectors armed (sector 1 = top bit), 3 spare bytes, faults.</summary>
+    Public Function Centrale(p As Integer, Optional chiesta As Boolean = False) As Byte()
         Dim t = Tipo(p)
-        If Not ((t = 16 AndAlso p - Base(p) = 3) OrElse (t = 21 AndAlso p - Base(p) = 4)) Then Return Nothing
-        If Not centrali.ContainsKey(p) Then centrali(p) = New Byte(31) {} : centrali(p)(0) = CByte(If(t = 21, 100, 0))
-        Return centrali(p)
+        If Not centrali.ContainsKey(p) AndAlso (chiesta OrElse (t = 16 AndAlso p - Base(p) = 3) OrElse (t = 21 AndAlso p - Base(p) = 4)) Then
+            centrali(p) = New Byte(31) {}
+            centrali(p)(0) = CByte(If(t = 21, 100, 0))
+        End If
+        Return If(centrali.ContainsKey(p), centrali(p), Nothing)
     End Function
 
     ''' <summary>The status of peripheral p: [0, state 3 bytes, type], or [0, alarm unit block]; Nothing when p is not there.</summary>
