@@ -24,7 +24,7 @@ Public Class MappeTests
         Risposte.Clear()
         If Dialoghi Is Nothing Then Dialoghi = New Timer With {.Interval = 50, .Enabled = True}
         bw = New System.ComponentModel.BackgroundWorker With {.WorkerReportsProgress = True, .WorkerSupportsCancellation = True}
-        Dim f As New Form_MappeNodi()
+        Dim f = WelneRen.My.MyProject.Forms.Form_MappeNodi
         f.Show()
         Attendi(500)
         Return f
@@ -84,6 +84,24 @@ Public Class MappeTests
             Foto("m6")
             Clic(m.Button_Azioni)
             Foto("m7")
+            m.Nodo_edit1.SelectedIndex = 0
+            Attendi(100)
+            log.Add(String.Join("|", m.Periferica_Edit1.Items.Cast(Of MTGCComboBoxItem)().Select(Function(x) x.Col1 & "/" & x.Col2 & "/" & x.Col3)))
+            m.Periferica_Edit1.SelectedIndex = 1
+            Attendi(100)
+            log.Add(String.Join("|", m.Dato_H_Edit1.Items.Cast(Of MTGCComboBoxItem)().Select(Function(x) x.Col1 & "/" & x.Col2 & "/" & x.Col3)))
+            m.Dato_H_Edit1.SelectedIndex = 0
+            Attendi(100)
+            log.Add(String.Join("|", m.Dato_L_Edit1.Items.Cast(Of MTGCComboBoxItem)().Select(Function(x) x.Col1 & "/" & x.Col2 & "/" & x.Col3)))
+            Foto("m8")
+            Clic(m.Sal_Elim_Azione)
+            log.Add(String.Join(",", New AzioneTableAdapter().GetData().AsEnumerable().Select(Function(n) n("Nodo") & ":" & n("Periferica") & ":" & n("Dato_H") & ":" & n("Dato_L") & ":" & n("ID_Periferica"))))
+            Foto("m9")
+            Clic(m.Chiudi_azioni)
+            Evento(m.Controls("Icona11"), "MouseDown", New MouseEventArgs(MouseButtons.Left, 1, 5, 5, 0))
+            Clic(m.Button_Elimina)
+            log.Add(String.Join(",", New PerifericheTableAdapter().GetData().AsEnumerable().Select(Function(n) n("ID_Periferiche") & ":" & n("Posizione_X"))))
+            Foto("m10")
         Finally
             log.AddRange(Messaggi)
             File.WriteAllLines("/tmp/mj/msg.txt", log)

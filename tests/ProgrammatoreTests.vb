@@ -25,30 +25,6 @@ Public Class ProgrammatoreTests
         f.seriale_setup.SelectedItem = "COM7 - Programmatore"
     End Sub
 
-    ''' <summary>The frames the stand-in has received, as hex lines.</summary>
-    Private Shared Function Ricevuti() As String()
-        If Not File.Exists("COM7.log") Then Return {}
-        Return File.ReadAllLines("COM7.log").Where(Function(r) r.StartsWith("<")).Select(Function(r) r.Substring(2)).ToArray()
-    End Function
-
-    ''' <summary>Answers the next file dialog with nome, as a user typing it and pressing Save/Open; in full, as Mono's dialog opens in the folder used last.</summary>
-    Private Shared Sub RispondiFile(nome As String)
-        Dim t As New Timer With {.Interval = 100, .Enabled = True}
-        AddHandler t.Tick, Sub()
-                               Dim d = Application.OpenForms.Cast(Of Form)().FirstOrDefault(Function(x) x.GetType().FullName.StartsWith("System.Windows.Forms.CommonDialog"))
-                               If d Is Nothing OrElse Not d.Visible Then Return
-                               t.Dispose()
-                               d.Controls.OfType(Of ComboBox)().First(Function(c) c.GetType() Is GetType(ComboBox) AndAlso c.DropDownStyle = ComboBoxStyle.DropDown).Text = Path.GetFullPath(nome)
-                               CType(d.AcceptButton, Button).PerformClick()
-                           End Sub
-    End Sub
-
-    Private Shared Sub Sql(comando As String)
-        Using p = Process.Start(New ProcessStartInfo("sqlite3", "Dati.mdb """ & comando & """") With {.UseShellExecute = False})
-            p.WaitForExit()
-        End Using
-    End Sub
-
     Private Shared Function Impianti() As DatiDataSet.ImpiantiDataTable
         Return New DatiDataSetTableAdapters.ImpiantiTableAdapter().GetData()
     End Function
@@ -126,7 +102,7 @@ Public Class ProgrammatoreTests
         f.Button_cardser_app1c.PerformClick()
         Assert.Equal("CardService non riconosciuta !", f.Messaggio.Text)
         Assert.Equal("", f.App_code1c.Text)
-        Assert.Equal({"02 D2", "02 C8"}, Ricevuti())
+        Assert.Equal({"02 D2", "02 C8"}, Ricevuti("COM7"))
         Assert.False(porta_rs232.IsOpen)
     End Sub
 
@@ -142,7 +118,7 @@ Public Class ProgrammatoreTests
         f.Programma_Tel_Leggi.PerformClick()
         Assert.Equal("Telecomando mai inizializato contatta il fornitore !", f.Messaggio.Text)
         Assert.Equal("-----", f.Tele_serial.Text)
-        Assert.Equal({"02 D2", "02 C8", "02 E6", "02 C8"}, Ricevuti())
+        Assert.Equal({"02 D2", "02 C8", "02 E6", "02 C8"}, Ricevuti("COM7"))
     End Sub
 
     <Fact>
@@ -165,7 +141,7 @@ Public Class ProgrammatoreTests
         f.Button_mod_tel.PerformClick()
         Assert.Equal("Nessun Dato letto !!! ", f.Messaggio.Text)
         Assert.False(f.Panel_scrivitel.Visible)
-        Assert.DoesNotContain(Ricevuti(), Function(r) r.StartsWith("0E 64") OrElse r.StartsWith("09 F0"))
+        Assert.DoesNotContain(Ricevuti("COM7"), Function(r) r.StartsWith("0E 64") OrElse r.StartsWith("09 F0"))
     End Sub
 
     <Fact>
@@ -176,7 +152,7 @@ Public Class ProgrammatoreTests
         f.TextBox_pwb.Text = "sbagliata"
         f.TextBox_pwt.Text = "sbagliata"
         Attendi(300)
-        Assert.Empty(Ricevuti())
+        Assert.Empty(Ricevuti("COM7"))
         Assert.True(porta_rs232.IsOpen)
     End Sub
 
@@ -187,8 +163,8 @@ Public Class ProgrammatoreTests
         f.Button1.PerformClick()
         Assert.Equal("Card Serializzata !!!!", f.Messaggio.Text)
         Assert.Equal({"1200"}, Messaggi)
-        Attendi(1000, Function() Ricevuti().Length = 3)
-        Assert.Equal({"02 D2", "0E 64 01 01 01 01 19 B5 57 D9 04 B0 04 B0", "02 C8"}, Ricevuti())
+        Attendi(1000, Function() Ricevuti("COM7").Length = 3)
+        Assert.Equal({"02 D2", "0E 64 01 01 01 01 19 B5 57 D9 04 B0 04 B0", "02 C8"}, Ricevuti("COM7"))
 
         f.Programma_badge_leggi.PerformClick()
         Assert.Equal("TAG mai inizializato contatta il fornitore !", f.Messaggio.Text)
@@ -203,7 +179,7 @@ Public Class ProgrammatoreTests
                                                   If f.Stop_prog.Visible Then f.BeginInvoke(New Action(AddressOf f.Stop_prog.PerformClick))
                                               End Sub
         f.Programma_badge_leggi.PerformClick()
-        Assert.Equal({"02 D2", "02 C8"}, Ricevuti())
+        Assert.Equal({"02 D2", "02 C8"}, Ricevuti("COM7"))
         Assert.Equal("Avvicinare un TAG al programmatore!", f.Messaggio.Text)
         Assert.False(f.Stop_prog.Visible)
         Assert.False(porta_rs232.IsOpen)

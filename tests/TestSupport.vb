@@ -55,4 +55,28 @@ Public Module TestSupport
         p.WaitForExit(5000)
     End Sub
 
+    ''' <summary>The frames the stand-in on porta has received, as hex lines.</summary>
+    Public Function Ricevuti(porta As String) As String()
+        If Not File.Exists(porta & ".log") Then Return {}
+        Return File.ReadAllLines(porta & ".log").Where(Function(r) r.StartsWith("<")).Select(Function(r) r.Substring(2)).ToArray()
+    End Function
+
+    ''' <summary>Answers the next file dialog with nome, as a user typing it and pressing Save/Open; in full, as Mono's dialog opens in the folder used last.</summary>
+    Public Sub RispondiFile(nome As String)
+        Dim t As New Timer With {.Interval = 100, .Enabled = True}
+        AddHandler t.Tick, Sub()
+                               Dim d = Application.OpenForms.Cast(Of Form)().FirstOrDefault(Function(x) x.GetType().FullName.StartsWith("System.Windows.Forms.CommonDialog"))
+                               If d Is Nothing OrElse Not d.Visible Then Return
+                               t.Dispose()
+                               d.Controls.OfType(Of ComboBox)().First(Function(c) c.GetType() Is GetType(ComboBox) AndAlso c.DropDownStyle = ComboBoxStyle.DropDown).Text = Path.GetFullPath(nome)
+                               CType(d.AcceptButton, Button).PerformClick()
+                           End Sub
+    End Sub
+
+    Public Sub Sql(comando As String)
+        Using p = Process.Start(New ProcessStartInfo("sqlite3", "Dati.mdb """ & comando & """") With {.UseShellExecute = False})
+            p.WaitForExit()
+        End Using
+    End Sub
+
 End Module
