@@ -396,7 +396,7 @@ fine:
         ' The handler is detached so that setting the index does not overwrite the weekday name
         ' just written to Settimana.
         RemoveHandler Scegli_settimana.SelectedIndexChanged, AddressOf Scegli_settimana_SelectedIndexChanged
-        Scegli_settimana.SelectedIndex = Var_instring(5)
+        Scegli_settimana.SelectedIndex = Var_instring(5) - 1
         AddHandler Scegli_settimana.SelectedIndexChanged, AddressOf Scegli_settimana_SelectedIndexChanged
         ChangeProgBarColor(Barra, ProgressBarColor.Green)
         Aggiorna_Barra(Barra, 0, 100, 100, 100)

@@ -409,6 +409,8 @@ Partial Class Form_Gsm
         Me.Data_Utenti.Name = "Data_Utenti"
         Me.Data_Utenti.Size = New Size(560, 390)
         Me.Data_Utenti.TabIndex = 0
+        Me.Data_Utenti.AllowUserToAddRows = False
+        Me.Data_Utenti.ReadOnly = True
         Me.GroupBox18.Controls.Add(Me.Data_Utenti)
         Me.TabPage0.Controls.Add(Me.GroupBox_profili_database)
         Me.TabPage0.Controls.Add(Me.Group_profili_rx)

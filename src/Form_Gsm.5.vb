@@ -105,7 +105,7 @@ Errore:
         Else
             ' An empty grid first gets an "Installatore" row with extension 0 and an empty phone;
             ' it reaches the database with the first Update in the loop below.
-            If Data_Utenti.Rows.Count = 0 Then
+            If DatiDataSet.Personale.Rows.Count = 0 Then
                 ' inserimento 1 riga di territorio
                 Riga = DatiDataSet.Personale.NewRow
                 Riga("Intestazione") = "Installatore"

@@ -42,7 +42,7 @@ Public Class MappeTests
 
     Private Shared Sub Evento(c As Control, nome As String, e As EventArgs)
         c.Focus()
-        GetType(Control).GetMethod("On" & nome, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(c, {e})
+        c.GetType().GetMethod("On" & nome, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance, Nothing, {e.GetType()}, Nothing).Invoke(c, {e})
         Attendi(200)
     End Sub
 
@@ -53,57 +53,34 @@ Public Class MappeTests
         Try
             Risposta = MsgBoxResult.Yes
             Clic(f.Button_Nuovo_Nodo)
-            Clic(f.Controls("Pictur_nodo1"))
-            Clic(f.Button_Aggiorna)
-            Attendi(1000)
-            Dim m = Application.OpenForms.OfType(Of Form_Mappe)().Single()
-            Foto("m1")
-            Clic(m.Button_inserisci_nuove)
-            Foto("m2")
-            Dim riga = m.Lista_Periferiche.Rows.Cast(Of DataGridViewRow)().First(Function(r) CStr(r.Cells("Tipo").Value) = "REL-02")
-            m.Lista_Periferiche.CurrentCell = riga.Cells("Tipo")
-            Risposte.Enqueue("2")
-            Evento(m.Lista_Periferiche, "MouseClick", New MouseEventArgs(MouseButtons.Left, 1, 10, 10, 0))
-            Foto("m3")
-            log.Add(String.Join(",", New PerifericheTableAdapter().GetData().AsEnumerable().Select(Function(n) n("ID_Periferiche") & ":" & n("Nodo") & ":" & n("Numero") & ":" & n("Tipo") & ":" & n("Descrizione") & ":" & n("Attuatore"))))
-            Clic(m.Button_elenco)
-            Clic(m.Button_modifica_etichette)
-            Foto("m4")
-            log.Add(m.Lista_Comandi.Rows.Count.ToString())
-            Dim cella = m.Lista_Comandi.Rows.Cast(Of DataGridViewRow)().First(Function(r) CInt(r.Cells("Numero").Value) = 1).Cells("Descrizione")
-            m.Lista_Comandi.CurrentCell = cella
-            m.Lista_Comandi.BeginEdit(True)
-            m.Lista_Comandi.EditingControl.Text = "Luce sala da pranzo"
-            m.Lista_Comandi.EndEdit()
-            Clic(m.Button_salva_etichette)
-            log.Add(String.Join(",", New PerifericheTableAdapter().GetData().AsEnumerable().Select(Function(n) n("ID_Periferiche") & ":" & n("Descrizione"))))
-            Foto("m5")
-            Clic(m.Chiudi_elenco_perif)
-            Dim icona = m.Controls("Icona7")
-            Evento(icona, "MouseDown", New MouseEventArgs(MouseButtons.Left, 1, 5, 5, 0))
-            Foto("m6")
-            Clic(m.Button_Azioni)
-            Foto("m7")
-            m.Nodo_edit1.SelectedIndex = 0
+            Clic(f.Master_sede_1)
+            Clic(f.Button_Parametri)
+            log.Add(String.Join(",", f.TabControl_SET.TabPages.Cast(Of TabPage).Select(Function(t) t.Text)))
+            f.TabControl_SET.SelectedTab = f.TabPage6
+            Attendi(200)
+            Foto("w1")
+            f.Ip_posta1.Text = "192" : f.Ip_posta2.Text = "168" : f.Ip_posta3.Text = "1" : f.Ip_posta4.Text = "10"
+            f.Porta_posta.Text = "587"
+            f.User_posta.Text = "mario"
+            f.Pw_posta.Text = "segreta"
+            f.Mittente_posta.Text = "casa@example.org"
+            f.Chek_Notifiche_allarmi.Checked = True
+            f.Chek_Rele_Buzzer.Checked = True
+            log.Add(f.Nodo_edit1.Items.Count.ToString())
+            f.Nodo_edit1.SelectedIndex = 0
             Attendi(100)
-            log.Add(String.Join("|", m.Periferica_Edit1.Items.Cast(Of MTGCComboBoxItem)().Select(Function(x) x.Col1 & "/" & x.Col2 & "/" & x.Col3)))
-            m.Periferica_Edit1.SelectedIndex = 1
+            log.Add(String.Join("|", f.Periferica_Edit1.Items.Cast(Of MTGCComboBoxItem)().Select(Function(x) x.Col1 & "/" & x.Col2 & "/" & x.Col3)))
+            f.Periferica_Edit1.SelectedIndex = 0
             Attendi(100)
-            log.Add(String.Join("|", m.Dato_H_Edit1.Items.Cast(Of MTGCComboBoxItem)().Select(Function(x) x.Col1 & "/" & x.Col2 & "/" & x.Col3)))
-            m.Dato_H_Edit1.SelectedIndex = 0
+            log.Add(String.Join("|", f.Dato_H_Edit1.Items.Cast(Of MTGCComboBoxItem)().Select(Function(x) x.Col1 & "/" & x.Col2 & "/" & x.Col3)))
+            f.Dato_H_Edit1.SelectedIndex = 0
             Attendi(100)
-            log.Add(String.Join("|", m.Dato_L_Edit1.Items.Cast(Of MTGCComboBoxItem)().Select(Function(x) x.Col1 & "/" & x.Col2 & "/" & x.Col3)))
-            Foto("m8")
-            log.Add(String.Join(";", m.GroupBox_Inserisci_Azioni.Visible, m.GroupBox_Inserisci_Azioni.Location, m.Sal_Elim_Azione.CanSelect, m.Sal_Elim_Azione.Visible, m.Dato_L_Edit1.Enabled, m.Periferica_Edit1.Enabled, m.Dato_H_Edit1.Enabled, m.Nodo_edit1.SelectedIndex, m.Width))
-            Clic(m.Sal_Elim_Azione)
-            log.Add(String.Join(",", New AzioneTableAdapter().GetData().AsEnumerable().Select(Function(n) n("Nodo") & ":" & n("Periferica") & ":" & n("Dato_H") & ":" & n("Dato_L") & ":" & n("ID_Periferica"))))
-            Foto("m9")
-            log.Add(m.Messaggio.Text)
-            Clic(m.Chiudi_azioni)
-            Evento(m.Controls("Icona11"), "MouseDown", New MouseEventArgs(MouseButtons.Left, 1, 5, 5, 0))
-            Clic(m.Button_Elimina)
-            log.Add(String.Join(",", New PerifericheTableAdapter().GetData().AsEnumerable().Select(Function(n) n("ID_Periferiche") & ":" & n("Posizione_X"))))
-            Foto("m10")
+            log.Add(String.Join("|", f.Dato_L_Edit1.Items.Cast(Of MTGCComboBoxItem)().Select(Function(x) x.Col1 & "/" & x.Col2 & "/" & x.Col3)))
+            Foto("w2")
+            Clic(f.Button_salva_web)
+            log.Add(String.Join(":", New SediTableAdapter().GetData()(0).ItemArray))
+            log.Add(f.Messaggio.Text)
+            Foto("w3")
         Finally
             log.AddRange(Messaggi)
             File.WriteAllLines("/tmp/mj/msg.txt", log)
