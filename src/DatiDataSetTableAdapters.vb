@@ -405,10 +405,10 @@ Namespace DatiDataSetTableAdapters
             Return Me.Query("SELECT * FROM Personale" & PerInterno)
         End Function
 
-        '''<summary>The Telefono (as Cellulare) of every user whose number another user has too.</summary>
+        '''<summary>The Telefono (as Cellulare) of every user whose number another user has too; the placeholder "Telefono" of a new user is no number.</summary>
         Public Overridable Function ElencoReplicatoGsmGet() As Global.System.Data.DataTable
             Return QueryTable("SELECT Telefono AS Cellulare FROM Personale " & _
-                "WHERE Telefono IN (SELECT Telefono FROM Personale GROUP BY Telefono HAVING COUNT(*) > 1) ORDER BY Telefono, ID_Personale")
+                "WHERE Telefono IN (SELECT Telefono FROM Personale WHERE Telefono <> ? GROUP BY Telefono HAVING COUNT(*) > 1) ORDER BY Telefono, ID_Personale", "Telefono")
         End Function
 
         Public Overridable Function Elimina_utenti_Query() As Integer

@@ -218,22 +218,22 @@ LBL_Leggi:
                     riga("ID_Personale") = conta_telefoni
                     riga("Interno_Gsm") = conta_telefoni
 
-                    ' Offsets inside the block are: name at 2 + j*31 (12 bytes), phone at 14 +
-                    ' j*31 (16 bytes), admin flag at 30 + j*32, schedule index at 31 + j*32. For
-                    ' the second record that is name 33..44, phone 45..60, flag 62, schedule 63.
+                    ' Offsets inside the block are: name at 2 + j*32 (12 bytes), phone at 14 +
+                    ' j*32 (16 bytes), admin flag at 30 + j*32, schedule index at 31 + j*32. For
+                    ' the second record that is name 34..45, phone 46..61, flag 62, schedule 63.
                     ' Bytes outside 32..122, and the filler 255, are left out of the name.
                     For z = 0 To 11
-                        If Var_instring(2 + z + (j * 31)) = 255 Then
+                        If Var_instring(2 + z + (j * 32)) = 255 Then
                             Num_tel_int += 1
                         Else
-                            If (Var_instring(2 + z + (j * 31)) > 31) And (Var_instring(2 + z + (j * 31)) < 123) Then
-                                Num_tel = Num_tel + Chr(Var_instring(2 + z + (j * 31)))
+                            If (Var_instring(2 + z + (j * 32)) > 31) And (Var_instring(2 + z + (j * 32)) < 123) Then
+                                Num_tel = Num_tel + Chr(Var_instring(2 + z + (j * 32)))
                             Else
                                 Num_tel_int += 1
                             End If
                         End If
                     Next
-                    If Orario = 0 Then
+                    If Num_tel_int = 12 Then
                         If conta_telefoni = 0 Then
                             riga("Intestazione") = "Installatore"
                         Else
@@ -246,17 +246,17 @@ LBL_Leggi:
                     Num_tel = ""
                     Orario = 0
                     For z = 0 To 15
-                        If Var_instring(14 + z + (j * 31)) = 255 Then
+                        If Var_instring(14 + z + (j * 32)) = 255 Then
                             Orario += 1
                         Else
-                            If (Var_instring(14 + z + (j * 31)) >= 48) And (Var_instring(14 + z + (j * 31)) <= 58) Then
-                                Num_tel = Num_tel + Chr(Var_instring(14 + z + (j * 31)))
+                            If (Var_instring(14 + z + (j * 32)) >= 48) And (Var_instring(14 + z + (j * 32)) <= 58) Then
+                                Num_tel = Num_tel + Chr(Var_instring(14 + z + (j * 32)))
                             Else
                                 Orario += 1
                             End If
                         End If
                     Next
-                    If Orario = 0 Then
+                    If Orario = 16 And conta_telefoni > 0 Then
                         riga("Telefono") = "Telefono"
                     Else
                         riga("Telefono") = Num_tel

@@ -444,6 +444,7 @@ Partial Class Form_Gsm
         Me.Sicurezza_settori_tab.Name = "Sicurezza_settori_tab"
         Me.Sicurezza_settori_tab.Size = New Size(260, 130)
         Me.Sicurezza_settori_tab.TabIndex = 0
+        Me.Sicurezza_settori_tab.AllowUserToAddRows = False
         Me.Picture_profilo_S1 = New System.Windows.Forms.PictureBox()
         Me.Picture_profilo_S1.Location = New Point(6, 154)
         Me.Picture_profilo_S1.Name = "Picture_profilo_S1"

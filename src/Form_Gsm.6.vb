@@ -284,7 +284,6 @@ Fine:
             tabella_tip_comb = PersonaleTableAdapter.UtentiRotoloGsm_GetBy
             tabella_admin = PersonaleTableAdapter.Utenti_AdminGetDataBy
 
-            AddHandler Data_Utenti.CellValueChanged, AddressOf Me.Data_Utenti_CellValueChanged
             AddHandler Data_Utenti.CurrentCellChanged, AddressOf Me.Data_Utenti_CurrentCellChanged
             ' cancello le intestazioni degli amministratori prima del riempimento 
             For h = 0 To 7

@@ -70,8 +70,6 @@ Partial Public Class Form_Gsm
                     Me.tabella_utenti = Me.PersonaleTableAdapter.Utenti_Gsm_GetDataBy()
                     Me.Utenti.DataSource = Me.tabella_utenti
                     Me.Data_Utenti.DataSource = Me.Utenti
-                    AddHandler Data_Utenti.CellValueChanged, AddressOf Data_Utenti_CellValueChanged
-                    AddHandler Data_Utenti.CurrentCellChanged, AddressOf Data_Utenti_CurrentCellChanged
                     ' The recipient list is reloaded after the delete so that the removed contact
                     ' no longer appears in any of the 64 combos.
                     Tabella_tel = PersonaleTableAdapter.UtentiRotoloGsm_GetBy()

@@ -42,7 +42,7 @@ Partial Public Class Form_Mappe
         Azioni = AzioneTableAdapter.Azioni_della_Periferica(Periferiche_row.ID_Periferiche)
 
         'carica i rotoli 
-        Source_azione.DataSource = NodoTableAdapter.Get_Nodi_Esistenti()(Master_sede)
+        Source_azione.DataSource = NodoTableAdapter.Nodi_appartine_sede_GetDataBy(Master_sede)
         ' The handlers are detached so that setting SelectedIndex below does not run them and
         ' reload the combos mid-setup. They are attached again once all four combos are filled.
         RemoveHandler Nodo_edit1.SelectedIndexChanged, AddressOf Nodo_edit1_SelectedIndexChanged

@@ -53,6 +53,7 @@ Partial Public Class Form_MappeNodi
                     End If
                 End If
             End If
+            If Len(Text_sede_master.Text) > 0 Then DatiDataSet.Sedi.Rows(posizione).Item("Sede") = Text_sede_master.Text
             ' An empty text box is stored as DBNull rather than as an empty string, and the same
             ' rule applies to each optional text field below.
             If Len(Porta_posta.Text) > 0 Then

@@ -266,6 +266,7 @@ Errore:
                                 End If
                                 If Not IsDBNull(tab_periferiche.Rows(miaPeriferica).Item("Numero")) Then riga_peri.Item("Numero") = tab_periferiche.Rows(miaPeriferica).Item("Numero")
                                 If Not IsDBNull(tab_periferiche.Rows(miaPeriferica).Item("Classe")) Then riga_peri.Item("Classe") = tab_periferiche.Rows(miaPeriferica).Item("Classe")
+                                If Not IsDBNull(tab_periferiche.Rows(miaPeriferica).Item("Attuatore")) Then riga_peri.Item("Attuatore") = tab_periferiche.Rows(miaPeriferica).Item("Attuatore")
                                 If Not IsDBNull(tab_periferiche.Rows(miaPeriferica).Item("Posizione_X")) Then riga_peri.Item("Posizione_X") = tab_periferiche.Rows(miaPeriferica).Item("Posizione_X")
                                 If Not IsDBNull(tab_periferiche.Rows(miaPeriferica).Item("Posizione_Y")) Then riga_peri.Item("Posizione_y") = tab_periferiche.Rows(miaPeriferica).Item("Posizione_Y")
 

@@ -46,6 +46,46 @@ Public Class MappeTests
         Attendi(200)
     End Sub
 
+    ''' <summary>Runs apri, which opens a modal form whose type is named nome, and acts on that form from inside its modal loop; the form is closed afterwards if agisci left it open.</summary>
+    Private Shared Sub Modale(apri As Action, nome As String, agisci As Action(Of Form))
+        Dim errore As Runtime.ExceptionServices.ExceptionDispatchInfo = Nothing
+        Using attesa As New Timer With {.Interval = 100}
+            AddHandler attesa.Tick, Sub()
+                                        Dim d = Application.OpenForms.Cast(Of Form)().FirstOrDefault(Function(x) x.GetType().Name = nome AndAlso x.Visible)
+                                        If d Is Nothing Then Return
+                                        attesa.Stop()
+                                        Try
+                                            agisci(d)
+                                        Catch ex As Exception
+                                            errore = Runtime.ExceptionServices.ExceptionDispatchInfo.Capture(ex)
+                                        End Try
+                                        If Not d.IsDisposed Then d.Close()
+                                    End Sub
+            attesa.Start()
+            apri()
+        End Using
+        If errore IsNot Nothing Then errore.Throw()
+    End Sub
+
+    ''' <summary>Types file into the file dialog d that apri opens and presses its Save/Open button.</summary>
+    Private Shared Sub ScegliFile(apri As Action, d As FileDialog, file As String)
+        Modale(apri, "DialogForm", Sub(x)
+                                       Dim campo = Function(n As String) GetType(FileDialog).GetField(n, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(d)
+                                       CType(campo("fileNameComboBox"), ComboBox).Text = file
+                                       CType(campo("openSaveButton"), Button).PerformClick()
+                                   End Sub)
+    End Sub
+
+    Private Shared Function SqlX(comando As String) As String
+        Using p = Process.Start(New ProcessStartInfo("sqlite3", "Dati.mdb") With {.UseShellExecute = False, .RedirectStandardInput = True, .RedirectStandardOutput = True})
+            p.StandardInput.Write(comando)
+            p.StandardInput.Close()
+            Dim testo = p.StandardOutput.ReadToEnd()
+            p.WaitForExit()
+            Return testo
+        End Using
+    End Function
+
     <Fact>
     Public Sub Esplora()
         Dim f = Apri()
@@ -53,38 +93,20 @@ Public Class MappeTests
         Try
             Risposta = MsgBoxResult.Yes
             Clic(f.Button_Nuovo_Nodo)
-            Clic(f.Master_sede_1)
-            Clic(f.Button_Parametri)
-            log.Add(String.Join(",", f.TabControl_SET.TabPages.Cast(Of TabPage).Select(Function(t) t.Text)))
-            f.TabControl_SET.SelectedTab = f.TabPage6
-            Attendi(200)
-            Foto("w1")
-            f.Ip_posta1.Text = "192" : f.Ip_posta2.Text = "168" : f.Ip_posta3.Text = "1" : f.Ip_posta4.Text = "10"
-            f.Porta_posta.Text = "587"
-            f.User_posta.Text = "mario"
-            f.Pw_posta.Text = "segreta"
-            f.Mittente_posta.Text = "casa@example.org"
-            f.Chek_Notifiche_allarmi.Checked = True
-            f.Chek_Rele_Buzzer.Checked = True
-            log.Add(f.Nodo_edit1.Items.Count.ToString())
-            f.Nodo_edit1.SelectedIndex = 0
-            Attendi(100)
-            log.Add(String.Join("|", f.Periferica_Edit1.Items.Cast(Of MTGCComboBoxItem)().Select(Function(x) x.Col1 & "/" & x.Col2 & "/" & x.Col3)))
-            f.Periferica_Edit1.SelectedIndex = 0
-            Attendi(100)
-            log.Add(String.Join("|", f.Dato_H_Edit1.Items.Cast(Of MTGCComboBoxItem)().Select(Function(x) x.Col1 & "/" & x.Col2 & "/" & x.Col3)))
-            f.Dato_H_Edit1.SelectedIndex = 0
-            Attendi(100)
-            log.Add(String.Join("|", f.Dato_L_Edit1.Items.Cast(Of MTGCComboBoxItem)().Select(Function(x) x.Col1 & "/" & x.Col2 & "/" & x.Col3)))
-            Foto("w2")
-            Clic(f.Button_salva_web)
-            log.Add(String.Join(":", New SediTableAdapter().GetData()(0).ItemArray))
-            log.Add(f.Messaggio.Text)
-            Foto("w3")
+            Clic(f.Button_Nuovo_Nodo)
+            Sql("INSERT INTO Periferiche (Tipo,Numero,Descrizione,Nodo,Attuatore,Posizione_X,Posizione_Y) VALUES ('REL-02',1,'Luce',1,1,30,40),('REL-02-I1',3,'Tasto',1,1,226,40); INSERT INTO Azione (Nodo,Periferica,Dato_H,Dato_L,ID_Periferica) SELECT 1,1,'RL ON','',MAX(ID_Periferiche) FROM Periferiche; INSERT INTO Azione (Nodo,Periferica,Dato_H,Dato_L,ID_Periferica) SELECT 2,251,'RL OFF','',MAX(ID_Periferiche) FROM Periferiche;")
+            Clic(f.Controls("Pictur_nodo2"))
+            Risposte.Enqueue("Bagno")
+            Clic(f.Button_Clona)
+            f.Nodi_abilitati.SelectedIndex = 0
+            Attendi(300)
+            log.Add(String.Join(",", Nodi().Select(Function(n) n.ID_Nodo & ":" & n.Numero & ":" & n.Descrizione)))
+            log.Add(String.Join(" , ", New PerifericheTableAdapter().GetData().AsEnumerable().Select(Function(n) String.Join(":", n.ItemArray))))
+            log.Add(String.Join(" , ", New AzioneTableAdapter().GetData().AsEnumerable().Select(Function(n) String.Join(":", n.ItemArray))))
+            log.Add(f.Controls("Etichetta_nodo2").Text)
         Finally
             log.AddRange(Messaggi)
             File.WriteAllLines("/tmp/mj/msg.txt", log)
-            For Each x In Application.OpenForms.OfType(Of Form_Mappe)().ToList() : x.Dispose() : Next
             f.Dispose()
         End Try
     End Sub

@@ -5,7 +5,7 @@ Public Class Master
     Inherits Famiglia
 
     Private ReadOnly lan As Boolean
-    Private ReadOnly memoria As Byte() = Enumerable.Repeat(CByte(&HFF), &H10000).ToArray()
+    Private ReadOnly proprio As New Scheda ' the master's own memory
     Private ReadOnly storico As Byte() = Enumerable.Repeat(CByte(&HFF), 125 * 64).ToArray()
     Private ReadOnly orologio(6) As Byte
     Private ReadOnly nodi As New Dictionary(Of Integer, Scheda)
@@ -29,8 +29,8 @@ Public Class Master
     Private Function Esegui(f As Byte()) As Byte()
         Dim indirizzo = If(f.Length > 5, f(4) * 256 + f(5), 0)
         Select Case f(3)
-            Case &H55 : Return Risposta(67, 2, memoria.Skip(indirizzo).Take(64))
-            Case &H50 : Array.Copy(f, 6, memoria, indirizzo, f.Length - 6) : Return Risposta(3)
+            Case &H55 : Return Risposta(67, 2, proprio.Leggi(indirizzo, 64))
+            Case &H50 : proprio.Scrivi(indirizzo, f, 6, f.Length - 6) : Return Risposta(3)
             Case &H64, &H69 ' clock [sec?, min, hour, weekday, day, month, year]
                 If f(3) = &H69 Then Array.Copy(f, 4, orologio, 0, 7)
                 Return Risposta(11, 3, orologio)
@@ -49,10 +49,10 @@ Public Class Master
                 Next
                 Return Risposta(9, 7, {CByte(&HC8)})
             Case &H6E ' [node, 1E status | 0A command, node, peripheral, H, L]
-                If f(5) = &H1E Then Return If(Nodo(f(4)).Stato(f(7)) Is Nothing, Nothing, Risposta(8, 2, Nodo(f(4)).Stato(f(7))))
-                Dim prima = Nodo(f(4)).Uscite
-                Nodo(f(4)).Comanda(f(7), f(8), f(9))
-                If Nodo(f(4)).Uscite <> prima Then Registra(f(4))
+                Dim n = Nodo(f(4)), prima = n.Uscite
+                If f(5) = &H1E Then Return If(n.Stato(f(7)) Is Nothing, Nothing, Risposta(8, 2, n.Stato(f(7))))
+                n.Comanda(f(7), f(8), f(9))
+                If n.Uscite <> prima Then Registra(f(4))
                 Return Risposta(3)
             Case &HC8 : Return Risposta(38, 5, Nodo(f(4)).Centrale(f(5), True)) ' alarm unit status [node, peripheral, FA, FF]
             Case &HD2 : Return Risposta(9, 7, {CByte(&HC8)}) ' alarm unit user code
