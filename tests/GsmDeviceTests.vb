@@ -53,8 +53,13 @@ Public Class GsmDeviceTests
 
     Private Shared Sub Clic(c As Control)
         Vai(c)
-        CType(c, Object).PerformClick()
+        If TypeOf c Is IButtonControl Then CType(c, IButtonControl).PerformClick() Else Evento(c, "OnClick", EventArgs.Empty)
         Attendi(50)
+    End Sub
+
+    ''' <summary>Raises a control's event as the user's mouse or keyboard would (its On... method).</summary>
+    Private Shared Sub Evento(c As Control, nome As String, e As EventArgs)
+        c.GetType().GetMethod(nome, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance, Nothing, {e.GetType()}, Nothing).Invoke(c, {e})
     End Sub
 
     ''' <summary>The first device job with no link shows the port list; picking the module connects.</summary>
@@ -98,9 +103,8 @@ Public Class GsmDeviceTests
         Clic(f.Button_RS232)
         Assert.Equal(Color.Red, f.Button_RS232.BackColor)
         Assert.False(f.GroupBox_gestori.Enabled)
-        Dim tasto = GetType(Control).GetMethod("OnKeyPress", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
         For Each c In "AT+CSQ" & vbCr
-            tasto.Invoke(f.Terminale, {New KeyPressEventArgs(c)})
+            Evento(f.Terminale, "OnKeyPress", New KeyPressEventArgs(c))
         Next
         Attendi(1000, Function() f.Terminale.Text.Contains("OK"))
         Assert.Equal("AT+CSQ" & vbCr, Testo("COM7"))
@@ -236,6 +240,7 @@ Public Class GsmDeviceTests
         Clic(f.Button_modifica_utenti)
         Cella(3, "Intestazione", "Cambiato")
         Clic(f.Tasto_salva)
+        Risposta = MsgBoxResult.No ' read without saving a project first
         Clic(f.Button_Utenti_rx)
         Assert.Equal(scritti, Tabelle())
         Dim indirizzi = Ricevuti("COM7").Select(Function(r) r.Substring(0, 17)).ToArray()
@@ -318,6 +323,7 @@ Public Class GsmDeviceTests
         Attendi(3000, Function() f.FoniaText1_1.Text <> "")
         Assert.Equal("Cancello", f.FoniaText1_1.Text)
         Risposta = MsgBoxResult.Yes
+        File.WriteAllText("/tmp/gsm_voce0.txt", f.Button_play1_1.CanSelect & " " & f.Button_play1_1.Enabled & " " & f.Button_play1_1.Visible & " " & String.Join(vbLf, Messaggi) & f.Messaggio.Text & " " & stati_off_line & Serial_temp(0))
         Clic(f.Button_play1_1)
         Clic(f.Button_play1_1)
         File.WriteAllText("/tmp/gsm_voce.txt", String.Join(vbLf, File.ReadAllLines("COM7.log").Select(Function(r) Left(r, 60))) & vbLf & f.Messaggio.Text & vbLf & String.Join(vbLf, Messaggi))
@@ -357,8 +363,8 @@ Public Class GsmDeviceTests
         FermaDispositivo(modulo)
 
         ' A module that answers each 3-byte frame with 2 bytes.
-        File.WriteAllLines("COM7.wmi", {"USB Serial Port (COM7)", "FTDIBUS\VID_0403+PID_6001+GS0001A\0000"})
-        modulo = Process.Start(New ProcessStartInfo("socat", "PTY,link=COM7,raw,echo=0 SYSTEM:'while head -c 3 >/dev/null; do sleep 0.05; printf \\310\\005; done'") With {.UseShellExecute = False, .RedirectStandardInput = True})
+        File.WriteAllText("corto.sh", "while head -c 3 >/dev/null; do sleep 0.05; printf '\310\005'; done")
+        modulo = Process.Start(New ProcessStartInfo("socat", "PTY,link=COM7,raw,echo=0 EXEC:""sh corto.sh""") With {.UseShellExecute = False, .RedirectStandardInput = True})
         Attendi(2000, Function() File.Exists("COM7"))
         f.Messaggio.Text = ""
         Clic(f.Orario_gsm)

@@ -16,10 +16,17 @@ Public Class GsmTests
         Next
     End Sub
 
+    ''' <summary>The InputBox answerers of the other test classes (their shared Timers), paused while this class runs: two answerers race for the same box.</summary>
+    Private ReadOnly Fermati As List(Of Timer) = GetType(GsmTests).Assembly.GetTypes().Where(Function(t) t IsNot GetType(GsmTests) AndAlso t IsNot GetType(TestSupport)).
+        SelectMany(Function(t) t.GetFields(Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Static)).Where(Function(c) c.FieldType Is GetType(Timer)).
+        Select(Function(c) CType(c.GetValue(Nothing), Timer)).Where(Function(t) t IsNot Nothing AndAlso t.Enabled).ToList()
+
     Private Sub Apri(modo As String)
         FreshFolder()
         Risposte.Clear()
-        If Dialoghi Is Nothing Then Dialoghi = New Timer With {.Interval = 50, .Enabled = True}
+        If Dialoghi Is Nothing Then Dialoghi = New Timer With {.Interval = 50}
+        Dialoghi.Enabled = True
+        Fermati.ForEach(Sub(t) t.Enabled = False)
         Riapri(modo)
     End Sub
 
@@ -35,6 +42,8 @@ Public Class GsmTests
 
     Public Sub Dispose() Implements IDisposable.Dispose
         f.Dispose()
+        Dialoghi.Enabled = False
+        Fermati.ForEach(Sub(t) t.Enabled = True)
     End Sub
 
     Private Shared Function Personale() As DatiDataSet.PersonaleDataTable
