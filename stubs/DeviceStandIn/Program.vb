@@ -54,7 +54,7 @@ Module Program
             If risposta IsNot Nothing Then
                 Registra("<", frame)
                 If risposta.Length > 0 Then Registra(">", risposta)
-                Thread.Sleep(10) ' a device's turnaround: the program empties its input right after writing
+                Thread.Sleep(25) ' a device's turnaround: the program empties its input right after writing
                 uscita.Write(risposta, 0, risposta.Length)
                 uscita.Flush()
                 frame.Clear()
