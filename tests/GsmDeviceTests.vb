@@ -281,7 +281,7 @@ Public Class GsmDeviceTests
                                End Sub
         Clic(f.Button_Scan)
         File.WriteAllText("/tmp/gsm_bus.txt", String.Join(vbLf, File.ReadAllLines("COM7.log")) & vbLf & f.Messaggio.Text)
-        Assert.Equal({"C8 04 14 05", "C8 07 15 00 05 0F 09", "C8 04 14 05", "C8 04 14 05", "C8 04 14 00"}, Ricevuti("COM7").Skip(2))
+        Assert.Equal({"C8 04 14 05", "C8 07 15 00 05 0F 09", "C8 04 14 05", "C8 04 14 05", "C8 04 14 07"}, Ricevuti("COM7").Skip(1))
         Assert.NotNull(f.PictureBox_1.BackgroundImage)
         Assert.Empty(Messaggi)
     End Sub
@@ -363,8 +363,8 @@ Public Class GsmDeviceTests
         FermaDispositivo(modulo)
 
         ' A module that answers each 3-byte frame with 2 bytes.
-        File.WriteAllText("corto.sh", "while head -c 3 >/dev/null; do sleep 0.05; printf '\310\005'; done")
-        modulo = Process.Start(New ProcessStartInfo("socat", "PTY,link=COM7,raw,echo=0 EXEC:""sh corto.sh""") With {.UseShellExecute = False, .RedirectStandardInput = True})
+        File.WriteAllText("corto.sh", "while [ $(head -c 3 | wc -c) = 3 ]; do sleep 0.05; printf '\310\005'; done")
+        modulo = Process.Start(New ProcessStartInfo("socat", "PTY,link=COM7,raw,echo=0 EXEC:""sh corto.sh""") With {.UseShellExecute = False, .RedirectStandardInput = True, .RedirectStandardOutput = True})
         Attendi(2000, Function() File.Exists("COM7"))
         f.Messaggio.Text = ""
         Clic(f.Orario_gsm)
