@@ -154,9 +154,9 @@ errore:
             Aggiorna_Barra(Barra, 0, 100, letti_LO, 3)
         Next
 
-        ' This is the progress bar total. RIFF size + 8 is the file length, and subtracting 44
-        ' removes the header. For example, 256000 gives 255964.
-        dimensione_file = dimensione_file + 8 - 44
+        ' This is the progress bar total. RIFF size + 8 is the file length; the count below goes
+        ' on from letti_LO (4, left by the erase loop) over the whole file, header included.
+        dimensione_file = dimensione_file + 8 + letti_LO
         flash = reader.ReadBytes(256)
         caratteri = 0
         ' 256 does not fit in a Byte, so a full first block is sent as 0. Only a file shorter than

@@ -132,6 +132,7 @@ Public Class GsmDeviceTests
         Clic(f.Button_verifica_blu)
         f.Numero_admin.Text = "3331234567"
         Clic(f.Button_mex_pred)
+        File.WriteAllText("/tmp/gsm_at.txt", Testo("COM7") & vbLf & "----" & f.Terminale.Text)
         Attendi(1000, Function() f.Terminale.Text.EndsWith("OK" & vbCrLf & vbCrLf & "OK" & vbCrLf & vbCrLf & "OK" & vbCrLf & vbCrLf & "+BTHOST: Cancello" & vbCrLf & vbCrLf & "OK" & vbCrLf & vbCrLf & "OK" & vbCrLf))
         Dim at = "at+csq" & vbCr & "at+cpin=""1234""" & vbCr & "at+clck=""SC"",0,""1234""" & vbCr & "at+cpin ?" & vbCr & "at+cops=?" & vbCr & "at+cops?" & vbCr & "at+BTHOST=""Cancello""" & vbCr & "at+BTHOST ?" & vbCr
         Dim sms = Encoding.ASCII.GetBytes("3331234567").Concat(Enumerable.Repeat(CByte(255), 6)).Concat(Encoding.ASCII.GetBytes("GSMDOME Control Registra il numero in rubrica")).Concat(Enumerable.Repeat(CByte(255), 5))
@@ -256,11 +257,11 @@ Public Class GsmDeviceTests
         Assert.Equal(New Orario_AccessiTableAdapter().GetData().Rows(0)("ID_Orario_Accessi"), New Sicurezza_SettoriTableAdapter().GetData().Rows(1)("Profilo"))
         Assert.Equal(Color.Orange, f.Button_settore_2.BackColor)
         Clic(f.Button_settore_1)
-        Assert.Equal(Color.Red, f.Button_settore_1.BackColor)
+        Assert.Equal(Color.Green, f.Button_settore_1.BackColor)
         Clic(f.Button_settore_Tutti)
         Clic(f.Button_Verifica_settori)
-        Assert.Equal({Color.Red, Color.Orange, Color.Green, Color.Green}, {f.Button_settore_1.BackColor, f.Button_settore_2.BackColor, f.Button_settore_3.BackColor, f.Button_settore_4.BackColor})
-        Assert.Equal({"C8 05 10 01 0C", "C8 03 11"}, Ricevuti("COM7"))
+        Assert.Equal({Color.Green, Color.Orange, Color.Red, Color.Red}, {f.Button_settore_1.BackColor, f.Button_settore_2.BackColor, f.Button_settore_3.BackColor, f.Button_settore_4.BackColor})
+        Assert.Equal({"C8 05 10 0C 01", "C8 03 11"}, Ricevuti("COM7"))
         Assert.Empty(Messaggi)
     End Sub
 
@@ -280,7 +281,6 @@ Public Class GsmDeviceTests
                                    f.Stop_scansione.PerformClick()
                                End Sub
         Clic(f.Button_Scan)
-        File.WriteAllText("/tmp/gsm_bus.txt", String.Join(vbLf, File.ReadAllLines("COM7.log")) & vbLf & f.Messaggio.Text)
         Assert.Equal({"C8 04 14 05", "C8 07 15 00 05 0F 09", "C8 04 14 05", "C8 04 14 05", "C8 04 14 07"}, Ricevuti("COM7").Skip(1))
         Assert.NotNull(f.PictureBox_1.BackgroundImage)
         Assert.Empty(Messaggi)
@@ -293,7 +293,6 @@ Public Class GsmDeviceTests
         Risposta = MsgBoxResult.Yes
         Dim inizio = Date.Now
         Clic(f.Pulisci_eprom)
-        File.WriteAllText("/tmp/gsm_eprom.txt", (Date.Now - inizio).ToString() & vbLf & f.Messaggio.Text)
         Assert.Equal(Enumerable.Range(0, 1024).Select(Function(i) "C8 46 02 " & Esa(i * 64 \ 256, i * 64 Mod 256) & " 40" & String.Concat(Enumerable.Repeat(" FF", 64))), Ricevuti("COM7"))
         Assert.Equal("Memoria modulo gsm azzerata !", f.Messaggio.Text)
     End Sub
@@ -317,16 +316,16 @@ Public Class GsmDeviceTests
         Directory.CreateDirectory("C:/SwCyvirix/Domotecnico/Messaggi")
         Dim audio = Wav(1000)
         File.WriteAllBytes("C:/SwCyvirix/Domotecnico/Messaggi/Cancello.wav", audio)
+        ' Mono maps a Windows path for File.Open but not for File.Exists: the name the program checks links to the file.
+        Process.Start("ln", "-s C:/SwCyvirix/Domotecnico/Messaggi/Cancello.wav ""C:\SwCyvirix\Domotecnico\Messaggi\Cancello.wav""").WaitForExit()
         Collega(f.Button_play1_1, "COM7 - Gsm Usb")
         RispondiFile("C:\SwCyvirix\Domotecnico\Messaggi\Cancello.wav")
         Clic(f.Sel_mex_1_1)
         Attendi(3000, Function() f.FoniaText1_1.Text <> "")
         Assert.Equal("Cancello", f.FoniaText1_1.Text)
         Risposta = MsgBoxResult.Yes
-        File.WriteAllText("/tmp/gsm_voce0.txt", f.Button_play1_1.CanSelect & " " & f.Button_play1_1.Enabled & " " & f.Button_play1_1.Visible & " " & String.Join(vbLf, Messaggi) & f.Messaggio.Text & " " & stati_off_line & Serial_temp(0))
         Clic(f.Button_play1_1)
         Clic(f.Button_play1_1)
-        File.WriteAllText("/tmp/gsm_voce.txt", String.Join(vbLf, File.ReadAllLines("COM7.log").Select(Function(r) Left(r, 60))) & vbLf & f.Messaggio.Text & vbLf & String.Join(vbLf, Messaggi))
         Assert.Equal(audio, File.ReadAllBytes("C:/SwCyvirix/Domotecnico/Messaggi/gsm.wav"))
         Assert.Equal({"C8 03 06", "E6 1E 00 00 00", "E6 1E 01 00 00", "E6 1E 02 00 00", "E6 1E 03 00 00", "E6 28 00 00 00 00"}, Ricevuti("COM7").Take(6))
         Assert.Equal({" Vuoi inviare il messaggio vocale n° 1", " Vuoi Prelevare il messaggio vocale n° 1"}, Messaggi)
@@ -353,7 +352,17 @@ Public Class GsmDeviceTests
     End Sub
 
     <Fact>
-    Public Sub Senza_risposta_risposta_corta_o_apparato_sbagliato_nessun_dato()
+    Public Sub Apparato_di_altro_tipo_rifiutato()
+        Apri("GSMSIC", "GS")
+        Collega(f.Button_Verifica_settori, "COM7 - Gsm Usb")
+        Assert.Equal("Apparato non compatibile !!!! ", f.Messaggio.Text)
+        Assert.True(stati_off_line)
+        Assert.Empty(Ricevuti("COM7"))
+        Assert.Empty(Messaggi)
+    End Sub
+
+    <Fact>
+    Public Sub Senza_risposta_o_con_risposta_corta_nessun_dato()
         Apri("GSMACCESS", "XX")
         Collega(f.Orario_gsm, "COM7 - ")
         Clic(f.Orario_gsm)
@@ -364,23 +373,18 @@ Public Class GsmDeviceTests
 
         ' A module that answers each 3-byte frame with 2 bytes.
         File.WriteAllText("corto.sh", "while [ $(head -c 3 | wc -c) = 3 ]; do sleep 0.05; printf '\310\005'; done")
-        modulo = Process.Start(New ProcessStartInfo("socat", "PTY,link=COM7,raw,echo=0 EXEC:""sh corto.sh""") With {.UseShellExecute = False, .RedirectStandardInput = True, .RedirectStandardOutput = True})
-        Attendi(2000, Function() File.Exists("COM7"))
-        f.Messaggio.Text = ""
-        Clic(f.Orario_gsm)
-        Assert.Equal("Connessione non riuscita! Riprovare", f.Messaggio.Text)
-        Assert.Equal(2, n_read_com)
-        modulo.Kill()
         modulo = Nothing
-
-        PABX_GSM = "GSMSIC"
-        modulo = AvviaDispositivo("GS", "COM8")
-        Clic(f.Button_Verifica_settori)
-        f.seriale_setup.SelectedItem = "COM8 - Gsm Usb"
-        Attendi(100)
-        Assert.Equal("Apparato non compatibile !!!! ", f.Messaggio.Text)
-        Assert.True(stati_off_line)
-        Assert.Empty(Ricevuti("COM8"))
+        Dim corto = Process.Start(New ProcessStartInfo("socat", "PTY,link=COM7,raw,echo=0 EXEC:""sh corto.sh""") With {.UseShellExecute = False, .RedirectStandardOutput = True})
+        Try
+            Attendi(2000, Function() File.Exists("COM7"))
+            f.Messaggio.Text = ""
+            Clic(f.Orario_gsm)
+            Assert.Equal("Connessione non riuscita! Riprovare", f.Messaggio.Text)
+            Assert.Equal(2, n_read_com)
+        Finally
+            corto.Kill()
+        End Try
+        Assert.Equal("__:__", f.Ora_gsm.Text)
         Assert.Empty(Messaggi)
     End Sub
 

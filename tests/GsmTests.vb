@@ -5,28 +5,9 @@ Public Class GsmTests
     Implements IDisposable
 
     Private f As Form_Gsm
-    Private Shared ReadOnly Risposte As New Queue(Of String)
-    Private Shared WithEvents Dialoghi As Timer
-
-    ''' <summary>Answers the InputBox (a plain Form with a TextBox) with the next text in Risposte.</summary>
-    Private Shared Sub Dialoghi_Tick(sender As Object, e As EventArgs) Handles Dialoghi.Tick
-        For Each d In Application.OpenForms.Cast(Of Form)().Where(Function(x) x.GetType() Is GetType(Form) AndAlso x.Controls.OfType(Of TextBox).Any()).ToList()
-            d.Controls.OfType(Of TextBox).First().Text = If(Risposte.Count > 0, Risposte.Dequeue(), "")
-            d.DialogResult = DialogResult.OK
-        Next
-    End Sub
-
-    ''' <summary>The InputBox answerers of the other test classes (their shared Timers), paused while this class runs: two answerers race for the same box.</summary>
-    Private ReadOnly Fermati As List(Of Timer) = GetType(GsmTests).Assembly.GetTypes().Where(Function(t) t IsNot GetType(GsmTests) AndAlso t IsNot GetType(TestSupport)).
-        SelectMany(Function(t) t.GetFields(Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Static)).Where(Function(c) c.FieldType Is GetType(Timer)).
-        Select(Function(c) CType(c.GetValue(Nothing), Timer)).Where(Function(t) t IsNot Nothing AndAlso t.Enabled).ToList()
 
     Private Sub Apri(modo As String)
         FreshFolder()
-        Risposte.Clear()
-        If Dialoghi Is Nothing Then Dialoghi = New Timer With {.Interval = 50}
-        Dialoghi.Enabled = True
-        Fermati.ForEach(Sub(t) t.Enabled = False)
         Riapri(modo)
     End Sub
 
@@ -42,8 +23,6 @@ Public Class GsmTests
 
     Public Sub Dispose() Implements IDisposable.Dispose
         f.Dispose()
-        Dialoghi.Enabled = False
-        Fermati.ForEach(Sub(t) t.Enabled = True)
     End Sub
 
     Private Shared Function Personale() As DatiDataSet.PersonaleDataTable
@@ -74,6 +53,15 @@ Public Class GsmTests
 
     Private Function Interni() As String()
         Return Personale().OrderBy(Function(r) Val(r.Interno_Gsm)).Select(Function(r) r.Interno_Gsm & " " & r.Intestazione & " " & If(r.IsTelefonoNull, "", r.Telefono)).ToArray()
+    End Function
+
+    Private Shared Function Ingresso(n As Integer) As DatiDataSet.Gsm_IngressiRow
+        Return New Gsm_IngressiTableAdapter().GetData()(n - 1)
+    End Function
+
+    ''' <summary>A text as the project file writes it: character codes, 255 for the unused places.</summary>
+    Private Shared Function Byte_file(testo As String, n As Integer) As String
+        Return String.Join("", testo.PadRight(n, ChrW(255)).Select(Function(c) AscW(c) & "^"))
     End Function
 
     Private Shared Function Nomi(schede As TabControl) As String()
@@ -115,6 +103,7 @@ Public Class GsmTests
         Nuovi(2)
         Assert.Equal({"0 Installatore ", "1 Gsm - 1 Telefono", "2 Gsm - 2 Telefono"}, Interni())
         Assert.Equal(3, f.Data_Utenti.Rows.Count)
+        Assert.True(f.Data_Utenti.ReadOnly)
 
         f.Button_modifica_utenti.PerformClick()
         Scrivi(1, "Telefono", "3331234567")
@@ -173,6 +162,7 @@ Public Class GsmTests
         Assert.Equal("Utente <0> Di stistema non puoi Eliminare !!!", f.Messaggio.Text)
         Assert.Equal(3, Personale().Count)
     End Sub
+
     <Fact>
     Public Sub Profili_orari_modificati_salvati_e_assegnati()
         Apri("GSMACCESS")
@@ -185,7 +175,7 @@ Public Class GsmTests
         Risposta = MsgBoxResult.Yes
         f.Tasto_salva_accessi.PerformClick()
         Dim profilo = New Orario_AccessiTableAdapter().GetData()(1)
-        Assert.Equal({"Uffici", "08:30", "18:00", "True"}, {profilo.Etichetta, Format(profilo.Lunedi_entrata, "HH:mm"), Format(profilo.Lunedi_uscita, "HH:mm"), CStr(IsDBNull(profilo("Martedi_entrata")))})
+        Assert.Equal({"Uffici", "08:30", "18:00", ""}, Valori(profilo, "Etichetta", "Lunedi_entrata", "Lunedi_uscita", "Martedi_entrata"))
         Assert.False(f.Tasto_salva_accessi.Visible)
         Assert.True(f.Lunedi_accessi_entrata.ReadOnly)
 
@@ -205,6 +195,7 @@ Public Class GsmTests
         Assert.Equal("Uffici", f.Data_Utenti.Rows(1).Cells("Etichetta").Value)
         Assert.Equal({"Vuoi salvare le modifiche?"}, Messaggi)
     End Sub
+
     <Fact>
     Public Sub Settori_nomi_e_profili()
         Apri("GSMSIC")
@@ -230,9 +221,6 @@ Public Class GsmTests
         Assert.Equal(Drawing.Color.Orange, f.Button_settore_2.BackColor)
         Assert.Empty(Messaggi)
     End Sub
-    Private Shared Function Ingresso(n As Integer) As DatiDataSet.Gsm_IngressiRow
-        Return New Gsm_IngressiTableAdapter().GetData()(n - 1)
-    End Function
 
     <Fact>
     Public Sub Ingressi_destinatari_e_messaggi_salvati_lasciando_il_gruppo()
@@ -273,6 +261,7 @@ Public Class GsmTests
         Assert.Equal({id(2), 0, id(1)}, {riga.Tel1, riga.Tel2, riga.Sms1})
         Assert.Empty(Messaggi)
     End Sub
+
     <Fact>
     Public Sub Uscite_messaggi_di_servizio_periferiche_e_azioni_interne()
         Apri("GSMSIC")
@@ -316,6 +305,7 @@ Public Class GsmTests
         Assert.Equal({"Scale", "LUCE", "2", "14"}, Valori(azione, "Nome_Out", "Messaggio", "Tipo", "Periferica"))
         Assert.Empty(Messaggi)
     End Sub
+
     <Fact>
     Public Sub Password_tastiere_tempi_e_gestore()
         Apri("GSMSIC")
@@ -356,6 +346,7 @@ Public Class GsmTests
         Assert.Equal({"Gsm - 1", "3331234567"}, {f.Textnomeam1.Text, f.Texttelam1.Text})
         Assert.Empty(Messaggi)
     End Sub
+
     <Fact>
     Public Sub Progetto_salvato_e_riaperto()
         Apri("GSMSIC")
@@ -404,11 +395,6 @@ Public Class GsmTests
         Assert.Equal(3, f.Data_Utenti.Rows.Count)
         Assert.Equal({"Vuoi salvare le modifiche?", "SALVA le modifiche?", "Attenzione !!!!! Vuoi Caricare una nuova configurazione ?"}, Messaggi)
     End Sub
-
-    ''' <summary>A text as the project file writes it: character codes, 255 for the unused places.</summary>
-    Private Shared Function Byte_file(testo As String, n As Integer) As String
-        Return String.Join("", testo.PadRight(n, ChrW(255)).Select(Function(c) AscW(c) & "^"))
-    End Function
 
     <Fact>
     Public Sub Database_azzerato_dopo_il_salvataggio_del_progetto()

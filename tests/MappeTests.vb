@@ -4,16 +4,11 @@ Imports WelneRen.DatiDataSetTableAdapters
 Public Class MappeTests
     Implements IDisposable
 
-    ''' <summary>The texts typed into the next InputBoxes.</summary>
-    Private Shared ReadOnly Risposte As New Queue(Of String)
-    Private Shared WithEvents InputBoxes As Timer
     Private f As Form_MappeNodi
 
     Public Sub New()
         FreshFolder()
         Risposta = MsgBoxResult.Yes
-        Risposte.Clear()
-        If InputBoxes Is Nothing Then InputBoxes = New Timer With {.Interval = 50, .Enabled = True}
         Apri()
     End Sub
 
@@ -31,14 +26,6 @@ Public Class MappeTests
             m.Dispose()
         Next
         f.Dispose()
-    End Sub
-
-    ''' <summary>Answers an InputBox (Mono's is a plain Form with a TextBox) with the next text in Risposte.</summary>
-    Private Shared Sub InputBoxes_Tick(sender As Object, e As EventArgs) Handles InputBoxes.Tick
-        For Each d In Application.OpenForms.Cast(Of Form)().Where(Function(x) x.GetType() Is GetType(Form) AndAlso x.Controls.OfType(Of TextBox)().Any()).ToList()
-            d.Controls.OfType(Of TextBox)().First().Text = If(Risposte.Count > 0, Risposte.Dequeue(), "")
-            d.DialogResult = DialogResult.OK
-        Next
     End Sub
 
     ''' <summary>A user's click: the button takes the focus (several handlers read ActiveControl), then is clicked.</summary>

@@ -1,6 +1,6 @@
 <Assembly: CollectionBehavior(DisableTestParallelization:=True)>
 
-''' <summary>What every test starts from: a fresh Dati.mdb, made from src/Dati.sql, and the program's Resources folder, in a folder of its own that becomes the working directory, with the connection string that Form_Menu sets; message boxes answered and kept; device stand-ins.</summary>
+''' <summary>What every test starts from: a fresh Dati.mdb, made from src/Dati.sql, and the program's Resources folder, in a folder of its own that becomes the working directory, with the connection string that Form_Menu sets; message boxes and InputBoxes answered; device stand-ins.</summary>
 Public Module TestSupport
 
     Public ReadOnly SourceDir As String = Path.GetFullPath(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "../../../../src"))
@@ -9,6 +9,8 @@ Public Module TestSupport
     ''' <summary>The texts of the message boxes shown since FreshFolder, each answered with Risposta.</summary>
     Public ReadOnly Messaggi As New List(Of String)
     Public Risposta As MsgBoxResult = MsgBoxResult.Ok
+    ''' <summary>The texts typed into the next InputBoxes (Mono's InputBox is a plain Form with a TextBox); "" once they run out.</summary>
+    Public ReadOnly Risposte As New Queue(Of String)
     Private WithEvents Risponditore As Timer
 
     Public Function FreshFolder() As String
@@ -21,6 +23,7 @@ Public Module TestSupport
         WelneRen.My.MySettings.Default("DatiConnectionString") = "Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & folder & "\Dati.mdb;Jet OLEDB:Database Password=DB_PASSWORD_PLACEHOLDER"
         Messaggi.Clear()
         Risposta = MsgBoxResult.Ok
+        Risposte.Clear()
         If Risponditore IsNot Nothing Then Risponditore.Dispose()
         Risponditore = New Timer With {.Interval = 50, .Enabled = True}
         Return folder
@@ -31,6 +34,10 @@ Public Module TestSupport
             Messaggi.Add(CStr(f.GetType().GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(f)))
             f.DialogResult = CType(Risposta, DialogResult)
             f.Close()
+        Next
+        For Each d In Application.OpenForms.Cast(Of Form)().Where(Function(x) x.GetType() Is GetType(Form) AndAlso x.Controls.OfType(Of TextBox)().Any()).ToList()
+            d.Controls.OfType(Of TextBox)().First().Text = If(Risposte.Count > 0, Risposte.Dequeue(), "")
+            d.DialogResult = DialogResult.OK
         Next
     End Sub
 
