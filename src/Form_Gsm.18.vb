@@ -92,7 +92,7 @@ Partial Public Class Form_Gsm
             'non consento operazioni di scrittura se è un TCP
             If (App = "ID-APP-SCRIVI" Or App = "ID-APP-LEGGI" Or App = "Invia_Audio_Gsm" Or App = "Preleva_Audio_Gsm" _
                Or App = "Sms-Test" Or App = "Sms-Cortesia" Or App = "Segnale" Or App = "Gestore-Rete" Or App = "Gestore-Usato" Or App = "Azzera-Eprom" Or App = "Sblocca-Pin" _
-               Or App = "Disabilita-Pin" Or App = "Verifica-Pin" Or App = "Assegna-ID") And Serial_temp(0) = "TCP" Then
+               Or App = "Disabilita-Pin" Or App = "Verifica-Pin" Or App = "Assegna-ID" Or App = "Verifica-NomeBT" Or App = "Associa-NomeBT") And Serial_temp(0) = "TCP" Then
                 MessaggioComunicazione("Operazione non Consentita da remoto !!!! ", True, True, 2000)
 
             Else

@@ -10,8 +10,6 @@ Public Class GsmDeviceTests
     Private f As Form_Gsm
     Private modulo As Process
     Private ReadOnly cultura As Globalization.CultureInfo = Threading.Thread.CurrentThread.CurrentCulture
-    Private Shared WithEvents Dialoghi As Timer
-    Private Shared numero As String
 
     ''' <summary>Opens the form in modo with a module of type tipo on COM7, on an Italian PC (the program writes and parses dd/MM/yyyy).</summary>
     Private Sub Apri(modo As String, tipo As String)
@@ -32,14 +30,6 @@ Public Class GsmDeviceTests
         f.Dispose()
         If modulo IsNot Nothing Then FermaDispositivo(modulo)
         Threading.Thread.CurrentThread.CurrentCulture = cultura
-    End Sub
-
-    ''' <summary>Answers the InputBox (a plain Form with a TextBox) with numero.</summary>
-    Private Shared Sub Dialoghi_Tick(sender As Object, e As EventArgs) Handles Dialoghi.Tick
-        For Each d In Application.OpenForms.Cast(Of Form)().Where(Function(x) x.GetType() Is GetType(Form) AndAlso x.Controls.OfType(Of TextBox).Any()).ToList()
-            d.Controls.OfType(Of TextBox).First().Text = numero
-            d.DialogResult = DialogResult.OK
-        Next
     End Sub
 
     ''' <summary>Goes to the tab that holds c.</summary>
@@ -132,9 +122,8 @@ Public Class GsmDeviceTests
         Clic(f.Button_verifica_blu)
         f.Numero_admin.Text = "3331234567"
         Clic(f.Button_mex_pred)
-        File.WriteAllText("/tmp/gsm_at.txt", Testo("COM7") & vbLf & "----" & f.Terminale.Text)
-        Attendi(1000, Function() f.Terminale.Text.EndsWith("OK" & vbCrLf & vbCrLf & "OK" & vbCrLf & vbCrLf & "OK" & vbCrLf & vbCrLf & "+BTHOST: Cancello" & vbCrLf & vbCrLf & "OK" & vbCrLf & vbCrLf & "OK" & vbCrLf))
         Dim at = "at+csq" & vbCr & "at+cpin=""1234""" & vbCr & "at+clck=""SC"",0,""1234""" & vbCr & "at+cpin ?" & vbCr & "at+cops=?" & vbCr & "at+cops?" & vbCr & "at+BTHOST=""Cancello""" & vbCr & "at+BTHOST ?" & vbCr
+        Attendi(5000, Function() Ricevuti("COM7").Length > at.Length AndAlso f.Terminale.Text.EndsWith("+BTHOST: Cancello" & vbCrLf & vbCrLf & "OK" & vbCrLf & vbCrLf & "OK" & vbCrLf))
         Dim sms = Encoding.ASCII.GetBytes("3331234567").Concat(Enumerable.Repeat(CByte(255), 6)).Concat(Encoding.ASCII.GetBytes("GSMDOME Control Registra il numero in rubrica")).Concat(Enumerable.Repeat(CByte(255), 5))
         Assert.Equal(at, Testo("COM7").Substring(0, at.Length))
         Assert.Equal("C8 45 03 " & Esa(sms.Select(Function(b) CInt(b)).ToArray()), String.Join(" ", Ricevuti("COM7").Skip(at.Length)))
@@ -197,8 +186,7 @@ Public Class GsmDeviceTests
     Public Sub Configurazione_scritta_e_riletta_uguale()
         Apri("GSMSIC", "AL")
         Collega(f.Scrivi_Profilo, "COM7 - GsmSic Usb")
-        Dialoghi = New Timer With {.Interval = 50, .Enabled = True}
-        numero = "2"
+        Risposte.Enqueue("2")
         Clic(f.Tasto_nuovo)
         Clic(f.Button_modifica_utenti)
         Cella(0, "Intestazione", "Portineria")
@@ -228,8 +216,7 @@ Public Class GsmDeviceTests
     Public Sub Utenti_scritti_selezionati_e_tutti_poi_riletti()
         Apri("GSMSIC", "AL")
         Collega(f.Button_invio_utenti_tutti, "COM7 - GsmSic Usb")
-        Dialoghi = New Timer With {.Interval = 50, .Enabled = True}
-        numero = "3"
+        Risposte.Enqueue("3")
         Clic(f.Tasto_nuovo)
         f.Data_Utenti.ClearSelection()
         f.Data_Utenti.Rows(1).Cells("Intestazione").Selected = True
@@ -291,7 +278,6 @@ Public Class GsmDeviceTests
         Apri("GSMACCESS", "GS")
         Collega(f.Pulisci_eprom, "COM7 - Gsm Usb")
         Risposta = MsgBoxResult.Yes
-        Dim inizio = Date.Now
         Clic(f.Pulisci_eprom)
         Assert.Equal(Enumerable.Range(0, 1024).Select(Function(i) "C8 46 02 " & Esa(i * 64 \ 256, i * 64 Mod 256) & " 40" & String.Concat(Enumerable.Repeat(" FF", 64))), Ricevuti("COM7"))
         Assert.Equal("Memoria modulo gsm azzerata !", f.Messaggio.Text)
@@ -398,10 +384,10 @@ Public Class GsmDeviceTests
         Attendi(2000, Function() f.Label_ID_nodo.Text = "App Remoto")
         Clic(f.Orario_gsm)
         Assert.Equal({"00.00", "00/00/2000"}, {f.Ora_gsm.Text, f.Data_gsm.Text})
-        For Each b In {f.Livello, f.Lista_Operatori, f.Button_verifica_blu}
+        For Each b In {f.Livello, f.Lista_Operatori, f.Button_verifica_blu, f.Button_RS232}
             f.Messaggio.Text = ""
             Clic(b)
-            Assert.Equal("Operazione non Consentita da remoto !!!! ", f.Messaggio.Text)
+            Assert.Equal(b.Name & " Operazione non Consentita da remoto !!!! ", b.Name & " " & f.Messaggio.Text)
         Next
         Assert.Equal({"C8 03 05"}, Ricevuti("tcp"))
         Assert.Empty(Messaggi)
