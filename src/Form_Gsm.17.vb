@@ -479,7 +479,7 @@ gestore_errore_connessione:
         If stati_off_line = 0 And Avvia_Stop_Test_Ingressi.Text = "Stop" Then Leggi_Ingresso_Analogico(6)
     End Sub
 
-    Private Sub Spia_7_on_Click(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub Spia_7_on_Click(ByVal sender As Object, ByVal e As EventArgs) Handles Spia_7_on.Click
         If stati_off_line = 0 And Avvia_Stop_Test_Ingressi.Text = "Stop" Then Leggi_Ingresso_Analogico(7)
     End Sub
 

@@ -610,7 +610,7 @@ L1:
     End Sub
 
 
-    Private Sub Button_Stop_Sistema_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button_Stop_Sistema_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button_Stop_Sistema.Click
         ' This only raises Stop_txrx. No code shown here clears it.
         Stop_txrx = True
     End Sub
