@@ -61,7 +61,7 @@ Public Class BusTests
     ''' <summary>Clicks a control whose handler looks at the active control.</summary>
     Private Shared Sub Clicca(c As Control)
         c.Select()
-        If TypeOf c Is Button Then CType(c, Button).PerformClick() Else GetType(Control).GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(c, {EventArgs.Empty})
+        If TypeOf c Is Button Then CType(c, Button).PerformClick() Else Evento(c, "OnClick", EventArgs.Empty)
         Attendi(100)
     End Sub
 
@@ -290,7 +290,7 @@ Public Class BusTests
     Private Shared Sub Icona(m As Form_Mappe, numero As Integer)
         Dim c = m.Controls("Icona" & New PerifericheTableAdapter().Periferiche_Presenti_Nodo_Numero(New NodoTableAdapter().RestituisceID_NODO("1"), numero).ToString())
         c.Select()
-        GetType(Control).GetMethod("OnMouseDown", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(c, {New MouseEventArgs(MouseButtons.Left, 1, 0, 0, 0)})
+        Evento(c, "OnMouseDown", New MouseEventArgs(MouseButtons.Left, 1, 0, 0, 0))
         Attendi(100)
     End Sub
 

@@ -47,11 +47,6 @@ Public Class GsmDeviceTests
         Attendi(50)
     End Sub
 
-    ''' <summary>Raises a control's event as the user's mouse or keyboard would (its On... method).</summary>
-    Private Shared Sub Evento(c As Control, nome As String, e As EventArgs)
-        c.GetType().GetMethod(nome, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance, Nothing, {e.GetType()}, Nothing).Invoke(c, {e})
-    End Sub
-
     ''' <summary>The first device job with no link shows the port list; picking the module connects.</summary>
     Private Sub Collega(b As Button, voce As String)
         Clic(b)
@@ -189,10 +184,10 @@ Public Class GsmDeviceTests
         Risposte.Enqueue("2")
         Clic(f.Tasto_nuovo)
         Clic(f.Button_modifica_utenti)
-        Cella(0, "Intestazione", "Portineria")
-        Cella(1, "Intestazione", "Cancello Garage")
-        Cella(1, "Telefono", "3331234567890123")
-        Cella(2, "Telefono", "0289123456")
+        ScriviCella(f.Data_Utenti, 0, "Intestazione", "Portineria")
+        ScriviCella(f.Data_Utenti, 1, "Intestazione", "Cancello Garage")
+        ScriviCella(f.Data_Utenti, 1, "Telefono", "3331234567890123")
+        ScriviCella(f.Data_Utenti, 2, "Telefono", "0289123456")
         Clic(f.Tasto_salva)
         Vai(f.Password_1)
         f.Password_1.Text = "123456"
@@ -226,7 +221,7 @@ Public Class GsmDeviceTests
         Clic(f.Button_invio_utenti_tutti)
         Dim scritti = Tabelle()
         Clic(f.Button_modifica_utenti)
-        Cella(3, "Intestazione", "Cambiato")
+        ScriviCella(f.Data_Utenti, 3, "Intestazione", "Cambiato")
         Clic(f.Tasto_salva)
         Risposta = MsgBoxResult.No ' read without saving a project first
         Clic(f.Button_Utenti_rx)
@@ -401,14 +396,6 @@ Public Class GsmDeviceTests
             Return m.ToArray()
         End Using
     End Function
-
-    ''' <summary>Types v into a cell of the user grid, as the user would.</summary>
-    Private Sub Cella(riga As Integer, colonna As String, v As String)
-        f.Data_Utenti.CurrentCell = f.Data_Utenti.Rows(riga).Cells(colonna)
-        f.Data_Utenti.BeginEdit(True)
-        f.Data_Utenti.EditingControl.Text = v
-        f.Data_Utenti.EndEdit()
-    End Sub
 
     ''' <summary>The tables the whole configuration holds; times as hh:mm (entry and exit: a module has no empty one, it reads back as 00:00).</summary>
     Private Shared Function Tabelle() As String

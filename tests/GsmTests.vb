@@ -34,19 +34,6 @@ Public Class GsmTests
         f.Tasto_nuovo.PerformClick()
     End Sub
 
-    ''' <summary>Types v into a cell of the user grid, as the user would.</summary>
-    Private Sub Scrivi(riga As Integer, colonna As String, v As String)
-        f.Data_Utenti.CurrentCell = f.Data_Utenti.Rows(riga).Cells(colonna)
-        f.Data_Utenti.BeginEdit(True)
-        f.Data_Utenti.EditingControl.Text = v
-        f.Data_Utenti.EndEdit()
-    End Sub
-
-    ''' <summary>Raises an event of c as the user's action would.</summary>
-    Private Shared Sub Evento(c As Control, metodo As String, e As EventArgs)
-        c.GetType().GetMethod(metodo, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(c, {e})
-    End Sub
-
     Private Shared Function Valori(riga As DataRow, ParamArray colonne() As String) As String()
         Return colonne.Select(Function(c) If(IsDBNull(riga(c)), "", If(TypeOf riga(c) Is Date, Format(riga(c), "HH:mm"), CStr(riga(c))))).ToArray()
     End Function
@@ -106,9 +93,9 @@ Public Class GsmTests
         Assert.True(f.Data_Utenti.ReadOnly)
 
         f.Button_modifica_utenti.PerformClick()
-        Scrivi(1, "Telefono", "3331234567")
-        Scrivi(1, "Intestazione", "Cancello Garage")
-        Scrivi(2, "Interno_Gsm", "7")
+        ScriviCella(f.Data_Utenti, 1, "Telefono", "3331234567")
+        ScriviCella(f.Data_Utenti, 1, "Intestazione", "Cancello Garage")
+        ScriviCella(f.Data_Utenti, 2, "Interno_Gsm", "7")
         f.Tasto_salva.PerformClick()
         Assert.Equal({"0 Installatore ", "1 Cancello Gar 3331234567", "7 Gsm - 2 Telefono"}, Interni())
         Assert.False(f.Tasto_salva.Visible)
@@ -133,7 +120,7 @@ Public Class GsmTests
         Assert.Equal("Max Utenti 8  Inseribili !!!", f.Messaggio.Text)
         Nuovi(3)
         f.Button_modifica_utenti.PerformClick()
-        Scrivi(1, "Telefono", "3331234567")
+        ScriviCella(f.Data_Utenti, 1, "Telefono", "3331234567")
         f.Tasto_salva.PerformClick()
         Risposta = MsgBoxResult.Yes
         f.Data_Utenti.CurrentCell = f.Data_Utenti.Rows(3).Cells("Intestazione")
@@ -141,17 +128,17 @@ Public Class GsmTests
 
         ' Each refused value is put back and the reason shown.
         f.Button_modifica_utenti.PerformClick()
-        Scrivi(2, "Telefono", "+39333")
+        ScriviCella(f.Data_Utenti, 2, "Telefono", "+39333")
         Assert.Equal("Il telefono non è scritto in un formato corretto!", f.Messaggio.Text)
-        Scrivi(2, "Telefono", "3331234567")
+        ScriviCella(f.Data_Utenti, 2, "Telefono", "3331234567")
         Assert.Equal("Il N.Telefonico esiste in elenco !!!", f.Messaggio.Text)
-        Scrivi(2, "Interno_Gsm", "1001")
+        ScriviCella(f.Data_Utenti, 2, "Interno_Gsm", "1001")
         Assert.Equal("Numero Interno non compreso tra 0 e 1000 !", f.Messaggio.Text)
-        Scrivi(2, "Interno_Gsm", "1")
+        ScriviCella(f.Data_Utenti, 2, "Interno_Gsm", "1")
         Assert.Equal("Numero Interno esistente in elenco!", f.Messaggio.Text)
         ' A number typed twice before saving passes the check against the archive; the save lists it.
-        Scrivi(0, "Telefono", "3330000000")
-        Scrivi(2, "Telefono", "3330000000")
+        ScriviCella(f.Data_Utenti, 0, "Telefono", "3330000000")
+        ScriviCella(f.Data_Utenti, 2, "Telefono", "3330000000")
         f.Tasto_salva.PerformClick()
         Assert.Equal({"0 Installatore 3330000000", "1 Gsm - 1 3331234567", "2 Gsm - 2 3330000000"}, Interni())
         Assert.Equal({"Vuoi eliminare dall'archivio Telefono-Gsm - 3 ? ?", "Telefoni replicati n° 2" & vbCr & "Tel. 3330000000" & vbCr & "Tel. 3330000000" & vbCr}, Messaggi)
@@ -333,7 +320,7 @@ Public Class GsmTests
         f.Movimenti.SelectedTab = f.TabPage0
         Nuovi(1)
         f.Button_modifica_utenti.PerformClick()
-        Scrivi(1, "Telefono", "3331234567")
+        ScriviCella(f.Data_Utenti, 1, "Telefono", "3331234567")
         f.Data_Utenti.Rows(1).Cells("Amministratore").Value = True
         f.Tasto_salva.PerformClick()
         f.Movimenti.SelectedTab = f.TabPage3
@@ -352,7 +339,7 @@ Public Class GsmTests
         Apri("GSMSIC")
         Nuovi(2)
         f.Button_modifica_utenti.PerformClick()
-        Scrivi(1, "Telefono", "3331234567")
+        ScriviCella(f.Data_Utenti, 1, "Telefono", "3331234567")
         f.Tasto_salva.PerformClick()
         f.Button_avanti_prof.PerformClick()
         f.Tasto_modifica_accessi.PerformClick()

@@ -38,7 +38,7 @@ Public Class MappeTests
     ''' <summary>Raises the mouse event nome (e.g. "MouseDown", "CellMouseClick") on c, focused first, as a click on it does.</summary>
     Private Shared Sub Evento(c As Control, nome As String, e As EventArgs)
         c.Focus()
-        c.GetType().GetMethod("On" & nome, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance, Nothing, {e.GetType()}, Nothing).Invoke(c, {e})
+        TestSupport.Evento(c, "On" & nome, e)
         Attendi(100)
     End Sub
 

@@ -80,6 +80,19 @@ Public Module TestSupport
                            End Sub
     End Sub
 
+    ''' <summary>Raises a control's event as the user's mouse or keyboard would, through its On... method (metodo).</summary>
+    Public Sub Evento(c As Control, metodo As String, e As EventArgs)
+        c.GetType().GetMethod(metodo, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance, Nothing, {e.GetType()}, Nothing).Invoke(c, {e})
+    End Sub
+
+    ''' <summary>Types v into a cell of a grid, as the user would.</summary>
+    Public Sub ScriviCella(griglia As DataGridView, riga As Integer, colonna As String, v As String)
+        griglia.CurrentCell = griglia.Rows(riga).Cells(colonna)
+        griglia.BeginEdit(True)
+        griglia.EditingControl.Text = v
+        griglia.EndEdit()
+    End Sub
+
     Public Sub Sql(comando As String)
         Using p = Process.Start(New ProcessStartInfo("sqlite3", "Dati.mdb """ & comando & """") With {.UseShellExecute = False})
             p.WaitForExit()
