@@ -678,7 +678,7 @@ err_:
         Resume fine_
     End Sub
 
-    Private Sub Immagine_nodo_Click(sender As Object, e As EventArgs)
+    Private Sub Immagine_nodo_Click(sender As Object, e As EventArgs) Handles Immagine_nodo.Click
         Chiudi_Connessioni()
     End Sub
 

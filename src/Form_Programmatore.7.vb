@@ -578,7 +578,7 @@ ERR_A:
         End If
       End If
       ' Reads the trailing date line written by Esporta_File and shows it as the backup name.
-      If aborto_caricamento Then
+      If Not aborto_caricamento Then
         Data_proget.Text = ""
         linea = file.ReadLine()
         Data_proget.Text = linea

@@ -67,6 +67,7 @@ Public Class ProgrammatoreTests
         Sql("DELETE FROM Impianti")
         RispondiFile("backup.txt")
         f.Button_Importa_file.PerformClick()
+        Assert.Equal("CardService-Backup " & righe(3), f.Label_progetto.Text)
         RispondiFile("backup.txt")
         f.Button_Importa_file.PerformClick()
         Dim riga = Impianti().Single()
@@ -93,6 +94,12 @@ Public Class ProgrammatoreTests
         Assert.True(porta_rs232.IsOpen)
         Assert.Equal("Programmatore", f.Label_ID_nodo.Text)
         Assert.False(f.seriale_setup.Visible)
+
+        ' The link image closes the link: the next job asks for the port again.
+        Evento(f.Immagine_nodo, "OnClick", EventArgs.Empty)
+        f.Programma_badge_leggi.PerformClick()
+        Assert.Equal("Nessun Apparato Selezionato !!! ", f.Messaggio.Text)
+        Assert.True(f.seriale_setup.Visible)
     End Sub
 
     <Fact>
