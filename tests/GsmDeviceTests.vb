@@ -94,6 +94,8 @@ Public Class GsmDeviceTests
         Attendi(1000, Function() f.Terminale.Text.Contains("OK"))
         Assert.Equal("AT+CSQ" & vbCr, Testo("COM7"))
         Assert.Equal(vbCrLf & "+CSQ: 20,0" & vbCrLf & vbCrLf & "OK" & vbCrLf, f.Terminale.Text)
+        FermaDispositivo(modulo) ' the module is unplugged with the terminal on: the program goes on
+        Attendi(300)
         Clic(f.Button_RS232)
         Assert.Equal(Color.Gray, f.Button_RS232.BackColor)
         Assert.True(f.GroupBox_gestori.Enabled)

@@ -33,7 +33,11 @@ Public Class SerialPort
     Private Sub Ascolta()
         Threading.Thread.Sleep(20)
         Do While ricezione IsNot Nothing
-            If IsOpen AndAlso BytesToRead > 0 Then RaiseEvent DataReceived(Me, Nothing)
+            Try
+                If IsOpen AndAlso BytesToRead > 0 Then RaiseEvent DataReceived(Me, Nothing)
+            Catch ex As IO.IOException ' the device went away: the poll ends, as .NET's event thread does
+                Exit Do
+            End Try
             Threading.Thread.Sleep(20)
         Loop
     End Sub
