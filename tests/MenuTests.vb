@@ -35,10 +35,18 @@ Public Class MenuTests
     Public Sub Senza_Dati_mdb_avvisa_e_si_chiude()
         FreshFolder()
         File.Delete("Dati.mdb")
-        Apri()
-        Attendi(300, Function() Messaggi.Count > 0)
+        ' Started as the program starts, with Form_Menu as the application's main form; still open after 3 s, it is closed here.
+        Dim aperto As Boolean
+        Dim t As New Timer With {.Interval = 3000, .Enabled = True}
+        AddHandler t.Tick, Sub()
+                               t.Dispose()
+                               aperto = True
+                               Application.OpenForms.Cast(Of Form)().ToList().ForEach(Sub(x) x.Close())
+                           End Sub
+        Call New WelneRen.My.MyApplication().Run({})
+        t.Dispose()
         Assert.Equal({"File non Trovato !!!"}, Messaggi)
-        Assert.True(m.IsDisposed)
+        Assert.False(aperto)
     End Sub
 
     <Fact>
