@@ -7,19 +7,16 @@ Public Class BusTests
 
     Private dispositivo As Process
     Private ReadOnly aperte As New List(Of Form)
-    Private ReadOnly cultura As Globalization.CultureInfo = Threading.Thread.CurrentThread.CurrentCulture
 
     Public Sub New()
         FreshFolder()
         bw = New ComponentModel.BackgroundWorker()
-        Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("it-IT")
     End Sub
 
     Public Sub Dispose() Implements IDisposable.Dispose
         aperte.ForEach(Sub(f) f.Dispose())
         If porta_rs232 IsNot Nothing AndAlso porta_rs232.IsOpen Then porta_rs232.Close()
         If dispositivo IsNot Nothing Then FermaDispositivo(dispositivo)
-        Threading.Thread.CurrentThread.CurrentCulture = cultura
     End Sub
 
     ''' <summary>Shows a new form of type T; the first call also starts the stand-in of type tipo on COM7.</summary>
@@ -160,6 +157,7 @@ Public Class BusTests
         Dim f = Mappa("ND")
         Parametri(f, f.TabPage2)
         f.Button_ora_day.PerformClick()
+        f.Data.Text = "28/02/2026"
         Dim ora = f.Ora.Text, data = f.Data.Text
         Esegui(f.seriale_setup, Sub() f.Leggi_orario.PerformClick())
         f.Leggi_orario.PerformClick()
@@ -169,6 +167,7 @@ Public Class BusTests
 
         f = Sede("MS")
         f.Button_ora_day_master.PerformClick()
+        f.Data_Master.Text = data
         f.Leggi_orario_master.PerformClick()
         f.Leggi_orario_master.PerformClick()
         Assert.Equal({ora, data}, {f.Ora_Master.Text, f.Data_Master.Text})

@@ -9,12 +9,10 @@ Public Class GsmDeviceTests
 
     Private f As Form_Gsm
     Private modulo As Process
-    Private ReadOnly cultura As Globalization.CultureInfo = Threading.Thread.CurrentThread.CurrentCulture
 
-    ''' <summary>Opens the form in modo with a module of type tipo on COM7, on an Italian PC (the program writes and parses dd/MM/yyyy).</summary>
+    ''' <summary>Opens the form in modo with a module of type tipo on COM7.</summary>
     Private Sub Apri(modo As String, tipo As String)
         FreshFolder()
-        Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("it-IT")
         If tipo IsNot Nothing Then modulo = AvviaDispositivo(tipo, "COM7")
         PABX_GSM = modo
         bw = New System.ComponentModel.BackgroundWorker With {.WorkerReportsProgress = True, .WorkerSupportsCancellation = True}
@@ -29,7 +27,6 @@ Public Class GsmDeviceTests
         If Client IsNot Nothing Then Client.Close()
         f.Dispose()
         If modulo IsNot Nothing Then FermaDispositivo(modulo)
-        Threading.Thread.CurrentThread.CurrentCulture = cultura
     End Sub
 
     ''' <summary>Goes to the tab that holds c.</summary>
@@ -374,7 +371,7 @@ Public Class GsmDeviceTests
     <SoloLoopbackFact>
     Public Sub Tcp_orologio_letto_e_comandi_AT_rifiutati()
         Apri("GSMACCESS", Nothing)
-        CON_WAN = "203.0.113.1" ' what PublicIP reads when the PC is on the Internet; here there is none
+        Assert.Equal("127.0.0.1", f.IP_Public.Text) ' from the public-address stand-in that tests/run.sh starts
         Collega(f.Orario_gsm, "TCP - App Remoto")
         Assert.Equal("In attesa", f.Label_ID_nodo.Text)
         modulo = AvviaDispositivo("GS", "127.0.0.1:747")

@@ -12,8 +12,9 @@ if [ -n "$need" ]; then
 fi
 dotnet build tests/WelneRen.Tests.vbproj -nologo -v q
 dotnet build stubs/DeviceStandIn/DeviceStandIn.vbproj -nologo -v q
+dotnet build stubs/PublicIP/PublicIP.vbproj -nologo -v q
 mkdir -p stubs/winmm/bin && cc -shared -fPIC -o stubs/winmm/bin/libwinmm-standin.so stubs/winmm/winmm.c
 packages=$(dotnet nuget locals global-packages -l | sed 's/^global-packages: //')
 export MONO_IOMAP=all
-# In a network namespace with only loopback, so that the GSM module's TCP link stays on 127.0.0.1.
-unshare -n sh -c 'ip link set lo up && exec "$0" "$@"' xvfb-run -a -s "-screen 0 1280x1024x24" stubs/mono-serial.sh mono "$packages/xunit.runner.console/2.9.3/tools/net472/xunit.console.exe" tests/bin/Debug/net48/WelneRen.Tests.dll "$@"
+# In a network namespace with only loopback, so that the GSM module's TCP link stays on 127.0.0.1; with the public-address stand-in.
+unshare -n sh -c 'ip link set lo up && exec "$0" "$@"' xvfb-run -a -s "-screen 0 1280x1024x24" stubs/mono-serial.sh mono stubs/PublicIP/bin/Debug/net48/PublicIP.exe mono "$packages/xunit.runner.console/2.9.3/tools/net472/xunit.console.exe" tests/bin/Debug/net48/WelneRen.Tests.dll "$@"
