@@ -192,6 +192,7 @@ Partial Public Class Form_Gsm
         End If
         If Var_instring(2) And &H8 Then 'stato inserito
             Settori_inseriti(3) = True
+            Settori_button(3).BackColor = Color.Red
             If Stato_Set_ripeti_rel2.Checked = True Then
                 Settori_Picture4(0).BackgroundImage = Image.FromFile(System.IO.Directory.GetCurrentDirectory & "/Resources/cont_forzatoON.jpg")
             End If

@@ -284,7 +284,7 @@ Errore:
     ''' <summary>
     ''' Returns the file name without folder and without its last four characters. For example
     ''' "C:\SwCyvirix\Domotecnico\Messaggi\Personalizzato.wav" gives "Personalizzato". It returns
-    ''' "" when the input is empty, has no "\" or contains no ".wav".
+    ''' "" when the input is empty, has no "\" or "/" or contains no ".wav".
     ''' </summary>
     Function elebora_nome_file_audio(ByVal text_string As String) As String
         On Error GoTo Errore
@@ -297,16 +297,16 @@ Errore:
 
         Lung = Len(text_string)
 
-        ' Takes ever longer suffixes until one contains "\", which yields "\name.wav".
+        ' Takes ever longer suffixes until one contains "\" or "/", which yields "\name.wav".
         For I = 1 To Lung
             ingresso = Microsoft.VisualBasic.Strings.Right(text_string, I)
-            Z = InStr(1, ingresso, "\")
+            Z = InStr(1, ingresso, "\") + InStr(1, ingresso, "/")
 
             If Z Then Exit For
         Next
 
         If Z <> 0 And InStr(ingresso, ".wav") <> 0 Then
-            ' Drops the leading "\"; the Mid below removes the trailing ".wav".
+            ' Drops the leading "\" or "/"; the Mid below removes the trailing ".wav".
             text_ritorno = Mid(ingresso, 2)
 
             Return Mid(text_ritorno, 1, Len(text_ritorno) - 4)
@@ -634,7 +634,7 @@ Errore:
                     If Len(Testo_ON(Canale - 1).Text) = 0 Then
                         GoTo Salt
                     Else
-                        PathFilename = "C:\SwCyvirix\Domotecnico\Messaggi\" & Testo_ON(Canale - 1).Text & ".wav"
+                        PathFilename = "C:/SwCyvirix/Domotecnico/Messaggi/" & Testo_ON(Canale - 1).Text & ".wav"
                         Tasti_play_ON(Canale - 1).BackgroundImage = Image.FromFile(GetCurrentDirectory() & "/Resources/Filetx.png")
                     End If
                 End If
@@ -643,7 +643,7 @@ Errore:
                     If Len(Testo_OFF(Canale - 1).Text) = 0 Then
                         GoTo Salt
                     Else
-                        PathFilename = "C:\SwCyvirix\Domotecnico\Messaggi\" & Testo_OFF(Canale - 1).Text & ".wav"
+                        PathFilename = "C:/SwCyvirix/Domotecnico/Messaggi/" & Testo_OFF(Canale - 1).Text & ".wav"
                         Tasti_play_OFF(Canale - 1).BackgroundImage = Image.FromFile(GetCurrentDirectory() & "/Resources/Filetx.png")
 
 

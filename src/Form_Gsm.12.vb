@@ -217,8 +217,8 @@ errore:
         On Error GoTo errore
 
         ' FileMode.CreateNew throws if the file exists, so the old copy is removed first.
-        If (File.Exists("C:\SwCyvirix\Domotecnico\Messaggi\gsm.wav")) Then
-            File.Delete("C:\SwCyvirix\Domotecnico\Messaggi\gsm.wav")
+        If (File.Exists("C:/SwCyvirix/Domotecnico/Messaggi/gsm.wav")) Then
+            File.Delete("C:/SwCyvirix/Domotecnico/Messaggi/gsm.wav")
         End If
 
         file_stream = New FileStream("C:\SwCyvirix\Domotecnico\Messaggi\gsm.wav", FileMode.CreateNew, FileAccess.Write)

@@ -344,13 +344,13 @@ fine:
             End If
         End If
 
-        ' Byte 4 is shown before the dot and byte 3 after it, each padded to two digits: 9 and 5
-        ' give "09.05".
+        ' Byte 4 is shown before the colon and byte 3 after it, each padded to two digits: 9 and 5
+        ' give "09:05".
         minuto = ""
         If Var_instring(4) < 10 Then
-            minuto = "0" & Var_instring(4).ToString & "."
+            minuto = "0" & Var_instring(4).ToString & ":"
         Else
-            minuto = Var_instring(4).ToString & "."
+            minuto = Var_instring(4).ToString & ":"
         End If
         If Var_instring(3) < 10 Then
             minuto = minuto & "0" & Var_instring(3).ToString

@@ -600,7 +600,7 @@ L1:
         End If
     End Sub
 
-    Private Sub Button_Pass_Azioni_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button_Pass_Azioni_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button_Pass_Azioni.Click
         If IniziotimeOut_Com = False Then
             ' Set-Tastiere is sent first with 0 and 3. Each call repeats the connection check on
             ' its own, and Set-Tastiere has no effect unless PABX_GSM is "GSMSIC".

@@ -364,7 +364,7 @@ Partial Public Class Form_Gsm
             For conta = 6 To 45 Step 1
 
                 Select Case conta
-                    Case 15, 25, 36, 45
+                    Case 15, 25, 35, 45
                         riga_file = riga_file & Format(buffer_app(conta)) & "^" & "$"
                     Case Else
                         riga_file = riga_file & Format(buffer_app(conta)) & "^"

@@ -10,6 +10,7 @@ Partial Class Form_Gsm
     Friend WithEvents GroupBoxMexSer29 As System.Windows.Forms.GroupBox
     Friend WithEvents GroupBoxMexSer30 As System.Windows.Forms.GroupBox
     Friend WithEvents PictureOUT_Bus10 As System.Windows.Forms.PictureBox
+    Friend WithEvents Button_Pass_Azioni As System.Windows.Forms.Button
 
     <System.Diagnostics.DebuggerStepThrough()>
     Private Sub InitializeComponent()

@@ -998,6 +998,13 @@ Partial Class Form_Gsm
         Me.TabPage6.Controls.Add(Me.GroupBox_tast2)
         Me.TabPage6.Controls.Add(Me.GroupBox_tast3)
         Me.TabPage6.Controls.Add(Me.GroupBox_tast4)
+        Me.Button_Pass_Azioni = New System.Windows.Forms.Button()
+        Me.Button_Pass_Azioni.Location = New Point(284, 113)
+        Me.Button_Pass_Azioni.Name = "Button_Pass_Azioni"
+        Me.Button_Pass_Azioni.Size = New Size(200, 25)
+        Me.Button_Pass_Azioni.TabIndex = 30
+        Me.Button_Pass_Azioni.Text = "Invia password e settori"
+        Me.TabPage6.Controls.Add(Me.Button_Pass_Azioni)
     End Sub
 
 End Class

@@ -41,8 +41,8 @@ Partial Public Class Form_Gsm
 
     Private Sub Button_ora_day_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button_ora_day.Click
         ' The PC clock, ready for Orario_gsm_modifica; the week list starts at Monday.
-        Ora_gsm.Text = Format(Now, "HH:mm")
-        Data_gsm.Text = Format(Today, "dd/MM/yyyy")
+        Ora_gsm.Text = TimeOfDay
+        Data_gsm.Text = Date.Today
         Scegli_settimana.SelectedIndex = (Weekday(Today) + 5) Mod 7
     End Sub
 

@@ -35,8 +35,8 @@ Partial Public Class Form_Gsm
             stati_off_line = True
         End If
 
-        If IO.File.Exists("C:\SwCyvirix\Domotecnico\Messaggi\gsm.wav") Then
-            IO.File.Delete("C:\SwCyvirix\Domotecnico\Messaggi\gsm.wav")
+        If IO.File.Exists("C:/SwCyvirix/Domotecnico/Messaggi/gsm.wav") Then
+            IO.File.Delete("C:/SwCyvirix/Domotecnico/Messaggi/gsm.wav")
         End If
 
         ' With unsaved changes, No closes without saving, while Yes shows the project panel
@@ -328,10 +328,11 @@ Errore:
 
             End If
         End If
-        ' Any change in any column marks the labels as modified; the save happens when the row is
-        ' validated.
+        ' Any change in any column marks the labels as modified and saves them at once (Mono's grid
+        ' never raises RowValidating).
         modifica_etichette_sic_settori = True
         AddHandler Sicurezza_settori_tab.CellValueChanged, AddressOf Sicurezza_settori_tab_CellValueChanged
+        Salva_Database_settori()
 
 Finito:
         Exit Sub

@@ -604,8 +604,8 @@ Errore:
             ' and the form stays open.
             ProceduraChiudiSeriale()
 
-            If File.Exists("C:\SwCyvirix\Domotecnico\Messaggi\gsm.wav") = True Then
-                File.Delete("C:\SwCyvirix\Domotecnico\Messaggi\gsm.wav")
+            If File.Exists("C:/SwCyvirix/Domotecnico/Messaggi/gsm.wav") = True Then
+                File.Delete("C:/SwCyvirix/Domotecnico/Messaggi/gsm.wav")
             End If
 
 

@@ -75,9 +75,12 @@ Public Class GsmDeviceTests
         f.Ora_gsm.Text = ""
         Clic(f.Orario_gsm)
         Dim giorno = (Weekday(Today) + 5) Mod 7
-        Assert.Equal({Format(Now, "HH.mm"), Format(Today, "dd/MM/yyyy"), f.Scegli_settimana.Items(giorno)}, {f.Ora_gsm.Text, f.Data_gsm.Text, f.Settimana.Text})
+        Assert.Equal({Format(Now, "HH:mm"), Format(Today, "dd/MM/yyyy"), f.Scegli_settimana.Items(giorno)}, {f.Ora_gsm.Text, f.Data_gsm.Text, f.Settimana.Text})
         Assert.Equal(giorno, f.Scegli_settimana.SelectedIndex)
-        Assert.Equal({"C8 0A 04 00 " & Esa(Now.Minute, Now.Hour, giorno + 1, Today.Day, Today.Month, Today.Year - 2000), "C8 03 05"}, Ricevuti("COM7"))
+        ' What was read is written back unchanged.
+        Clic(f.Orario_gsm_modifica)
+        Dim ora = "C8 0A 04 00 " & Esa(Now.Minute, Now.Hour, giorno + 1, Today.Day, Today.Month, Today.Year - 2000)
+        Assert.Equal({ora, "C8 03 05", ora}, Ricevuti("COM7"))
         Assert.Empty(Messaggi)
     End Sub
 
@@ -241,6 +244,8 @@ Public Class GsmDeviceTests
         Clic(f.Button_settore_1)
         Assert.Equal(Color.Green, f.Button_settore_1.BackColor)
         Clic(f.Button_settore_Tutti)
+        ' Sector 4 toggled here only: the module still has it armed.
+        Clic(f.Button_settore_4)
         Clic(f.Button_Verifica_settori)
         Assert.Equal({Color.Green, Color.Orange, Color.Red, Color.Red}, {f.Button_settore_1.BackColor, f.Button_settore_2.BackColor, f.Button_settore_3.BackColor, f.Button_settore_4.BackColor})
         Assert.Equal({"C8 05 10 0C 01", "C8 03 11"}, Ricevuti("COM7"))
@@ -266,6 +271,20 @@ Public Class GsmDeviceTests
         Assert.Equal({"C8 04 14 05", "C8 07 15 00 05 0F 09", "C8 04 14 05", "C8 04 14 05", "C8 04 14 07"}, Ricevuti("COM7").Skip(1))
         Assert.NotNull(f.PictureBox_1.BackgroundImage)
         Assert.Empty(Messaggi)
+    End Sub
+
+    <Fact>
+    Public Sub Settori_della_password_inviati_alla_tastiera()
+        Apri("GSMSIC", "AL")
+        Collega(f.Button_Pass_Azioni, "COM7 - GsmSic Usb")
+        Clic(f.PictureBox_1)
+        f.Scelta_Tast.SelectedIndex = 2
+        Vai(f.Pass1_S1)
+        f.Pass1_S1.Checked = True
+        f.Pass1_S3.Checked = True
+        Clic(f.Button_Pass_Azioni)
+        Assert.Equal({"C8 05 17 05 05"}, Ricevuti("COM7"))
+        Assert.Equal({"Attenzione !! Aggiornamento dati.  Vuoi continuare ?"}, Messaggi)
     End Sub
 
     <Fact>
@@ -297,10 +316,8 @@ Public Class GsmDeviceTests
         Directory.CreateDirectory("C:/SwCyvirix/Domotecnico/Messaggi")
         Dim audio = Wav(1000)
         File.WriteAllBytes("C:/SwCyvirix/Domotecnico/Messaggi/Cancello.wav", audio)
-        ' Mono maps a Windows path for File.Open but not for File.Exists: the name the program checks links to the file.
-        Process.Start("ln", "-s C:/SwCyvirix/Domotecnico/Messaggi/Cancello.wav ""C:\SwCyvirix\Domotecnico\Messaggi\Cancello.wav""").WaitForExit()
         Collega(f.Button_play1_1, "COM7 - Gsm Usb")
-        RispondiFile("C:\SwCyvirix\Domotecnico\Messaggi\Cancello.wav")
+        RispondiFile("C:/SwCyvirix/Domotecnico/Messaggi/Cancello.wav")
         Clic(f.Sel_mex_1_1)
         Attendi(3000, Function() f.FoniaText1_1.Text <> "")
         Assert.Equal("Cancello", f.FoniaText1_1.Text)
@@ -308,8 +325,10 @@ Public Class GsmDeviceTests
         Clic(f.Button_play1_1)
         Clic(f.Button_play1_1)
         Assert.Equal(audio, File.ReadAllBytes("C:/SwCyvirix/Domotecnico/Messaggi/gsm.wav"))
+        Clic(f.Button_play1_1)
+        Assert.Equal(audio, File.ReadAllBytes("C:/SwCyvirix/Domotecnico/Messaggi/gsm.wav"))
         Assert.Equal({"C8 03 06", "E6 1E 00 00 00", "E6 1E 01 00 00", "E6 1E 02 00 00", "E6 1E 03 00 00", "E6 28 00 00 00 00"}, Ricevuti("COM7").Take(6))
-        Assert.Equal({" Vuoi inviare il messaggio vocale n° 1", " Vuoi Prelevare il messaggio vocale n° 1"}, Messaggi)
+        Assert.Equal({" Vuoi inviare il messaggio vocale n° 1", " Vuoi Prelevare il messaggio vocale n° 1", " Vuoi Prelevare il messaggio vocale n° 1"}, Messaggi)
     End Sub
 
     <Fact>

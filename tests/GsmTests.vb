@@ -189,12 +189,7 @@ Public Class GsmTests
         f.Movimenti.SelectedTab = f.TabPage6
         Dim griglia = f.Sicurezza_settori_tab
         Assert.Equal(4, griglia.Rows.Count)
-        griglia.CurrentCell = griglia.Rows(0).Cells("Descrizione")
-        griglia.BeginEdit(True)
-        griglia.EditingControl.Text = "Piano terra e garage"
-        griglia.EndEdit()
-        ' Leaving the row: .NET's grid raises RowValidating, Mono's never does.
-        Evento(griglia, "OnRowValidating", New DataGridViewCellCancelEventArgs(0, 0))
+        ScriviCella(griglia, 0, "Descrizione", "Piano terra e garage")
         griglia.CurrentCell = griglia.Rows(1).Cells("Descrizione")
         Dim settori = New Sicurezza_SettoriTableAdapter().GetData()
         Assert.Equal("Piano terra ", settori(0).Descrizione)
@@ -357,6 +352,7 @@ Public Class GsmTests
         Assert.True(f.Ciclo_mex.Focus())
         f.Movimenti.SelectedTab = f.TabPage6
         f.Password_1.Text = "123456"
+        Sql("UPDATE Gsm_Ingressi SET Fonia_On = 'Benvenuto', Fonia_Off = 'Uscita' WHERE Ingresso = 1")
 
         f.Button_Esporta_file.PerformClick()
         Assert.True(f.Panel_Progetto.Visible)
@@ -377,7 +373,7 @@ Public Class GsmTests
         ' The file keeps no profile names and no empty phone: both come back as the import names them.
         Assert.Equal({"0 Installatore Telefono", "1 Gsm - 1 3331234567", "2 Gsm - 2 Telefono"}, Interni())
         Assert.Equal({"Profilo2", "08:30", "18:00"}, Valori(New Orario_AccessiTableAdapter().GetData()(1), "Etichetta", "Lunedi_entrata", "Lunedi_uscita"))
-        Assert.Equal({"True", "Aperta", "Porta", "123456"}, Valori(Ingresso(1), "Abilita_mex_on", "Mex_On").Concat(Valori(New Sicurezza_IngressiTableAdapter().GetData()(0), "Descrizione")).Concat(Valori(New SetupTableAdapter().GetData()(0), "Password1")))
+        Assert.Equal({"True", "Aperta", "Benvenuto", "Uscita", "Porta", "123456"}, Valori(Ingresso(1), "Abilita_mex_on", "Mex_On", "Fonia_On", "Fonia_Off").Concat(Valori(New Sicurezza_IngressiTableAdapter().GetData()(0), "Descrizione")).Concat(Valori(New SetupTableAdapter().GetData()(0), "Password1")))
         Assert.Equal({"Rossi", "Villa"}, {f.Utente_proget.Text, f.Applicazione_proget.Text})
         Assert.Equal(3, f.Data_Utenti.Rows.Count)
         Assert.Equal({"Vuoi salvare le modifiche?", "SALVA le modifiche?", "Attenzione !!!!! Vuoi Caricare una nuova configurazione ?"}, Messaggi)
