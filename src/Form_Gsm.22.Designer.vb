@@ -96,7 +96,7 @@ Partial Class Form_Gsm
         Me.Label290.Name = "Label290"
         Me.Label290.Size = New Size(58, 20)
         Me.Label290.TabIndex = 0
-        Me.Label290.Text = "Label290"
+        Me.Label290.Text = "Utente"
         Me.Utente_proget = New System.Windows.Forms.TextBox()
         Me.Utente_proget.Location = New Point(67, 3)
         Me.Utente_proget.Name = "Utente_proget"
@@ -107,7 +107,7 @@ Partial Class Form_Gsm
         Me.Label291.Name = "Label291"
         Me.Label291.Size = New Size(58, 20)
         Me.Label291.TabIndex = 2
-        Me.Label291.Text = "Label291"
+        Me.Label291.Text = "Applicazione"
         Me.Applicazione_proget = New System.Windows.Forms.TextBox()
         Me.Applicazione_proget.Location = New Point(67, 29)
         Me.Applicazione_proget.Name = "Applicazione_proget"
@@ -118,7 +118,7 @@ Partial Class Form_Gsm
         Me.Label292.Name = "Label292"
         Me.Label292.Size = New Size(58, 20)
         Me.Label292.TabIndex = 4
-        Me.Label292.Text = "Label292"
+        Me.Label292.Text = "Data"
         Me.Data_proget = New System.Windows.Forms.MaskedTextBox()
         Me.Data_proget.Location = New Point(67, 55)
         Me.Data_proget.Name = "Data_proget"
@@ -129,13 +129,13 @@ Partial Class Form_Gsm
         Me.Button_File.Name = "Button_File"
         Me.Button_File.Size = New Size(86, 25)
         Me.Button_File.TabIndex = 6
-        Me.Button_File.Text = "Button_File"
+        Me.Button_File.Text = "Salva"
         Me.Button_esci_proget = New System.Windows.Forms.Button()
         Me.Button_esci_proget.Location = New Point(95, 81)
         Me.Button_esci_proget.Name = "Button_esci_proget"
         Me.Button_esci_proget.Size = New Size(131, 25)
         Me.Button_esci_proget.TabIndex = 7
-        Me.Button_esci_proget.Text = "Button_esci_proget"
+        Me.Button_esci_proget.Text = "Chiudi"
         Me.Panel_Progetto.Controls.Add(Me.Label290)
         Me.Panel_Progetto.Controls.Add(Me.Utente_proget)
         Me.Panel_Progetto.Controls.Add(Me.Label291)
@@ -149,25 +149,25 @@ Partial Class Form_Gsm
         Me.Label_progetto.Name = "Label_progetto"
         Me.Label_progetto.Size = New Size(300, 20)
         Me.Label_progetto.TabIndex = 1
-        Me.Label_progetto.Text = "Label_progetto"
+        Me.Label_progetto.Text = ""
         Me.Label13 = New System.Windows.Forms.Label()
         Me.Label13.Location = New Point(309, 3)
         Me.Label13.Name = "Label13"
         Me.Label13.Size = New Size(52, 20)
         Me.Label13.TabIndex = 2
-        Me.Label13.Text = "Label13"
+        Me.Label13.Text = ""
         Me.Label9 = New System.Windows.Forms.Label()
         Me.Label9.Location = New Point(367, 3)
         Me.Label9.Name = "Label9"
         Me.Label9.Size = New Size(45, 20)
         Me.Label9.TabIndex = 3
-        Me.Label9.Text = "Label9"
+        Me.Label9.Text = ""
         Me.Label32 = New System.Windows.Forms.Label()
         Me.Label32.Location = New Point(418, 3)
         Me.Label32.Name = "Label32"
         Me.Label32.Size = New Size(52, 20)
         Me.Label32.TabIndex = 4
-        Me.Label32.Text = "Label32"
+        Me.Label32.Text = ""
         Me.PictureBox44 = New System.Windows.Forms.PictureBox()
         Me.PictureBox44.Location = New Point(476, 3)
         Me.PictureBox44.Name = "PictureBox44"
@@ -183,25 +183,25 @@ Partial Class Form_Gsm
         Me.Label23.Name = "Label23"
         Me.Label23.Size = New Size(52, 20)
         Me.Label23.TabIndex = 7
-        Me.Label23.Text = "Label23"
+        Me.Label23.Text = ""
         Me.ParametriSW = New System.Windows.Forms.Button()
         Me.ParametriSW.Location = New Point(610, 3)
         Me.ParametriSW.Name = "ParametriSW"
         Me.ParametriSW.Size = New Size(86, 25)
         Me.ParametriSW.TabIndex = 8
-        Me.ParametriSW.Text = "ParametriSW"
+        Me.ParametriSW.Text = "Guida"
         Me.Button1 = New System.Windows.Forms.Button()
         Me.Button1.Location = New Point(702, 3)
         Me.Button1.Name = "Button1"
         Me.Button1.Size = New Size(75, 25)
         Me.Button1.TabIndex = 9
-        Me.Button1.Text = "Button1"
+        Me.Button1.Text = "Info"
         Me.Button_riduci = New System.Windows.Forms.Button()
         Me.Button_riduci.Location = New Point(783, 3)
         Me.Button_riduci.Name = "Button_riduci"
         Me.Button_riduci.Size = New Size(99, 25)
         Me.Button_riduci.TabIndex = 10
-        Me.Button_riduci.Text = "Button_riduci"
+        Me.Button_riduci.Text = "Riduci"
         Me.Esci = New System.Windows.Forms.Button()
         Me.Esci.Location = New Point(888, 3)
         Me.Esci.Name = "Esci"
@@ -224,25 +224,25 @@ Partial Class Form_Gsm
         Me.Leggi_Profilo.Name = "Leggi_Profilo"
         Me.Leggi_Profilo.Size = New Size(99, 25)
         Me.Leggi_Profilo.TabIndex = 0
-        Me.Leggi_Profilo.Text = "Leggi_Profilo"
+        Me.Leggi_Profilo.Text = "Leggi configurazione"
         Me.Scrivi_Profilo = New System.Windows.Forms.Button()
         Me.Scrivi_Profilo.Location = New Point(111, 18)
         Me.Scrivi_Profilo.Name = "Scrivi_Profilo"
         Me.Scrivi_Profilo.Size = New Size(105, 25)
         Me.Scrivi_Profilo.TabIndex = 1
-        Me.Scrivi_Profilo.Text = "Scrivi_Profilo"
+        Me.Scrivi_Profilo.Text = "Scrivi configurazione"
         Me.Pulisci_eprom = New System.Windows.Forms.Button()
         Me.Pulisci_eprom.Location = New Point(222, 18)
         Me.Pulisci_eprom.Name = "Pulisci_eprom"
         Me.Pulisci_eprom.Size = New Size(99, 25)
         Me.Pulisci_eprom.TabIndex = 2
-        Me.Pulisci_eprom.Text = "Pulisci_eprom"
+        Me.Pulisci_eprom.Text = "Azzera memoria"
         Me.Button_Stop_Sistema = New System.Windows.Forms.Button()
         Me.Button_Stop_Sistema.Location = New Point(327, 18)
         Me.Button_Stop_Sistema.Name = "Button_Stop_Sistema"
         Me.Button_Stop_Sistema.Size = New Size(138, 25)
         Me.Button_Stop_Sistema.TabIndex = 3
-        Me.Button_Stop_Sistema.Text = "Button_Stop_Sistema"
+        Me.Button_Stop_Sistema.Text = "Stop"
         Me.GroupBox_memoria.Controls.Add(Me.Leggi_Profilo)
         Me.GroupBox_memoria.Controls.Add(Me.Scrivi_Profilo)
         Me.GroupBox_memoria.Controls.Add(Me.Pulisci_eprom)
@@ -252,37 +252,37 @@ Partial Class Form_Gsm
         Me.Button_Esporta_file.Name = "Button_Esporta_file"
         Me.Button_Esporta_file.Size = New Size(138, 25)
         Me.Button_Esporta_file.TabIndex = 1
-        Me.Button_Esporta_file.Text = "Button_Esporta_file"
+        Me.Button_Esporta_file.Text = "Salva progetto"
         Me.Button_Importa_file = New System.Windows.Forms.Button()
         Me.Button_Importa_file.Location = New Point(624, 3)
         Me.Button_Importa_file.Name = "Button_Importa_file"
         Me.Button_Importa_file.Size = New Size(138, 25)
         Me.Button_Importa_file.TabIndex = 2
-        Me.Button_Importa_file.Text = "Button_Importa_file"
+        Me.Button_Importa_file.Text = "Apri progetto"
         Me.Button_converti_oldfile = New System.Windows.Forms.Button()
         Me.Button_converti_oldfile.Location = New Point(768, 3)
         Me.Button_converti_oldfile.Name = "Button_converti_oldfile"
         Me.Button_converti_oldfile.Size = New Size(164, 25)
         Me.Button_converti_oldfile.TabIndex = 3
-        Me.Button_converti_oldfile.Text = "Button_converti_oldfile"
+        Me.Button_converti_oldfile.Text = "Converti vecchio file"
         Me.Button_azzera_db = New System.Windows.Forms.Button()
         Me.Button_azzera_db.Location = New Point(938, 3)
         Me.Button_azzera_db.Name = "Button_azzera_db"
         Me.Button_azzera_db.Size = New Size(118, 25)
         Me.Button_azzera_db.TabIndex = 4
-        Me.Button_azzera_db.Text = "Button_azzera_db"
+        Me.Button_azzera_db.Text = "Azzera archivio"
         Me.Contatori_utenti = New System.Windows.Forms.Label()
         Me.Contatori_utenti.Location = New Point(1062, 3)
         Me.Contatori_utenti.Name = "Contatori_utenti"
         Me.Contatori_utenti.Size = New Size(110, 20)
         Me.Contatori_utenti.TabIndex = 5
-        Me.Contatori_utenti.Text = "Contatori_utenti"
+        Me.Contatori_utenti.Text = ""
         Me.Label_utenti = New System.Windows.Forms.Label()
         Me.Label_utenti.Location = New Point(1178, 3)
         Me.Label_utenti.Name = "Label_utenti"
         Me.Label_utenti.Size = New Size(90, 20)
         Me.Label_utenti.TabIndex = 6
-        Me.Label_utenti.Text = "Label_utenti"
+        Me.Label_utenti.Text = "Utenti"
         Me.Panel_Comandi.Controls.Add(Me.GroupBox_memoria)
         Me.Panel_Comandi.Controls.Add(Me.Button_Esporta_file)
         Me.Panel_Comandi.Controls.Add(Me.Button_Importa_file)
@@ -316,7 +316,7 @@ Partial Class Form_Gsm
         Me.Messaggio.Name = "Messaggio"
         Me.Messaggio.Size = New Size(400, 20)
         Me.Messaggio.TabIndex = 1
-        Me.Messaggio.Text = "Messaggio"
+        Me.Messaggio.Text = ""
         Me.Barra = New System.Windows.Forms.ProgressBar()
         Me.Barra.Location = New Point(447, 3)
         Me.Barra.Name = "Barra"
@@ -342,7 +342,7 @@ Partial Class Form_Gsm
         Me.Button_com.Name = "Button_com"
         Me.Button_com.Size = New Size(79, 25)
         Me.Button_com.TabIndex = 6
-        Me.Button_com.Text = "Button_com"
+        Me.Button_com.Text = "Altre porte"
         Me.Immagine_nodo = New System.Windows.Forms.PictureBox()
         Me.Immagine_nodo.Location = New Point(1126, 3)
         Me.Immagine_nodo.Name = "Immagine_nodo"

@@ -6,7 +6,7 @@ Partial Class Form_Gsm
         Me.TabPage1 = New System.Windows.Forms.TabPage()
         Me.TabPage1.Name = "TabPage1"
         Me.TabPage1.TabIndex = 2
-        Me.TabPage1.Text = "TabPage1"
+        Me.TabPage1.Text = "Ingressi"
         Me.TabPage1.AutoScroll = True
         Me.TabControl1 = New System.Windows.Forms.TabControl()
         Me.TabControl1.Location = New Point(6, 6)
@@ -16,7 +16,7 @@ Partial Class Form_Gsm
         Me.TabPage7 = New System.Windows.Forms.TabPage()
         Me.TabPage7.Name = "TabPage7"
         Me.TabPage7.TabIndex = 0
-        Me.TabPage7.Text = "TabPage7"
+        Me.TabPage7.Text = "Ingresso 1"
         Me.TabPage7.AutoScroll = True
         Me.GroupBox1 = New System.Windows.Forms.GroupBox()
         Me.GroupBox1.Location = New Point(6, 6)
@@ -29,7 +29,7 @@ Partial Class Form_Gsm
         Me.Label12.Name = "Label12"
         Me.Label12.Size = New Size(52, 20)
         Me.Label12.TabIndex = 0
-        Me.Label12.Text = "Label12"
+        Me.Label12.Text = "Nome"
         Me.TextBox_Et_1 = New System.Windows.Forms.TextBox()
         Me.TextBox_Et_1.Location = New Point(64, 18)
         Me.TextBox_Et_1.Name = "TextBox_Et_1"
@@ -40,7 +40,7 @@ Partial Class Form_Gsm
         Me.Set1.Name = "Set1"
         Me.Set1.Size = New Size(90, 20)
         Me.Set1.TabIndex = 2
-        Me.Set1.Text = "Set1"
+        Me.Set1.Text = "Settori"
         Me.SetPar_1 = New System.Windows.Forms.Label()
         Me.SetPar_1.Location = New Point(6, 44)
         Me.SetPar_1.Name = "SetPar_1"
@@ -166,19 +166,19 @@ Partial Class Form_Gsm
         Me.ButtonTEL_1.Name = "ButtonTEL_1"
         Me.ButtonTEL_1.Size = New Size(86, 25)
         Me.ButtonTEL_1.TabIndex = 0
-        Me.ButtonTEL_1.Text = "ButtonTEL_1"
+        Me.ButtonTEL_1.Text = "Chiamate"
         Me.ButtonSMS_1 = New System.Windows.Forms.Button()
         Me.ButtonSMS_1.Location = New Point(98, 18)
         Me.ButtonSMS_1.Name = "ButtonSMS_1"
         Me.ButtonSMS_1.Size = New Size(86, 25)
         Me.ButtonSMS_1.TabIndex = 1
-        Me.ButtonSMS_1.Text = "ButtonSMS_1"
+        Me.ButtonSMS_1.Text = "Sms"
         Me.Label173 = New System.Windows.Forms.Label()
         Me.Label173.Location = New Point(6, 49)
         Me.Label173.Name = "Label173"
         Me.Label173.Size = New Size(58, 20)
         Me.Label173.TabIndex = 2
-        Me.Label173.Text = "Label173"
+        Me.Label173.Text = "Destinatario 1"
         Me.Telefono1IN_1 = New MTGCComboBox()
         Me.Telefono1IN_1.ColumnNum = 3
         Me.Telefono1IN_1.ColumnWidth = "100; 110; 40"
@@ -191,7 +191,7 @@ Partial Class Form_Gsm
         Me.Label174.Name = "Label174"
         Me.Label174.Size = New Size(58, 20)
         Me.Label174.TabIndex = 4
-        Me.Label174.Text = "Label174"
+        Me.Label174.Text = "Destinatario 2"
         Me.Telefono2IN_1 = New MTGCComboBox()
         Me.Telefono2IN_1.ColumnNum = 3
         Me.Telefono2IN_1.ColumnWidth = "100; 110; 40"
@@ -204,7 +204,7 @@ Partial Class Form_Gsm
         Me.Label175.Name = "Label175"
         Me.Label175.Size = New Size(58, 20)
         Me.Label175.TabIndex = 6
-        Me.Label175.Text = "Label175"
+        Me.Label175.Text = "Destinatario 3"
         Me.Telefono3IN_1 = New MTGCComboBox()
         Me.Telefono3IN_1.ColumnNum = 3
         Me.Telefono3IN_1.ColumnWidth = "100; 110; 40"
@@ -217,7 +217,7 @@ Partial Class Form_Gsm
         Me.Label176.Name = "Label176"
         Me.Label176.Size = New Size(58, 20)
         Me.Label176.TabIndex = 8
-        Me.Label176.Text = "Label176"
+        Me.Label176.Text = "Destinatario 4"
         Me.Telefono4IN_1 = New MTGCComboBox()
         Me.Telefono4IN_1.ColumnNum = 3
         Me.Telefono4IN_1.ColumnWidth = "100; 110; 40"
@@ -230,7 +230,7 @@ Partial Class Form_Gsm
         Me.Label177.Name = "Label177"
         Me.Label177.Size = New Size(58, 20)
         Me.Label177.TabIndex = 10
-        Me.Label177.Text = "Label177"
+        Me.Label177.Text = "Destinatario 5"
         Me.Telefono5IN_1 = New MTGCComboBox()
         Me.Telefono5IN_1.ColumnNum = 3
         Me.Telefono5IN_1.ColumnWidth = "100; 110; 40"
@@ -243,7 +243,7 @@ Partial Class Form_Gsm
         Me.Label178.Name = "Label178"
         Me.Label178.Size = New Size(58, 20)
         Me.Label178.TabIndex = 12
-        Me.Label178.Text = "Label178"
+        Me.Label178.Text = "Destinatario 6"
         Me.Telefono6IN_1 = New MTGCComboBox()
         Me.Telefono6IN_1.ColumnNum = 3
         Me.Telefono6IN_1.ColumnWidth = "100; 110; 40"
@@ -256,7 +256,7 @@ Partial Class Form_Gsm
         Me.Label179.Name = "Label179"
         Me.Label179.Size = New Size(58, 20)
         Me.Label179.TabIndex = 14
-        Me.Label179.Text = "Label179"
+        Me.Label179.Text = "Destinatario 7"
         Me.Telefono7IN_1 = New MTGCComboBox()
         Me.Telefono7IN_1.ColumnNum = 3
         Me.Telefono7IN_1.ColumnWidth = "100; 110; 40"
@@ -269,7 +269,7 @@ Partial Class Form_Gsm
         Me.Label180.Name = "Label180"
         Me.Label180.Size = New Size(58, 20)
         Me.Label180.TabIndex = 16
-        Me.Label180.Text = "Label180"
+        Me.Label180.Text = "Destinatario 8"
         Me.Telefono8IN_1 = New MTGCComboBox()
         Me.Telefono8IN_1.ColumnNum = 3
         Me.Telefono8IN_1.ColumnWidth = "100; 110; 40"
@@ -321,13 +321,13 @@ Partial Class Form_Gsm
         Me.Sel_mex_1_1.Name = "Sel_mex_1_1"
         Me.Sel_mex_1_1.Size = New Size(86, 25)
         Me.Sel_mex_1_1.TabIndex = 3
-        Me.Sel_mex_1_1.Text = "Sel_mex_1_1"
+        Me.Sel_mex_1_1.Text = "Scegli file"
         Me.Button_play1_1 = New System.Windows.Forms.Button()
         Me.Button_play1_1.Location = New Point(224, 44)
         Me.Button_play1_1.Name = "Button_play1_1"
         Me.Button_play1_1.Size = New Size(105, 25)
         Me.Button_play1_1.TabIndex = 4
-        Me.Button_play1_1.Text = "Button_play1_1"
+        Me.Button_play1_1.Text = "Invia/Preleva"
         Me.FoniaText1_2 = New System.Windows.Forms.TextBox()
         Me.FoniaText1_2.Location = New Point(6, 75)
         Me.FoniaText1_2.Name = "FoniaText1_2"
@@ -338,25 +338,25 @@ Partial Class Form_Gsm
         Me.Sel_mex_1_2.Name = "Sel_mex_1_2"
         Me.Sel_mex_1_2.Size = New Size(86, 25)
         Me.Sel_mex_1_2.TabIndex = 6
-        Me.Sel_mex_1_2.Text = "Sel_mex_1_2"
+        Me.Sel_mex_1_2.Text = "Scegli file"
         Me.Button_play1_2 = New System.Windows.Forms.Button()
         Me.Button_play1_2.Location = New Point(224, 75)
         Me.Button_play1_2.Name = "Button_play1_2"
         Me.Button_play1_2.Size = New Size(105, 25)
         Me.Button_play1_2.TabIndex = 7
-        Me.Button_play1_2.Text = "Button_play1_2"
+        Me.Button_play1_2.Text = "Invia/Preleva"
         Me.Button17 = New System.Windows.Forms.Button()
         Me.Button17.Location = New Point(6, 106)
         Me.Button17.Name = "Button17"
         Me.Button17.Size = New Size(75, 25)
         Me.Button17.TabIndex = 8
-        Me.Button17.Text = "Button17"
+        Me.Button17.Text = ""
         Me.Button18 = New System.Windows.Forms.Button()
         Me.Button18.Location = New Point(87, 106)
         Me.Button18.Name = "Button18"
         Me.Button18.Size = New Size(75, 25)
         Me.Button18.TabIndex = 9
-        Me.Button18.Text = "Button18"
+        Me.Button18.Text = ""
         Me.GroupBox1_mex.Controls.Add(Me.SmsText1_1)
         Me.GroupBox1_mex.Controls.Add(Me.SmsText1_2)
         Me.GroupBox1_mex.Controls.Add(Me.FoniaText1_1)
@@ -373,7 +373,7 @@ Partial Class Form_Gsm
         Me.TabPage14 = New System.Windows.Forms.TabPage()
         Me.TabPage14.Name = "TabPage14"
         Me.TabPage14.TabIndex = 1
-        Me.TabPage14.Text = "TabPage14"
+        Me.TabPage14.Text = "Ingresso 2"
         Me.TabPage14.AutoScroll = True
         Me.GroupBox2 = New System.Windows.Forms.GroupBox()
         Me.GroupBox2.Location = New Point(6, 6)
@@ -386,7 +386,7 @@ Partial Class Form_Gsm
         Me.Label64.Name = "Label64"
         Me.Label64.Size = New Size(52, 20)
         Me.Label64.TabIndex = 0
-        Me.Label64.Text = "Label64"
+        Me.Label64.Text = "Nome"
         Me.TextBox_Et_2 = New System.Windows.Forms.TextBox()
         Me.TextBox_Et_2.Location = New Point(64, 18)
         Me.TextBox_Et_2.Name = "TextBox_Et_2"
@@ -397,7 +397,7 @@ Partial Class Form_Gsm
         Me.Set2.Name = "Set2"
         Me.Set2.Size = New Size(90, 20)
         Me.Set2.TabIndex = 2
-        Me.Set2.Text = "Set2"
+        Me.Set2.Text = "Settori"
         Me.SetPar_2 = New System.Windows.Forms.Label()
         Me.SetPar_2.Location = New Point(6, 44)
         Me.SetPar_2.Name = "SetPar_2"
@@ -523,19 +523,19 @@ Partial Class Form_Gsm
         Me.ButtonTEL_2.Name = "ButtonTEL_2"
         Me.ButtonTEL_2.Size = New Size(86, 25)
         Me.ButtonTEL_2.TabIndex = 0
-        Me.ButtonTEL_2.Text = "ButtonTEL_2"
+        Me.ButtonTEL_2.Text = "Chiamate"
         Me.ButtonSMS_2 = New System.Windows.Forms.Button()
         Me.ButtonSMS_2.Location = New Point(98, 18)
         Me.ButtonSMS_2.Name = "ButtonSMS_2"
         Me.ButtonSMS_2.Size = New Size(86, 25)
         Me.ButtonSMS_2.TabIndex = 1
-        Me.ButtonSMS_2.Text = "ButtonSMS_2"
+        Me.ButtonSMS_2.Text = "Sms"
         Me.Label125 = New System.Windows.Forms.Label()
         Me.Label125.Location = New Point(6, 49)
         Me.Label125.Name = "Label125"
         Me.Label125.Size = New Size(58, 20)
         Me.Label125.TabIndex = 2
-        Me.Label125.Text = "Label125"
+        Me.Label125.Text = "Destinatario 1"
         Me.Telefono1IN_2 = New MTGCComboBox()
         Me.Telefono1IN_2.ColumnNum = 3
         Me.Telefono1IN_2.ColumnWidth = "100; 110; 40"
@@ -548,7 +548,7 @@ Partial Class Form_Gsm
         Me.Label126.Name = "Label126"
         Me.Label126.Size = New Size(58, 20)
         Me.Label126.TabIndex = 4
-        Me.Label126.Text = "Label126"
+        Me.Label126.Text = "Destinatario 2"
         Me.Telefono2IN_2 = New MTGCComboBox()
         Me.Telefono2IN_2.ColumnNum = 3
         Me.Telefono2IN_2.ColumnWidth = "100; 110; 40"
@@ -561,7 +561,7 @@ Partial Class Form_Gsm
         Me.Label127.Name = "Label127"
         Me.Label127.Size = New Size(58, 20)
         Me.Label127.TabIndex = 6
-        Me.Label127.Text = "Label127"
+        Me.Label127.Text = "Destinatario 3"
         Me.Telefono3IN_2 = New MTGCComboBox()
         Me.Telefono3IN_2.ColumnNum = 3
         Me.Telefono3IN_2.ColumnWidth = "100; 110; 40"
@@ -574,7 +574,7 @@ Partial Class Form_Gsm
         Me.Label128.Name = "Label128"
         Me.Label128.Size = New Size(58, 20)
         Me.Label128.TabIndex = 8
-        Me.Label128.Text = "Label128"
+        Me.Label128.Text = "Destinatario 4"
         Me.Telefono4IN_2 = New MTGCComboBox()
         Me.Telefono4IN_2.ColumnNum = 3
         Me.Telefono4IN_2.ColumnWidth = "100; 110; 40"
@@ -587,7 +587,7 @@ Partial Class Form_Gsm
         Me.Label129.Name = "Label129"
         Me.Label129.Size = New Size(58, 20)
         Me.Label129.TabIndex = 10
-        Me.Label129.Text = "Label129"
+        Me.Label129.Text = "Destinatario 5"
         Me.Telefono5IN_2 = New MTGCComboBox()
         Me.Telefono5IN_2.ColumnNum = 3
         Me.Telefono5IN_2.ColumnWidth = "100; 110; 40"
@@ -600,7 +600,7 @@ Partial Class Form_Gsm
         Me.Label130.Name = "Label130"
         Me.Label130.Size = New Size(58, 20)
         Me.Label130.TabIndex = 12
-        Me.Label130.Text = "Label130"
+        Me.Label130.Text = "Destinatario 6"
         Me.Telefono6IN_2 = New MTGCComboBox()
         Me.Telefono6IN_2.ColumnNum = 3
         Me.Telefono6IN_2.ColumnWidth = "100; 110; 40"
@@ -613,7 +613,7 @@ Partial Class Form_Gsm
         Me.Label131.Name = "Label131"
         Me.Label131.Size = New Size(58, 20)
         Me.Label131.TabIndex = 14
-        Me.Label131.Text = "Label131"
+        Me.Label131.Text = "Destinatario 7"
         Me.Telefono7IN_2 = New MTGCComboBox()
         Me.Telefono7IN_2.ColumnNum = 3
         Me.Telefono7IN_2.ColumnWidth = "100; 110; 40"
@@ -626,7 +626,7 @@ Partial Class Form_Gsm
         Me.Label132.Name = "Label132"
         Me.Label132.Size = New Size(58, 20)
         Me.Label132.TabIndex = 16
-        Me.Label132.Text = "Label132"
+        Me.Label132.Text = "Destinatario 8"
         Me.Telefono8IN_2 = New MTGCComboBox()
         Me.Telefono8IN_2.ColumnNum = 3
         Me.Telefono8IN_2.ColumnWidth = "100; 110; 40"
@@ -678,13 +678,13 @@ Partial Class Form_Gsm
         Me.Sel_mex_2_1.Name = "Sel_mex_2_1"
         Me.Sel_mex_2_1.Size = New Size(86, 25)
         Me.Sel_mex_2_1.TabIndex = 3
-        Me.Sel_mex_2_1.Text = "Sel_mex_2_1"
+        Me.Sel_mex_2_1.Text = "Scegli file"
         Me.Button_play2_1 = New System.Windows.Forms.Button()
         Me.Button_play2_1.Location = New Point(224, 44)
         Me.Button_play2_1.Name = "Button_play2_1"
         Me.Button_play2_1.Size = New Size(105, 25)
         Me.Button_play2_1.TabIndex = 4
-        Me.Button_play2_1.Text = "Button_play2_1"
+        Me.Button_play2_1.Text = "Invia/Preleva"
         Me.FoniaText2_2 = New System.Windows.Forms.TextBox()
         Me.FoniaText2_2.Location = New Point(6, 75)
         Me.FoniaText2_2.Name = "FoniaText2_2"
@@ -695,25 +695,25 @@ Partial Class Form_Gsm
         Me.Sel_mex_2_2.Name = "Sel_mex_2_2"
         Me.Sel_mex_2_2.Size = New Size(86, 25)
         Me.Sel_mex_2_2.TabIndex = 6
-        Me.Sel_mex_2_2.Text = "Sel_mex_2_2"
+        Me.Sel_mex_2_2.Text = "Scegli file"
         Me.Button_play2_2 = New System.Windows.Forms.Button()
         Me.Button_play2_2.Location = New Point(224, 75)
         Me.Button_play2_2.Name = "Button_play2_2"
         Me.Button_play2_2.Size = New Size(105, 25)
         Me.Button_play2_2.TabIndex = 7
-        Me.Button_play2_2.Text = "Button_play2_2"
+        Me.Button_play2_2.Text = "Invia/Preleva"
         Me.Button2 = New System.Windows.Forms.Button()
         Me.Button2.Location = New Point(6, 106)
         Me.Button2.Name = "Button2"
         Me.Button2.Size = New Size(75, 25)
         Me.Button2.TabIndex = 8
-        Me.Button2.Text = "Button2"
+        Me.Button2.Text = ""
         Me.Button5 = New System.Windows.Forms.Button()
         Me.Button5.Location = New Point(87, 106)
         Me.Button5.Name = "Button5"
         Me.Button5.Size = New Size(75, 25)
         Me.Button5.TabIndex = 9
-        Me.Button5.Text = "Button5"
+        Me.Button5.Text = ""
         Me.GroupBox2_mex.Controls.Add(Me.SmsText2_1)
         Me.GroupBox2_mex.Controls.Add(Me.SmsText2_2)
         Me.GroupBox2_mex.Controls.Add(Me.FoniaText2_1)
@@ -730,7 +730,7 @@ Partial Class Form_Gsm
         Me.TabPage15 = New System.Windows.Forms.TabPage()
         Me.TabPage15.Name = "TabPage15"
         Me.TabPage15.TabIndex = 2
-        Me.TabPage15.Text = "TabPage15"
+        Me.TabPage15.Text = "Ingresso 3"
         Me.TabPage15.AutoScroll = True
         Me.GroupBox3 = New System.Windows.Forms.GroupBox()
         Me.GroupBox3.Location = New Point(6, 6)
@@ -743,7 +743,7 @@ Partial Class Form_Gsm
         Me.Label65.Name = "Label65"
         Me.Label65.Size = New Size(52, 20)
         Me.Label65.TabIndex = 0
-        Me.Label65.Text = "Label65"
+        Me.Label65.Text = "Nome"
         Me.TextBox_Et_3 = New System.Windows.Forms.TextBox()
         Me.TextBox_Et_3.Location = New Point(64, 18)
         Me.TextBox_Et_3.Name = "TextBox_Et_3"
@@ -754,7 +754,7 @@ Partial Class Form_Gsm
         Me.Set3.Name = "Set3"
         Me.Set3.Size = New Size(90, 20)
         Me.Set3.TabIndex = 2
-        Me.Set3.Text = "Set3"
+        Me.Set3.Text = "Settori"
         Me.SetPar_3 = New System.Windows.Forms.Label()
         Me.SetPar_3.Location = New Point(6, 44)
         Me.SetPar_3.Name = "SetPar_3"
@@ -880,19 +880,19 @@ Partial Class Form_Gsm
         Me.ButtonTEL_3.Name = "ButtonTEL_3"
         Me.ButtonTEL_3.Size = New Size(86, 25)
         Me.ButtonTEL_3.TabIndex = 0
-        Me.ButtonTEL_3.Text = "ButtonTEL_3"
+        Me.ButtonTEL_3.Text = "Chiamate"
         Me.ButtonSMS_3 = New System.Windows.Forms.Button()
         Me.ButtonSMS_3.Location = New Point(98, 18)
         Me.ButtonSMS_3.Name = "ButtonSMS_3"
         Me.ButtonSMS_3.Size = New Size(86, 25)
         Me.ButtonSMS_3.TabIndex = 1
-        Me.ButtonSMS_3.Text = "ButtonSMS_3"
+        Me.ButtonSMS_3.Text = "Sms"
         Me.Label261 = New System.Windows.Forms.Label()
         Me.Label261.Location = New Point(6, 49)
         Me.Label261.Name = "Label261"
         Me.Label261.Size = New Size(58, 20)
         Me.Label261.TabIndex = 2
-        Me.Label261.Text = "Label261"
+        Me.Label261.Text = "Destinatario 1"
         Me.Telefono1IN_3 = New MTGCComboBox()
         Me.Telefono1IN_3.ColumnNum = 3
         Me.Telefono1IN_3.ColumnWidth = "100; 110; 40"
@@ -905,7 +905,7 @@ Partial Class Form_Gsm
         Me.Label262.Name = "Label262"
         Me.Label262.Size = New Size(58, 20)
         Me.Label262.TabIndex = 4
-        Me.Label262.Text = "Label262"
+        Me.Label262.Text = "Destinatario 2"
         Me.Telefono2IN_3 = New MTGCComboBox()
         Me.Telefono2IN_3.ColumnNum = 3
         Me.Telefono2IN_3.ColumnWidth = "100; 110; 40"
@@ -918,7 +918,7 @@ Partial Class Form_Gsm
         Me.Label263.Name = "Label263"
         Me.Label263.Size = New Size(58, 20)
         Me.Label263.TabIndex = 6
-        Me.Label263.Text = "Label263"
+        Me.Label263.Text = "Destinatario 3"
         Me.Telefono3IN_3 = New MTGCComboBox()
         Me.Telefono3IN_3.ColumnNum = 3
         Me.Telefono3IN_3.ColumnWidth = "100; 110; 40"
@@ -931,7 +931,7 @@ Partial Class Form_Gsm
         Me.Label264.Name = "Label264"
         Me.Label264.Size = New Size(58, 20)
         Me.Label264.TabIndex = 8
-        Me.Label264.Text = "Label264"
+        Me.Label264.Text = "Destinatario 4"
         Me.Telefono4IN_3 = New MTGCComboBox()
         Me.Telefono4IN_3.ColumnNum = 3
         Me.Telefono4IN_3.ColumnWidth = "100; 110; 40"
@@ -944,7 +944,7 @@ Partial Class Form_Gsm
         Me.Label265.Name = "Label265"
         Me.Label265.Size = New Size(58, 20)
         Me.Label265.TabIndex = 10
-        Me.Label265.Text = "Label265"
+        Me.Label265.Text = "Destinatario 5"
         Me.Telefono5IN_3 = New MTGCComboBox()
         Me.Telefono5IN_3.ColumnNum = 3
         Me.Telefono5IN_3.ColumnWidth = "100; 110; 40"
@@ -957,7 +957,7 @@ Partial Class Form_Gsm
         Me.Label266.Name = "Label266"
         Me.Label266.Size = New Size(58, 20)
         Me.Label266.TabIndex = 12
-        Me.Label266.Text = "Label266"
+        Me.Label266.Text = "Destinatario 6"
         Me.Telefono6IN_3 = New MTGCComboBox()
         Me.Telefono6IN_3.ColumnNum = 3
         Me.Telefono6IN_3.ColumnWidth = "100; 110; 40"
@@ -970,7 +970,7 @@ Partial Class Form_Gsm
         Me.Label267.Name = "Label267"
         Me.Label267.Size = New Size(58, 20)
         Me.Label267.TabIndex = 14
-        Me.Label267.Text = "Label267"
+        Me.Label267.Text = "Destinatario 7"
         Me.Telefono7IN_3 = New MTGCComboBox()
         Me.Telefono7IN_3.ColumnNum = 3
         Me.Telefono7IN_3.ColumnWidth = "100; 110; 40"
@@ -983,7 +983,7 @@ Partial Class Form_Gsm
         Me.Label268.Name = "Label268"
         Me.Label268.Size = New Size(58, 20)
         Me.Label268.TabIndex = 16
-        Me.Label268.Text = "Label268"
+        Me.Label268.Text = "Destinatario 8"
         Me.Telefono8IN_3 = New MTGCComboBox()
         Me.Telefono8IN_3.ColumnNum = 3
         Me.Telefono8IN_3.ColumnWidth = "100; 110; 40"
@@ -1035,13 +1035,13 @@ Partial Class Form_Gsm
         Me.Sel_mex_3_1.Name = "Sel_mex_3_1"
         Me.Sel_mex_3_1.Size = New Size(86, 25)
         Me.Sel_mex_3_1.TabIndex = 3
-        Me.Sel_mex_3_1.Text = "Sel_mex_3_1"
+        Me.Sel_mex_3_1.Text = "Scegli file"
         Me.Button_play3_1 = New System.Windows.Forms.Button()
         Me.Button_play3_1.Location = New Point(224, 44)
         Me.Button_play3_1.Name = "Button_play3_1"
         Me.Button_play3_1.Size = New Size(105, 25)
         Me.Button_play3_1.TabIndex = 4
-        Me.Button_play3_1.Text = "Button_play3_1"
+        Me.Button_play3_1.Text = "Invia/Preleva"
         Me.FoniaText3_2 = New System.Windows.Forms.TextBox()
         Me.FoniaText3_2.Location = New Point(6, 75)
         Me.FoniaText3_2.Name = "FoniaText3_2"
@@ -1052,25 +1052,25 @@ Partial Class Form_Gsm
         Me.Sel_mex_3_2.Name = "Sel_mex_3_2"
         Me.Sel_mex_3_2.Size = New Size(86, 25)
         Me.Sel_mex_3_2.TabIndex = 6
-        Me.Sel_mex_3_2.Text = "Sel_mex_3_2"
+        Me.Sel_mex_3_2.Text = "Scegli file"
         Me.Button_play3_2 = New System.Windows.Forms.Button()
         Me.Button_play3_2.Location = New Point(224, 75)
         Me.Button_play3_2.Name = "Button_play3_2"
         Me.Button_play3_2.Size = New Size(105, 25)
         Me.Button_play3_2.TabIndex = 7
-        Me.Button_play3_2.Text = "Button_play3_2"
+        Me.Button_play3_2.Text = "Invia/Preleva"
         Me.Button7 = New System.Windows.Forms.Button()
         Me.Button7.Location = New Point(6, 106)
         Me.Button7.Name = "Button7"
         Me.Button7.Size = New Size(75, 25)
         Me.Button7.TabIndex = 8
-        Me.Button7.Text = "Button7"
+        Me.Button7.Text = ""
         Me.Button9 = New System.Windows.Forms.Button()
         Me.Button9.Location = New Point(87, 106)
         Me.Button9.Name = "Button9"
         Me.Button9.Size = New Size(75, 25)
         Me.Button9.TabIndex = 9
-        Me.Button9.Text = "Button9"
+        Me.Button9.Text = ""
         Me.GroupBox3_mex.Controls.Add(Me.SmsText3_1)
         Me.GroupBox3_mex.Controls.Add(Me.SmsText3_2)
         Me.GroupBox3_mex.Controls.Add(Me.FoniaText3_1)
@@ -1087,7 +1087,7 @@ Partial Class Form_Gsm
         Me.TabPage16 = New System.Windows.Forms.TabPage()
         Me.TabPage16.Name = "TabPage16"
         Me.TabPage16.TabIndex = 3
-        Me.TabPage16.Text = "TabPage16"
+        Me.TabPage16.Text = "Ingresso 4"
         Me.TabPage16.AutoScroll = True
         Me.GroupBox4 = New System.Windows.Forms.GroupBox()
         Me.GroupBox4.Location = New Point(6, 6)
@@ -1100,7 +1100,7 @@ Partial Class Form_Gsm
         Me.Label66.Name = "Label66"
         Me.Label66.Size = New Size(52, 20)
         Me.Label66.TabIndex = 0
-        Me.Label66.Text = "Label66"
+        Me.Label66.Text = "Nome"
         Me.TextBox_Et_4 = New System.Windows.Forms.TextBox()
         Me.TextBox_Et_4.Location = New Point(64, 18)
         Me.TextBox_Et_4.Name = "TextBox_Et_4"
@@ -1111,7 +1111,7 @@ Partial Class Form_Gsm
         Me.Set4.Name = "Set4"
         Me.Set4.Size = New Size(90, 20)
         Me.Set4.TabIndex = 2
-        Me.Set4.Text = "Set4"
+        Me.Set4.Text = "Settori"
         Me.SetPar_4 = New System.Windows.Forms.Label()
         Me.SetPar_4.Location = New Point(6, 44)
         Me.SetPar_4.Name = "SetPar_4"
@@ -1237,19 +1237,19 @@ Partial Class Form_Gsm
         Me.ButtonTEL_4.Name = "ButtonTEL_4"
         Me.ButtonTEL_4.Size = New Size(86, 25)
         Me.ButtonTEL_4.TabIndex = 0
-        Me.ButtonTEL_4.Text = "ButtonTEL_4"
+        Me.ButtonTEL_4.Text = "Chiamate"
         Me.ButtonSMS_4 = New System.Windows.Forms.Button()
         Me.ButtonSMS_4.Location = New Point(98, 18)
         Me.ButtonSMS_4.Name = "ButtonSMS_4"
         Me.ButtonSMS_4.Size = New Size(86, 25)
         Me.ButtonSMS_4.TabIndex = 1
-        Me.ButtonSMS_4.Text = "ButtonSMS_4"
+        Me.ButtonSMS_4.Text = "Sms"
         Me.Label349 = New System.Windows.Forms.Label()
         Me.Label349.Location = New Point(6, 49)
         Me.Label349.Name = "Label349"
         Me.Label349.Size = New Size(58, 20)
         Me.Label349.TabIndex = 2
-        Me.Label349.Text = "Label349"
+        Me.Label349.Text = "Destinatario 1"
         Me.Telefono1IN_4 = New MTGCComboBox()
         Me.Telefono1IN_4.ColumnNum = 3
         Me.Telefono1IN_4.ColumnWidth = "100; 110; 40"
@@ -1262,7 +1262,7 @@ Partial Class Form_Gsm
         Me.Label350.Name = "Label350"
         Me.Label350.Size = New Size(58, 20)
         Me.Label350.TabIndex = 4
-        Me.Label350.Text = "Label350"
+        Me.Label350.Text = "Destinatario 2"
         Me.Telefono2IN_4 = New MTGCComboBox()
         Me.Telefono2IN_4.ColumnNum = 3
         Me.Telefono2IN_4.ColumnWidth = "100; 110; 40"
@@ -1275,7 +1275,7 @@ Partial Class Form_Gsm
         Me.Label351.Name = "Label351"
         Me.Label351.Size = New Size(58, 20)
         Me.Label351.TabIndex = 6
-        Me.Label351.Text = "Label351"
+        Me.Label351.Text = "Destinatario 3"
         Me.Telefono3IN_4 = New MTGCComboBox()
         Me.Telefono3IN_4.ColumnNum = 3
         Me.Telefono3IN_4.ColumnWidth = "100; 110; 40"
@@ -1288,7 +1288,7 @@ Partial Class Form_Gsm
         Me.Label352.Name = "Label352"
         Me.Label352.Size = New Size(58, 20)
         Me.Label352.TabIndex = 8
-        Me.Label352.Text = "Label352"
+        Me.Label352.Text = "Destinatario 4"
         Me.Telefono4IN_4 = New MTGCComboBox()
         Me.Telefono4IN_4.ColumnNum = 3
         Me.Telefono4IN_4.ColumnWidth = "100; 110; 40"
@@ -1301,7 +1301,7 @@ Partial Class Form_Gsm
         Me.Label353.Name = "Label353"
         Me.Label353.Size = New Size(58, 20)
         Me.Label353.TabIndex = 10
-        Me.Label353.Text = "Label353"
+        Me.Label353.Text = "Destinatario 5"
         Me.Telefono5IN_4 = New MTGCComboBox()
         Me.Telefono5IN_4.ColumnNum = 3
         Me.Telefono5IN_4.ColumnWidth = "100; 110; 40"
@@ -1314,7 +1314,7 @@ Partial Class Form_Gsm
         Me.Label354.Name = "Label354"
         Me.Label354.Size = New Size(58, 20)
         Me.Label354.TabIndex = 12
-        Me.Label354.Text = "Label354"
+        Me.Label354.Text = "Destinatario 6"
         Me.Telefono6IN_4 = New MTGCComboBox()
         Me.Telefono6IN_4.ColumnNum = 3
         Me.Telefono6IN_4.ColumnWidth = "100; 110; 40"
@@ -1327,7 +1327,7 @@ Partial Class Form_Gsm
         Me.Label355.Name = "Label355"
         Me.Label355.Size = New Size(58, 20)
         Me.Label355.TabIndex = 14
-        Me.Label355.Text = "Label355"
+        Me.Label355.Text = "Destinatario 7"
         Me.Telefono7IN_4 = New MTGCComboBox()
         Me.Telefono7IN_4.ColumnNum = 3
         Me.Telefono7IN_4.ColumnWidth = "100; 110; 40"
@@ -1340,7 +1340,7 @@ Partial Class Form_Gsm
         Me.Label356.Name = "Label356"
         Me.Label356.Size = New Size(58, 20)
         Me.Label356.TabIndex = 16
-        Me.Label356.Text = "Label356"
+        Me.Label356.Text = "Destinatario 8"
         Me.Telefono8IN_4 = New MTGCComboBox()
         Me.Telefono8IN_4.ColumnNum = 3
         Me.Telefono8IN_4.ColumnWidth = "100; 110; 40"
@@ -1392,13 +1392,13 @@ Partial Class Form_Gsm
         Me.Sel_mex_4_1.Name = "Sel_mex_4_1"
         Me.Sel_mex_4_1.Size = New Size(86, 25)
         Me.Sel_mex_4_1.TabIndex = 3
-        Me.Sel_mex_4_1.Text = "Sel_mex_4_1"
+        Me.Sel_mex_4_1.Text = "Scegli file"
         Me.Button_play4_1 = New System.Windows.Forms.Button()
         Me.Button_play4_1.Location = New Point(224, 44)
         Me.Button_play4_1.Name = "Button_play4_1"
         Me.Button_play4_1.Size = New Size(105, 25)
         Me.Button_play4_1.TabIndex = 4
-        Me.Button_play4_1.Text = "Button_play4_1"
+        Me.Button_play4_1.Text = "Invia/Preleva"
         Me.FoniaText4_2 = New System.Windows.Forms.TextBox()
         Me.FoniaText4_2.Location = New Point(6, 75)
         Me.FoniaText4_2.Name = "FoniaText4_2"
@@ -1409,25 +1409,25 @@ Partial Class Form_Gsm
         Me.Sel_mex_4_2.Name = "Sel_mex_4_2"
         Me.Sel_mex_4_2.Size = New Size(86, 25)
         Me.Sel_mex_4_2.TabIndex = 6
-        Me.Sel_mex_4_2.Text = "Sel_mex_4_2"
+        Me.Sel_mex_4_2.Text = "Scegli file"
         Me.Button_play4_2 = New System.Windows.Forms.Button()
         Me.Button_play4_2.Location = New Point(224, 75)
         Me.Button_play4_2.Name = "Button_play4_2"
         Me.Button_play4_2.Size = New Size(105, 25)
         Me.Button_play4_2.TabIndex = 7
-        Me.Button_play4_2.Text = "Button_play4_2"
+        Me.Button_play4_2.Text = "Invia/Preleva"
         Me.Button11 = New System.Windows.Forms.Button()
         Me.Button11.Location = New Point(6, 106)
         Me.Button11.Name = "Button11"
         Me.Button11.Size = New Size(75, 25)
         Me.Button11.TabIndex = 8
-        Me.Button11.Text = "Button11"
+        Me.Button11.Text = ""
         Me.Button13 = New System.Windows.Forms.Button()
         Me.Button13.Location = New Point(87, 106)
         Me.Button13.Name = "Button13"
         Me.Button13.Size = New Size(75, 25)
         Me.Button13.TabIndex = 9
-        Me.Button13.Text = "Button13"
+        Me.Button13.Text = ""
         Me.GroupBox4_mex.Controls.Add(Me.SmsText4_1)
         Me.GroupBox4_mex.Controls.Add(Me.SmsText4_2)
         Me.GroupBox4_mex.Controls.Add(Me.FoniaText4_1)
@@ -1444,7 +1444,7 @@ Partial Class Form_Gsm
         Me.TabPage17 = New System.Windows.Forms.TabPage()
         Me.TabPage17.Name = "TabPage17"
         Me.TabPage17.TabIndex = 4
-        Me.TabPage17.Text = "TabPage17"
+        Me.TabPage17.Text = "Ingresso 5"
         Me.TabPage17.AutoScroll = True
         Me.GroupBox5 = New System.Windows.Forms.GroupBox()
         Me.GroupBox5.Location = New Point(6, 6)
@@ -1457,7 +1457,7 @@ Partial Class Form_Gsm
         Me.Label67.Name = "Label67"
         Me.Label67.Size = New Size(52, 20)
         Me.Label67.TabIndex = 0
-        Me.Label67.Text = "Label67"
+        Me.Label67.Text = "Nome"
         Me.TextBox_Et_5 = New System.Windows.Forms.TextBox()
         Me.TextBox_Et_5.Location = New Point(64, 18)
         Me.TextBox_Et_5.Name = "TextBox_Et_5"
@@ -1468,7 +1468,7 @@ Partial Class Form_Gsm
         Me.Set5.Name = "Set5"
         Me.Set5.Size = New Size(90, 20)
         Me.Set5.TabIndex = 2
-        Me.Set5.Text = "Set5"
+        Me.Set5.Text = "Settori"
         Me.SetPar_5 = New System.Windows.Forms.Label()
         Me.SetPar_5.Location = New Point(6, 44)
         Me.SetPar_5.Name = "SetPar_5"
@@ -1594,19 +1594,19 @@ Partial Class Form_Gsm
         Me.ButtonTEL_5.Name = "ButtonTEL_5"
         Me.ButtonTEL_5.Size = New Size(86, 25)
         Me.ButtonTEL_5.TabIndex = 0
-        Me.ButtonTEL_5.Text = "ButtonTEL_5"
+        Me.ButtonTEL_5.Text = "Chiamate"
         Me.ButtonSMS_5 = New System.Windows.Forms.Button()
         Me.ButtonSMS_5.Location = New Point(98, 18)
         Me.ButtonSMS_5.Name = "ButtonSMS_5"
         Me.ButtonSMS_5.Size = New Size(86, 25)
         Me.ButtonSMS_5.TabIndex = 1
-        Me.ButtonSMS_5.Text = "ButtonSMS_5"
+        Me.ButtonSMS_5.Text = "Sms"
         Me.Label333 = New System.Windows.Forms.Label()
         Me.Label333.Location = New Point(6, 49)
         Me.Label333.Name = "Label333"
         Me.Label333.Size = New Size(58, 20)
         Me.Label333.TabIndex = 2
-        Me.Label333.Text = "Label333"
+        Me.Label333.Text = "Destinatario 1"
         Me.Telefono1IN_5 = New MTGCComboBox()
         Me.Telefono1IN_5.ColumnNum = 3
         Me.Telefono1IN_5.ColumnWidth = "100; 110; 40"
@@ -1619,7 +1619,7 @@ Partial Class Form_Gsm
         Me.Label334.Name = "Label334"
         Me.Label334.Size = New Size(58, 20)
         Me.Label334.TabIndex = 4
-        Me.Label334.Text = "Label334"
+        Me.Label334.Text = "Destinatario 2"
         Me.Telefono2IN_5 = New MTGCComboBox()
         Me.Telefono2IN_5.ColumnNum = 3
         Me.Telefono2IN_5.ColumnWidth = "100; 110; 40"
@@ -1632,7 +1632,7 @@ Partial Class Form_Gsm
         Me.Label335.Name = "Label335"
         Me.Label335.Size = New Size(58, 20)
         Me.Label335.TabIndex = 6
-        Me.Label335.Text = "Label335"
+        Me.Label335.Text = "Destinatario 3"
         Me.Telefono3IN_5 = New MTGCComboBox()
         Me.Telefono3IN_5.ColumnNum = 3
         Me.Telefono3IN_5.ColumnWidth = "100; 110; 40"
@@ -1645,7 +1645,7 @@ Partial Class Form_Gsm
         Me.Label336.Name = "Label336"
         Me.Label336.Size = New Size(58, 20)
         Me.Label336.TabIndex = 8
-        Me.Label336.Text = "Label336"
+        Me.Label336.Text = "Destinatario 4"
         Me.Telefono4IN_5 = New MTGCComboBox()
         Me.Telefono4IN_5.ColumnNum = 3
         Me.Telefono4IN_5.ColumnWidth = "100; 110; 40"
@@ -1658,7 +1658,7 @@ Partial Class Form_Gsm
         Me.Label337.Name = "Label337"
         Me.Label337.Size = New Size(58, 20)
         Me.Label337.TabIndex = 10
-        Me.Label337.Text = "Label337"
+        Me.Label337.Text = "Destinatario 5"
         Me.Telefono5IN_5 = New MTGCComboBox()
         Me.Telefono5IN_5.ColumnNum = 3
         Me.Telefono5IN_5.ColumnWidth = "100; 110; 40"
@@ -1671,7 +1671,7 @@ Partial Class Form_Gsm
         Me.Label338.Name = "Label338"
         Me.Label338.Size = New Size(58, 20)
         Me.Label338.TabIndex = 12
-        Me.Label338.Text = "Label338"
+        Me.Label338.Text = "Destinatario 6"
         Me.Telefono6IN_5 = New MTGCComboBox()
         Me.Telefono6IN_5.ColumnNum = 3
         Me.Telefono6IN_5.ColumnWidth = "100; 110; 40"
@@ -1684,7 +1684,7 @@ Partial Class Form_Gsm
         Me.Label339.Name = "Label339"
         Me.Label339.Size = New Size(58, 20)
         Me.Label339.TabIndex = 14
-        Me.Label339.Text = "Label339"
+        Me.Label339.Text = "Destinatario 7"
         Me.Telefono7IN_5 = New MTGCComboBox()
         Me.Telefono7IN_5.ColumnNum = 3
         Me.Telefono7IN_5.ColumnWidth = "100; 110; 40"
@@ -1697,7 +1697,7 @@ Partial Class Form_Gsm
         Me.Label340.Name = "Label340"
         Me.Label340.Size = New Size(58, 20)
         Me.Label340.TabIndex = 16
-        Me.Label340.Text = "Label340"
+        Me.Label340.Text = "Destinatario 8"
         Me.Telefono8IN_5 = New MTGCComboBox()
         Me.Telefono8IN_5.ColumnNum = 3
         Me.Telefono8IN_5.ColumnWidth = "100; 110; 40"
@@ -1749,13 +1749,13 @@ Partial Class Form_Gsm
         Me.Sel_mex_5_1.Name = "Sel_mex_5_1"
         Me.Sel_mex_5_1.Size = New Size(86, 25)
         Me.Sel_mex_5_1.TabIndex = 3
-        Me.Sel_mex_5_1.Text = "Sel_mex_5_1"
+        Me.Sel_mex_5_1.Text = "Scegli file"
         Me.Button_play5_1 = New System.Windows.Forms.Button()
         Me.Button_play5_1.Location = New Point(224, 44)
         Me.Button_play5_1.Name = "Button_play5_1"
         Me.Button_play5_1.Size = New Size(105, 25)
         Me.Button_play5_1.TabIndex = 4
-        Me.Button_play5_1.Text = "Button_play5_1"
+        Me.Button_play5_1.Text = "Invia/Preleva"
         Me.FoniaText5_2 = New System.Windows.Forms.TextBox()
         Me.FoniaText5_2.Location = New Point(6, 75)
         Me.FoniaText5_2.Name = "FoniaText5_2"
@@ -1766,25 +1766,25 @@ Partial Class Form_Gsm
         Me.Sel_mex_5_2.Name = "Sel_mex_5_2"
         Me.Sel_mex_5_2.Size = New Size(86, 25)
         Me.Sel_mex_5_2.TabIndex = 6
-        Me.Sel_mex_5_2.Text = "Sel_mex_5_2"
+        Me.Sel_mex_5_2.Text = "Scegli file"
         Me.Button_play5_2 = New System.Windows.Forms.Button()
         Me.Button_play5_2.Location = New Point(224, 75)
         Me.Button_play5_2.Name = "Button_play5_2"
         Me.Button_play5_2.Size = New Size(105, 25)
         Me.Button_play5_2.TabIndex = 7
-        Me.Button_play5_2.Text = "Button_play5_2"
+        Me.Button_play5_2.Text = "Invia/Preleva"
         Me.Button15 = New System.Windows.Forms.Button()
         Me.Button15.Location = New Point(6, 106)
         Me.Button15.Name = "Button15"
         Me.Button15.Size = New Size(75, 25)
         Me.Button15.TabIndex = 8
-        Me.Button15.Text = "Button15"
+        Me.Button15.Text = ""
         Me.Button19 = New System.Windows.Forms.Button()
         Me.Button19.Location = New Point(87, 106)
         Me.Button19.Name = "Button19"
         Me.Button19.Size = New Size(75, 25)
         Me.Button19.TabIndex = 9
-        Me.Button19.Text = "Button19"
+        Me.Button19.Text = ""
         Me.GroupBox5_mex.Controls.Add(Me.SmsText5_1)
         Me.GroupBox5_mex.Controls.Add(Me.SmsText5_2)
         Me.GroupBox5_mex.Controls.Add(Me.FoniaText5_1)
@@ -1801,7 +1801,7 @@ Partial Class Form_Gsm
         Me.TabPage18 = New System.Windows.Forms.TabPage()
         Me.TabPage18.Name = "TabPage18"
         Me.TabPage18.TabIndex = 5
-        Me.TabPage18.Text = "TabPage18"
+        Me.TabPage18.Text = "Ingresso 6"
         Me.TabPage18.AutoScroll = True
         Me.GroupBox6 = New System.Windows.Forms.GroupBox()
         Me.GroupBox6.Location = New Point(6, 6)
@@ -1814,7 +1814,7 @@ Partial Class Form_Gsm
         Me.Label69.Name = "Label69"
         Me.Label69.Size = New Size(52, 20)
         Me.Label69.TabIndex = 0
-        Me.Label69.Text = "Label69"
+        Me.Label69.Text = "Nome"
         Me.TextBox_Et_6 = New System.Windows.Forms.TextBox()
         Me.TextBox_Et_6.Location = New Point(64, 18)
         Me.TextBox_Et_6.Name = "TextBox_Et_6"
@@ -1825,7 +1825,7 @@ Partial Class Form_Gsm
         Me.Set6.Name = "Set6"
         Me.Set6.Size = New Size(90, 20)
         Me.Set6.TabIndex = 2
-        Me.Set6.Text = "Set6"
+        Me.Set6.Text = "Settori"
         Me.SetPar_6 = New System.Windows.Forms.Label()
         Me.SetPar_6.Location = New Point(6, 44)
         Me.SetPar_6.Name = "SetPar_6"
@@ -1951,19 +1951,19 @@ Partial Class Form_Gsm
         Me.ButtonTEL_6.Name = "ButtonTEL_6"
         Me.ButtonTEL_6.Size = New Size(86, 25)
         Me.ButtonTEL_6.TabIndex = 0
-        Me.ButtonTEL_6.Text = "ButtonTEL_6"
+        Me.ButtonTEL_6.Text = "Chiamate"
         Me.ButtonSMS_6 = New System.Windows.Forms.Button()
         Me.ButtonSMS_6.Location = New Point(98, 18)
         Me.ButtonSMS_6.Name = "ButtonSMS_6"
         Me.ButtonSMS_6.Size = New Size(86, 25)
         Me.ButtonSMS_6.TabIndex = 1
-        Me.ButtonSMS_6.Text = "ButtonSMS_6"
+        Me.ButtonSMS_6.Text = "Sms"
         Me.Label269 = New System.Windows.Forms.Label()
         Me.Label269.Location = New Point(6, 49)
         Me.Label269.Name = "Label269"
         Me.Label269.Size = New Size(58, 20)
         Me.Label269.TabIndex = 2
-        Me.Label269.Text = "Label269"
+        Me.Label269.Text = "Destinatario 1"
         Me.Telefono1IN_6 = New MTGCComboBox()
         Me.Telefono1IN_6.ColumnNum = 3
         Me.Telefono1IN_6.ColumnWidth = "100; 110; 40"
@@ -1976,7 +1976,7 @@ Partial Class Form_Gsm
         Me.Label270.Name = "Label270"
         Me.Label270.Size = New Size(58, 20)
         Me.Label270.TabIndex = 4
-        Me.Label270.Text = "Label270"
+        Me.Label270.Text = "Destinatario 2"
         Me.Telefono2IN_6 = New MTGCComboBox()
         Me.Telefono2IN_6.ColumnNum = 3
         Me.Telefono2IN_6.ColumnWidth = "100; 110; 40"
@@ -1989,7 +1989,7 @@ Partial Class Form_Gsm
         Me.Label271.Name = "Label271"
         Me.Label271.Size = New Size(58, 20)
         Me.Label271.TabIndex = 6
-        Me.Label271.Text = "Label271"
+        Me.Label271.Text = "Destinatario 3"
         Me.Telefono3IN_6 = New MTGCComboBox()
         Me.Telefono3IN_6.ColumnNum = 3
         Me.Telefono3IN_6.ColumnWidth = "100; 110; 40"
@@ -2002,7 +2002,7 @@ Partial Class Form_Gsm
         Me.Label272.Name = "Label272"
         Me.Label272.Size = New Size(58, 20)
         Me.Label272.TabIndex = 8
-        Me.Label272.Text = "Label272"
+        Me.Label272.Text = "Destinatario 4"
         Me.Telefono4IN_6 = New MTGCComboBox()
         Me.Telefono4IN_6.ColumnNum = 3
         Me.Telefono4IN_6.ColumnWidth = "100; 110; 40"
@@ -2015,7 +2015,7 @@ Partial Class Form_Gsm
         Me.Label273.Name = "Label273"
         Me.Label273.Size = New Size(58, 20)
         Me.Label273.TabIndex = 10
-        Me.Label273.Text = "Label273"
+        Me.Label273.Text = "Destinatario 5"
         Me.Telefono5IN_6 = New MTGCComboBox()
         Me.Telefono5IN_6.ColumnNum = 3
         Me.Telefono5IN_6.ColumnWidth = "100; 110; 40"
@@ -2028,7 +2028,7 @@ Partial Class Form_Gsm
         Me.Label274.Name = "Label274"
         Me.Label274.Size = New Size(58, 20)
         Me.Label274.TabIndex = 12
-        Me.Label274.Text = "Label274"
+        Me.Label274.Text = "Destinatario 6"
         Me.Telefono6IN_6 = New MTGCComboBox()
         Me.Telefono6IN_6.ColumnNum = 3
         Me.Telefono6IN_6.ColumnWidth = "100; 110; 40"
@@ -2041,7 +2041,7 @@ Partial Class Form_Gsm
         Me.Label275.Name = "Label275"
         Me.Label275.Size = New Size(58, 20)
         Me.Label275.TabIndex = 14
-        Me.Label275.Text = "Label275"
+        Me.Label275.Text = "Destinatario 7"
         Me.Telefono7IN_6 = New MTGCComboBox()
         Me.Telefono7IN_6.ColumnNum = 3
         Me.Telefono7IN_6.ColumnWidth = "100; 110; 40"
@@ -2054,7 +2054,7 @@ Partial Class Form_Gsm
         Me.Label276.Name = "Label276"
         Me.Label276.Size = New Size(58, 20)
         Me.Label276.TabIndex = 16
-        Me.Label276.Text = "Label276"
+        Me.Label276.Text = "Destinatario 8"
         Me.Telefono8IN_6 = New MTGCComboBox()
         Me.Telefono8IN_6.ColumnNum = 3
         Me.Telefono8IN_6.ColumnWidth = "100; 110; 40"
@@ -2106,13 +2106,13 @@ Partial Class Form_Gsm
         Me.Sel_mex_6_1.Name = "Sel_mex_6_1"
         Me.Sel_mex_6_1.Size = New Size(86, 25)
         Me.Sel_mex_6_1.TabIndex = 3
-        Me.Sel_mex_6_1.Text = "Sel_mex_6_1"
+        Me.Sel_mex_6_1.Text = "Scegli file"
         Me.Button_play6_1 = New System.Windows.Forms.Button()
         Me.Button_play6_1.Location = New Point(224, 44)
         Me.Button_play6_1.Name = "Button_play6_1"
         Me.Button_play6_1.Size = New Size(105, 25)
         Me.Button_play6_1.TabIndex = 4
-        Me.Button_play6_1.Text = "Button_play6_1"
+        Me.Button_play6_1.Text = "Invia/Preleva"
         Me.FoniaText6_2 = New System.Windows.Forms.TextBox()
         Me.FoniaText6_2.Location = New Point(6, 75)
         Me.FoniaText6_2.Name = "FoniaText6_2"
@@ -2123,25 +2123,25 @@ Partial Class Form_Gsm
         Me.Sel_mex_6_2.Name = "Sel_mex_6_2"
         Me.Sel_mex_6_2.Size = New Size(86, 25)
         Me.Sel_mex_6_2.TabIndex = 6
-        Me.Sel_mex_6_2.Text = "Sel_mex_6_2"
+        Me.Sel_mex_6_2.Text = "Scegli file"
         Me.Button_play6_2 = New System.Windows.Forms.Button()
         Me.Button_play6_2.Location = New Point(224, 75)
         Me.Button_play6_2.Name = "Button_play6_2"
         Me.Button_play6_2.Size = New Size(105, 25)
         Me.Button_play6_2.TabIndex = 7
-        Me.Button_play6_2.Text = "Button_play6_2"
+        Me.Button_play6_2.Text = "Invia/Preleva"
         Me.Button21 = New System.Windows.Forms.Button()
         Me.Button21.Location = New Point(6, 106)
         Me.Button21.Name = "Button21"
         Me.Button21.Size = New Size(75, 25)
         Me.Button21.TabIndex = 8
-        Me.Button21.Text = "Button21"
+        Me.Button21.Text = ""
         Me.Button23 = New System.Windows.Forms.Button()
         Me.Button23.Location = New Point(87, 106)
         Me.Button23.Name = "Button23"
         Me.Button23.Size = New Size(75, 25)
         Me.Button23.TabIndex = 9
-        Me.Button23.Text = "Button23"
+        Me.Button23.Text = ""
         Me.GroupBox6_mex.Controls.Add(Me.SmsText6_1)
         Me.GroupBox6_mex.Controls.Add(Me.SmsText6_2)
         Me.GroupBox6_mex.Controls.Add(Me.FoniaText6_1)
@@ -2158,7 +2158,7 @@ Partial Class Form_Gsm
         Me.TabPage19 = New System.Windows.Forms.TabPage()
         Me.TabPage19.Name = "TabPage19"
         Me.TabPage19.TabIndex = 6
-        Me.TabPage19.Text = "TabPage19"
+        Me.TabPage19.Text = "Ingresso 7"
         Me.TabPage19.AutoScroll = True
         Me.GroupBox7 = New System.Windows.Forms.GroupBox()
         Me.GroupBox7.Location = New Point(6, 6)
@@ -2171,7 +2171,7 @@ Partial Class Form_Gsm
         Me.Label300.Name = "Label300"
         Me.Label300.Size = New Size(58, 20)
         Me.Label300.TabIndex = 0
-        Me.Label300.Text = "Label300"
+        Me.Label300.Text = "Nome"
         Me.TextBox_Et_7 = New System.Windows.Forms.TextBox()
         Me.TextBox_Et_7.Location = New Point(70, 18)
         Me.TextBox_Et_7.Name = "TextBox_Et_7"
@@ -2182,7 +2182,7 @@ Partial Class Form_Gsm
         Me.Set7.Name = "Set7"
         Me.Set7.Size = New Size(90, 20)
         Me.Set7.TabIndex = 2
-        Me.Set7.Text = "Set7"
+        Me.Set7.Text = "Settori"
         Me.SetPar_7 = New System.Windows.Forms.Label()
         Me.SetPar_7.Location = New Point(6, 44)
         Me.SetPar_7.Name = "SetPar_7"
@@ -2308,19 +2308,19 @@ Partial Class Form_Gsm
         Me.ButtonTEL_7.Name = "ButtonTEL_7"
         Me.ButtonTEL_7.Size = New Size(86, 25)
         Me.ButtonTEL_7.TabIndex = 0
-        Me.ButtonTEL_7.Text = "ButtonTEL_7"
+        Me.ButtonTEL_7.Text = "Chiamate"
         Me.ButtonSMS_7 = New System.Windows.Forms.Button()
         Me.ButtonSMS_7.Location = New Point(98, 18)
         Me.ButtonSMS_7.Name = "ButtonSMS_7"
         Me.ButtonSMS_7.Size = New Size(86, 25)
         Me.ButtonSMS_7.TabIndex = 1
-        Me.ButtonSMS_7.Text = "ButtonSMS_7"
+        Me.ButtonSMS_7.Text = "Sms"
         Me.Label317 = New System.Windows.Forms.Label()
         Me.Label317.Location = New Point(6, 49)
         Me.Label317.Name = "Label317"
         Me.Label317.Size = New Size(58, 20)
         Me.Label317.TabIndex = 2
-        Me.Label317.Text = "Label317"
+        Me.Label317.Text = "Destinatario 1"
         Me.Telefono1IN_7 = New MTGCComboBox()
         Me.Telefono1IN_7.ColumnNum = 3
         Me.Telefono1IN_7.ColumnWidth = "100; 110; 40"
@@ -2333,7 +2333,7 @@ Partial Class Form_Gsm
         Me.Label318.Name = "Label318"
         Me.Label318.Size = New Size(58, 20)
         Me.Label318.TabIndex = 4
-        Me.Label318.Text = "Label318"
+        Me.Label318.Text = "Destinatario 2"
         Me.Telefono2IN_7 = New MTGCComboBox()
         Me.Telefono2IN_7.ColumnNum = 3
         Me.Telefono2IN_7.ColumnWidth = "100; 110; 40"
@@ -2346,7 +2346,7 @@ Partial Class Form_Gsm
         Me.Label319.Name = "Label319"
         Me.Label319.Size = New Size(58, 20)
         Me.Label319.TabIndex = 6
-        Me.Label319.Text = "Label319"
+        Me.Label319.Text = "Destinatario 3"
         Me.Telefono3IN_7 = New MTGCComboBox()
         Me.Telefono3IN_7.ColumnNum = 3
         Me.Telefono3IN_7.ColumnWidth = "100; 110; 40"
@@ -2359,7 +2359,7 @@ Partial Class Form_Gsm
         Me.Label320.Name = "Label320"
         Me.Label320.Size = New Size(58, 20)
         Me.Label320.TabIndex = 8
-        Me.Label320.Text = "Label320"
+        Me.Label320.Text = "Destinatario 4"
         Me.Telefono4IN_7 = New MTGCComboBox()
         Me.Telefono4IN_7.ColumnNum = 3
         Me.Telefono4IN_7.ColumnWidth = "100; 110; 40"
@@ -2372,7 +2372,7 @@ Partial Class Form_Gsm
         Me.Label321.Name = "Label321"
         Me.Label321.Size = New Size(58, 20)
         Me.Label321.TabIndex = 10
-        Me.Label321.Text = "Label321"
+        Me.Label321.Text = "Destinatario 5"
         Me.Telefono5IN_7 = New MTGCComboBox()
         Me.Telefono5IN_7.ColumnNum = 3
         Me.Telefono5IN_7.ColumnWidth = "100; 110; 40"
@@ -2385,7 +2385,7 @@ Partial Class Form_Gsm
         Me.Label322.Name = "Label322"
         Me.Label322.Size = New Size(58, 20)
         Me.Label322.TabIndex = 12
-        Me.Label322.Text = "Label322"
+        Me.Label322.Text = "Destinatario 6"
         Me.Telefono6IN_7 = New MTGCComboBox()
         Me.Telefono6IN_7.ColumnNum = 3
         Me.Telefono6IN_7.ColumnWidth = "100; 110; 40"
@@ -2398,7 +2398,7 @@ Partial Class Form_Gsm
         Me.Label323.Name = "Label323"
         Me.Label323.Size = New Size(58, 20)
         Me.Label323.TabIndex = 14
-        Me.Label323.Text = "Label323"
+        Me.Label323.Text = "Destinatario 7"
         Me.Telefono7IN_7 = New MTGCComboBox()
         Me.Telefono7IN_7.ColumnNum = 3
         Me.Telefono7IN_7.ColumnWidth = "100; 110; 40"
@@ -2411,7 +2411,7 @@ Partial Class Form_Gsm
         Me.Label324.Name = "Label324"
         Me.Label324.Size = New Size(58, 20)
         Me.Label324.TabIndex = 16
-        Me.Label324.Text = "Label324"
+        Me.Label324.Text = "Destinatario 8"
         Me.Telefono8IN_7 = New MTGCComboBox()
         Me.Telefono8IN_7.ColumnNum = 3
         Me.Telefono8IN_7.ColumnWidth = "100; 110; 40"
@@ -2463,13 +2463,13 @@ Partial Class Form_Gsm
         Me.Sel_mex_7_1.Name = "Sel_mex_7_1"
         Me.Sel_mex_7_1.Size = New Size(86, 25)
         Me.Sel_mex_7_1.TabIndex = 3
-        Me.Sel_mex_7_1.Text = "Sel_mex_7_1"
+        Me.Sel_mex_7_1.Text = "Scegli file"
         Me.Button_play7_1 = New System.Windows.Forms.Button()
         Me.Button_play7_1.Location = New Point(224, 44)
         Me.Button_play7_1.Name = "Button_play7_1"
         Me.Button_play7_1.Size = New Size(105, 25)
         Me.Button_play7_1.TabIndex = 4
-        Me.Button_play7_1.Text = "Button_play7_1"
+        Me.Button_play7_1.Text = "Invia/Preleva"
         Me.FoniaText7_2 = New System.Windows.Forms.TextBox()
         Me.FoniaText7_2.Location = New Point(6, 75)
         Me.FoniaText7_2.Name = "FoniaText7_2"
@@ -2480,25 +2480,25 @@ Partial Class Form_Gsm
         Me.Sel_mex_7_2.Name = "Sel_mex_7_2"
         Me.Sel_mex_7_2.Size = New Size(86, 25)
         Me.Sel_mex_7_2.TabIndex = 6
-        Me.Sel_mex_7_2.Text = "Sel_mex_7_2"
+        Me.Sel_mex_7_2.Text = "Scegli file"
         Me.Button_play7_2 = New System.Windows.Forms.Button()
         Me.Button_play7_2.Location = New Point(224, 75)
         Me.Button_play7_2.Name = "Button_play7_2"
         Me.Button_play7_2.Size = New Size(105, 25)
         Me.Button_play7_2.TabIndex = 7
-        Me.Button_play7_2.Text = "Button_play7_2"
+        Me.Button_play7_2.Text = "Invia/Preleva"
         Me.Button25 = New System.Windows.Forms.Button()
         Me.Button25.Location = New Point(6, 106)
         Me.Button25.Name = "Button25"
         Me.Button25.Size = New Size(75, 25)
         Me.Button25.TabIndex = 8
-        Me.Button25.Text = "Button25"
+        Me.Button25.Text = ""
         Me.Button27 = New System.Windows.Forms.Button()
         Me.Button27.Location = New Point(87, 106)
         Me.Button27.Name = "Button27"
         Me.Button27.Size = New Size(75, 25)
         Me.Button27.TabIndex = 9
-        Me.Button27.Text = "Button27"
+        Me.Button27.Text = ""
         Me.GroupBox7_mex.Controls.Add(Me.SmsText7_1)
         Me.GroupBox7_mex.Controls.Add(Me.SmsText7_2)
         Me.GroupBox7_mex.Controls.Add(Me.FoniaText7_1)
@@ -2515,7 +2515,7 @@ Partial Class Form_Gsm
         Me.TabPage20 = New System.Windows.Forms.TabPage()
         Me.TabPage20.Name = "TabPage20"
         Me.TabPage20.TabIndex = 7
-        Me.TabPage20.Text = "TabPage20"
+        Me.TabPage20.Text = "Ingresso 8"
         Me.TabPage20.AutoScroll = True
         Me.GroupBox8 = New System.Windows.Forms.GroupBox()
         Me.GroupBox8.Location = New Point(6, 6)
@@ -2528,7 +2528,7 @@ Partial Class Form_Gsm
         Me.Label309.Name = "Label309"
         Me.Label309.Size = New Size(58, 20)
         Me.Label309.TabIndex = 0
-        Me.Label309.Text = "Label309"
+        Me.Label309.Text = "Nome"
         Me.TextBox_Et_8 = New System.Windows.Forms.TextBox()
         Me.TextBox_Et_8.Location = New Point(70, 18)
         Me.TextBox_Et_8.Name = "TextBox_Et_8"
@@ -2539,7 +2539,7 @@ Partial Class Form_Gsm
         Me.Set8.Name = "Set8"
         Me.Set8.Size = New Size(90, 20)
         Me.Set8.TabIndex = 2
-        Me.Set8.Text = "Set8"
+        Me.Set8.Text = "Settori"
         Me.SetPar_8 = New System.Windows.Forms.Label()
         Me.SetPar_8.Location = New Point(6, 44)
         Me.SetPar_8.Name = "SetPar_8"
@@ -2665,19 +2665,19 @@ Partial Class Form_Gsm
         Me.ButtonTEL_8.Name = "ButtonTEL_8"
         Me.ButtonTEL_8.Size = New Size(86, 25)
         Me.ButtonTEL_8.TabIndex = 0
-        Me.ButtonTEL_8.Text = "ButtonTEL_8"
+        Me.ButtonTEL_8.Text = "Chiamate"
         Me.ButtonSMS_8 = New System.Windows.Forms.Button()
         Me.ButtonSMS_8.Location = New Point(98, 18)
         Me.ButtonSMS_8.Name = "ButtonSMS_8"
         Me.ButtonSMS_8.Size = New Size(86, 25)
         Me.ButtonSMS_8.TabIndex = 1
-        Me.ButtonSMS_8.Text = "ButtonSMS_8"
+        Me.ButtonSMS_8.Text = "Sms"
         Me.Label301 = New System.Windows.Forms.Label()
         Me.Label301.Location = New Point(6, 49)
         Me.Label301.Name = "Label301"
         Me.Label301.Size = New Size(58, 20)
         Me.Label301.TabIndex = 2
-        Me.Label301.Text = "Label301"
+        Me.Label301.Text = "Destinatario 1"
         Me.Telefono1IN_8 = New MTGCComboBox()
         Me.Telefono1IN_8.ColumnNum = 3
         Me.Telefono1IN_8.ColumnWidth = "100; 110; 40"
@@ -2690,7 +2690,7 @@ Partial Class Form_Gsm
         Me.Label302.Name = "Label302"
         Me.Label302.Size = New Size(58, 20)
         Me.Label302.TabIndex = 4
-        Me.Label302.Text = "Label302"
+        Me.Label302.Text = "Destinatario 2"
         Me.Telefono2IN_8 = New MTGCComboBox()
         Me.Telefono2IN_8.ColumnNum = 3
         Me.Telefono2IN_8.ColumnWidth = "100; 110; 40"
@@ -2703,7 +2703,7 @@ Partial Class Form_Gsm
         Me.Label303.Name = "Label303"
         Me.Label303.Size = New Size(58, 20)
         Me.Label303.TabIndex = 6
-        Me.Label303.Text = "Label303"
+        Me.Label303.Text = "Destinatario 3"
         Me.Telefono3IN_8 = New MTGCComboBox()
         Me.Telefono3IN_8.ColumnNum = 3
         Me.Telefono3IN_8.ColumnWidth = "100; 110; 40"
@@ -2716,7 +2716,7 @@ Partial Class Form_Gsm
         Me.Label304.Name = "Label304"
         Me.Label304.Size = New Size(58, 20)
         Me.Label304.TabIndex = 8
-        Me.Label304.Text = "Label304"
+        Me.Label304.Text = "Destinatario 4"
         Me.Telefono4IN_8 = New MTGCComboBox()
         Me.Telefono4IN_8.ColumnNum = 3
         Me.Telefono4IN_8.ColumnWidth = "100; 110; 40"
@@ -2729,7 +2729,7 @@ Partial Class Form_Gsm
         Me.Label305.Name = "Label305"
         Me.Label305.Size = New Size(58, 20)
         Me.Label305.TabIndex = 10
-        Me.Label305.Text = "Label305"
+        Me.Label305.Text = "Destinatario 5"
         Me.Telefono5IN_8 = New MTGCComboBox()
         Me.Telefono5IN_8.ColumnNum = 3
         Me.Telefono5IN_8.ColumnWidth = "100; 110; 40"
@@ -2742,7 +2742,7 @@ Partial Class Form_Gsm
         Me.Label306.Name = "Label306"
         Me.Label306.Size = New Size(58, 20)
         Me.Label306.TabIndex = 12
-        Me.Label306.Text = "Label306"
+        Me.Label306.Text = "Destinatario 6"
         Me.Telefono6IN_8 = New MTGCComboBox()
         Me.Telefono6IN_8.ColumnNum = 3
         Me.Telefono6IN_8.ColumnWidth = "100; 110; 40"
@@ -2755,7 +2755,7 @@ Partial Class Form_Gsm
         Me.Label307.Name = "Label307"
         Me.Label307.Size = New Size(58, 20)
         Me.Label307.TabIndex = 14
-        Me.Label307.Text = "Label307"
+        Me.Label307.Text = "Destinatario 7"
         Me.Telefono7IN_8 = New MTGCComboBox()
         Me.Telefono7IN_8.ColumnNum = 3
         Me.Telefono7IN_8.ColumnWidth = "100; 110; 40"
@@ -2768,7 +2768,7 @@ Partial Class Form_Gsm
         Me.Label308.Name = "Label308"
         Me.Label308.Size = New Size(58, 20)
         Me.Label308.TabIndex = 16
-        Me.Label308.Text = "Label308"
+        Me.Label308.Text = "Destinatario 8"
         Me.Telefono8IN_8 = New MTGCComboBox()
         Me.Telefono8IN_8.ColumnNum = 3
         Me.Telefono8IN_8.ColumnWidth = "100; 110; 40"
@@ -2820,13 +2820,13 @@ Partial Class Form_Gsm
         Me.Sel_mex_8_1.Name = "Sel_mex_8_1"
         Me.Sel_mex_8_1.Size = New Size(86, 25)
         Me.Sel_mex_8_1.TabIndex = 3
-        Me.Sel_mex_8_1.Text = "Sel_mex_8_1"
+        Me.Sel_mex_8_1.Text = "Scegli file"
         Me.Button_play8_1 = New System.Windows.Forms.Button()
         Me.Button_play8_1.Location = New Point(224, 44)
         Me.Button_play8_1.Name = "Button_play8_1"
         Me.Button_play8_1.Size = New Size(105, 25)
         Me.Button_play8_1.TabIndex = 4
-        Me.Button_play8_1.Text = "Button_play8_1"
+        Me.Button_play8_1.Text = "Invia/Preleva"
         Me.FoniaText8_2 = New System.Windows.Forms.TextBox()
         Me.FoniaText8_2.Location = New Point(6, 75)
         Me.FoniaText8_2.Name = "FoniaText8_2"
@@ -2837,25 +2837,25 @@ Partial Class Form_Gsm
         Me.Sel_mex_8_2.Name = "Sel_mex_8_2"
         Me.Sel_mex_8_2.Size = New Size(86, 25)
         Me.Sel_mex_8_2.TabIndex = 6
-        Me.Sel_mex_8_2.Text = "Sel_mex_8_2"
+        Me.Sel_mex_8_2.Text = "Scegli file"
         Me.Button_play8_2 = New System.Windows.Forms.Button()
         Me.Button_play8_2.Location = New Point(224, 75)
         Me.Button_play8_2.Name = "Button_play8_2"
         Me.Button_play8_2.Size = New Size(105, 25)
         Me.Button_play8_2.TabIndex = 7
-        Me.Button_play8_2.Text = "Button_play8_2"
+        Me.Button_play8_2.Text = "Invia/Preleva"
         Me.Button29 = New System.Windows.Forms.Button()
         Me.Button29.Location = New Point(6, 106)
         Me.Button29.Name = "Button29"
         Me.Button29.Size = New Size(75, 25)
         Me.Button29.TabIndex = 8
-        Me.Button29.Text = "Button29"
+        Me.Button29.Text = ""
         Me.Button31 = New System.Windows.Forms.Button()
         Me.Button31.Location = New Point(87, 106)
         Me.Button31.Name = "Button31"
         Me.Button31.Size = New Size(75, 25)
         Me.Button31.TabIndex = 9
-        Me.Button31.Text = "Button31"
+        Me.Button31.Text = ""
         Me.GroupBox8_mex.Controls.Add(Me.SmsText8_1)
         Me.GroupBox8_mex.Controls.Add(Me.SmsText8_2)
         Me.GroupBox8_mex.Controls.Add(Me.FoniaText8_1)
@@ -2882,7 +2882,7 @@ Partial Class Form_Gsm
         Me.Label4.Name = "Label4"
         Me.Label4.Size = New Size(45, 20)
         Me.Label4.TabIndex = 1
-        Me.Label4.Text = "Label4"
+        Me.Label4.Text = "Voce"
         Me.Rec = New System.Windows.Forms.Button()
         Me.Rec.Location = New Point(57, 315)
         Me.Rec.Name = "Rec"
@@ -2900,7 +2900,7 @@ Partial Class Form_Gsm
         Me.buttonstatrecording.Name = "buttonstatrecording"
         Me.buttonstatrecording.Size = New Size(138, 25)
         Me.buttonstatrecording.TabIndex = 4
-        Me.buttonstatrecording.Text = "buttonstatrecording"
+        Me.buttonstatrecording.Text = "Registra"
         Me.TextTimer_mex = New System.Windows.Forms.TextBox()
         Me.TextTimer_mex.Location = New Point(363, 315)
         Me.TextTimer_mex.Name = "TextTimer_mex"
@@ -2911,7 +2911,7 @@ Partial Class Form_Gsm
         Me.Sel_mex_9.Name = "Sel_mex_9"
         Me.Sel_mex_9.Size = New Size(75, 25)
         Me.Sel_mex_9.TabIndex = 6
-        Me.Sel_mex_9.Text = "Sel_mex_9"
+        Me.Sel_mex_9.Text = "Scegli file"
         Me.Ultimo_fonia = New System.Windows.Forms.TextBox()
         Me.Ultimo_fonia.Location = New Point(570, 315)
         Me.Ultimo_fonia.Name = "Ultimo_fonia"
@@ -2937,7 +2937,7 @@ Partial Class Form_Gsm
         Me.Label62.Name = "Label62"
         Me.Label62.Size = New Size(52, 20)
         Me.Label62.TabIndex = 11
-        Me.Label62.Text = "Label62"
+        Me.Label62.Text = "Durata messaggio"
         Me.Durata_mex = New System.Windows.Forms.ComboBox()
         Me.Durata_mex.Items.AddRange(New Object() {"10", "15", "20", "25", "30", "35", "40", "45", "50", "55"})
         Me.Durata_mex.Location = New Point(64, 353)
@@ -2954,7 +2954,7 @@ Partial Class Form_Gsm
         Me.Label63.Name = "Label63"
         Me.Label63.Size = New Size(52, 20)
         Me.Label63.TabIndex = 14
-        Me.Label63.Text = "Label63"
+        Me.Label63.Text = "Cicli chiamata"
         Me.Ciclo_mex = New System.Windows.Forms.ComboBox()
         Me.Ciclo_mex.Items.AddRange(New Object() {"1", "2", "3", "4"})
         Me.Ciclo_mex.Location = New Point(374, 353)
