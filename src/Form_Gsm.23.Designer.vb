@@ -60,7 +60,7 @@ Partial Class Form_Gsm
         Me.Label25.Name = "Label25"
         Me.Label25.Size = New Size(52, 20)
         Me.Label25.TabIndex = 7
-        Me.Label25.Text = "Lunedi"
+        Me.Label25.Text = "Lun"
         Me.Lunedi_accessi_entrata = New System.Windows.Forms.MaskedTextBox()
         Me.Lunedi_accessi_entrata.Location = New Point(64, 101)
         Me.Lunedi_accessi_entrata.Name = "Lunedi_accessi_entrata"
@@ -86,7 +86,7 @@ Partial Class Form_Gsm
         Me.Label26.Name = "Label26"
         Me.Label26.Size = New Size(52, 20)
         Me.Label26.TabIndex = 12
-        Me.Label26.Text = "Martedi"
+        Me.Label26.Text = "Mar"
         Me.Martedi_accessi_entrata = New System.Windows.Forms.MaskedTextBox()
         Me.Martedi_accessi_entrata.Location = New Point(64, 127)
         Me.Martedi_accessi_entrata.Name = "Martedi_accessi_entrata"
@@ -112,7 +112,7 @@ Partial Class Form_Gsm
         Me.Label27.Name = "Label27"
         Me.Label27.Size = New Size(52, 20)
         Me.Label27.TabIndex = 17
-        Me.Label27.Text = "Mercoledi"
+        Me.Label27.Text = "Mer"
         Me.Mercoledi_accessi_entrata = New System.Windows.Forms.MaskedTextBox()
         Me.Mercoledi_accessi_entrata.Location = New Point(64, 153)
         Me.Mercoledi_accessi_entrata.Name = "Mercoledi_accessi_entrata"
@@ -138,7 +138,7 @@ Partial Class Form_Gsm
         Me.Label28.Name = "Label28"
         Me.Label28.Size = New Size(52, 20)
         Me.Label28.TabIndex = 22
-        Me.Label28.Text = "Giovedi"
+        Me.Label28.Text = "Gio"
         Me.Giovedi_accessi_entrata = New System.Windows.Forms.MaskedTextBox()
         Me.Giovedi_accessi_entrata.Location = New Point(64, 179)
         Me.Giovedi_accessi_entrata.Name = "Giovedi_accessi_entrata"
@@ -164,7 +164,7 @@ Partial Class Form_Gsm
         Me.Label29.Name = "Label29"
         Me.Label29.Size = New Size(52, 20)
         Me.Label29.TabIndex = 27
-        Me.Label29.Text = "Venerdi"
+        Me.Label29.Text = "Ven"
         Me.Venerdi_accessi_entrata = New System.Windows.Forms.MaskedTextBox()
         Me.Venerdi_accessi_entrata.Location = New Point(64, 205)
         Me.Venerdi_accessi_entrata.Name = "Venerdi_accessi_entrata"
@@ -190,7 +190,7 @@ Partial Class Form_Gsm
         Me.Label30.Name = "Label30"
         Me.Label30.Size = New Size(52, 20)
         Me.Label30.TabIndex = 32
-        Me.Label30.Text = "Sabato"
+        Me.Label30.Text = "Sab"
         Me.Sabato_accessi_entrata = New System.Windows.Forms.MaskedTextBox()
         Me.Sabato_accessi_entrata.Location = New Point(64, 231)
         Me.Sabato_accessi_entrata.Name = "Sabato_accessi_entrata"
@@ -216,7 +216,7 @@ Partial Class Form_Gsm
         Me.Label31.Name = "Label31"
         Me.Label31.Size = New Size(52, 20)
         Me.Label31.TabIndex = 37
-        Me.Label31.Text = "Domenica"
+        Me.Label31.Text = "Dom"
         Me.Domenica_accessi_entrata = New System.Windows.Forms.MaskedTextBox()
         Me.Domenica_accessi_entrata.Location = New Point(64, 257)
         Me.Domenica_accessi_entrata.Name = "Domenica_accessi_entrata"
@@ -324,7 +324,7 @@ Partial Class Form_Gsm
         Me.Label1.Name = "Label1"
         Me.Label1.Size = New Size(45, 20)
         Me.Label1.TabIndex = 2
-        Me.Label1.Text = "Cerca telefono"
+        Me.Label1.Text = "Cerca"
         Me.Telefono_Ricerca = New MTGCComboBox()
         Me.Telefono_Ricerca.ColumnNum = 3
         Me.Telefono_Ricerca.ColumnWidth = "100; 110; 40"
@@ -372,7 +372,7 @@ Partial Class Form_Gsm
         Me.Button_orario.Name = "Button_orario"
         Me.Button_orario.Size = New Size(99, 25)
         Me.Button_orario.TabIndex = 10
-        Me.Button_orario.Text = "Assegna orario"
+        Me.Button_orario.Text = "Orario"
         Me.Orario_accessi = New MTGCComboBox()
         Me.Orario_accessi.ColumnNum = 2
         Me.Orario_accessi.ColumnWidth = "120; 40"
@@ -477,7 +477,7 @@ Partial Class Form_Gsm
         Me.Label390.Name = "Label390"
         Me.Label390.Size = New Size(58, 20)
         Me.Label390.TabIndex = 6
-        Me.Label390.Text = "Tempo uscita"
+        Me.Label390.Text = "T. uscita"
         Me.Tempo_uscita = New System.Windows.Forms.ComboBox()
         Me.Tempo_uscita.Items.AddRange(New Object() {"5", "10", "15", "20", "30", "45", "60"})
         Me.Tempo_uscita.Location = New Point(70, 219)
@@ -509,7 +509,7 @@ Partial Class Form_Gsm
         Me.Label11.Name = "Label11"
         Me.Label11.Size = New Size(52, 20)
         Me.Label11.TabIndex = 0
-        Me.Label11.Text = "Password 1"
+        Me.Label11.Text = "Pass. 1"
         Me.Password_1 = New System.Windows.Forms.TextBox()
         Me.Password_1.Location = New Point(64, 18)
         Me.Password_1.Name = "Password_1"
@@ -602,7 +602,7 @@ Partial Class Form_Gsm
         Me.Button_Ass_badge_U1.Name = "Button_Ass_badge_U1"
         Me.Button_Ass_badge_U1.Size = New Size(138, 25)
         Me.Button_Ass_badge_U1.TabIndex = 5
-        Me.Button_Ass_badge_U1.Text = "Assegna badge"
+        Me.Button_Ass_badge_U1.Text = "Badge"
         Me.Label311 = New System.Windows.Forms.Label()
         Me.Label311.Location = New Point(680, 63)
         Me.Label311.Name = "Label311"
@@ -619,7 +619,7 @@ Partial Class Form_Gsm
         Me.Button_Ass_badge_U2.Name = "Button_Ass_badge_U2"
         Me.Button_Ass_badge_U2.Size = New Size(138, 25)
         Me.Button_Ass_badge_U2.TabIndex = 8
-        Me.Button_Ass_badge_U2.Text = "Assegna badge"
+        Me.Button_Ass_badge_U2.Text = "Badge"
         Me.Label312 = New System.Windows.Forms.Label()
         Me.Label312.Location = New Point(680, 94)
         Me.Label312.Name = "Label312"
@@ -636,7 +636,7 @@ Partial Class Form_Gsm
         Me.Button_Ass_badge_U3.Name = "Button_Ass_badge_U3"
         Me.Button_Ass_badge_U3.Size = New Size(138, 25)
         Me.Button_Ass_badge_U3.TabIndex = 11
-        Me.Button_Ass_badge_U3.Text = "Assegna badge"
+        Me.Button_Ass_badge_U3.Text = "Badge"
         Me.Label313 = New System.Windows.Forms.Label()
         Me.Label313.Location = New Point(680, 125)
         Me.Label313.Name = "Label313"
@@ -653,7 +653,7 @@ Partial Class Form_Gsm
         Me.Button_Ass_badge_U4.Name = "Button_Ass_badge_U4"
         Me.Button_Ass_badge_U4.Size = New Size(138, 25)
         Me.Button_Ass_badge_U4.TabIndex = 14
-        Me.Button_Ass_badge_U4.Text = "Assegna badge"
+        Me.Button_Ass_badge_U4.Text = "Badge"
         Me.Label314 = New System.Windows.Forms.Label()
         Me.Label314.Location = New Point(680, 156)
         Me.Label314.Name = "Label314"
@@ -670,7 +670,7 @@ Partial Class Form_Gsm
         Me.Button3.Name = "Button3"
         Me.Button3.Size = New Size(75, 25)
         Me.Button3.TabIndex = 17
-        Me.Button3.Text = "Assegna badge"
+        Me.Button3.Text = "Badge"
         Me.Label315 = New System.Windows.Forms.Label()
         Me.Label315.Location = New Point(680, 187)
         Me.Label315.Name = "Label315"
@@ -687,7 +687,7 @@ Partial Class Form_Gsm
         Me.Button4.Name = "Button4"
         Me.Button4.Size = New Size(75, 25)
         Me.Button4.TabIndex = 20
-        Me.Button4.Text = "Assegna badge"
+        Me.Button4.Text = "Badge"
         Me.Label316 = New System.Windows.Forms.Label()
         Me.Label316.Location = New Point(680, 218)
         Me.Label316.Name = "Label316"
@@ -704,7 +704,7 @@ Partial Class Form_Gsm
         Me.Button6.Name = "Button6"
         Me.Button6.Size = New Size(75, 25)
         Me.Button6.TabIndex = 23
-        Me.Button6.Text = "Assegna badge"
+        Me.Button6.Text = "Badge"
         Me.Label325 = New System.Windows.Forms.Label()
         Me.Label325.Location = New Point(680, 249)
         Me.Label325.Name = "Label325"
@@ -721,7 +721,7 @@ Partial Class Form_Gsm
         Me.Button8.Name = "Button8"
         Me.Button8.Size = New Size(75, 25)
         Me.Button8.TabIndex = 26
-        Me.Button8.Text = "Assegna badge"
+        Me.Button8.Text = "Badge"
         Me.GroupBox_tast2 = New System.Windows.Forms.GroupBox()
         Me.GroupBox_tast2.Location = New Point(6, 284)
         Me.GroupBox_tast2.Name = "GroupBox_tast2"
@@ -733,7 +733,7 @@ Partial Class Form_Gsm
         Me.Label36.Name = "Label36"
         Me.Label36.Size = New Size(52, 20)
         Me.Label36.TabIndex = 0
-        Me.Label36.Text = "Password 2"
+        Me.Label36.Text = "Pass. 2"
         Me.Password_2 = New System.Windows.Forms.TextBox()
         Me.Password_2.Location = New Point(64, 18)
         Me.Password_2.Name = "Password_2"
@@ -815,7 +815,7 @@ Partial Class Form_Gsm
         Me.Label37.Name = "Label37"
         Me.Label37.Size = New Size(52, 20)
         Me.Label37.TabIndex = 0
-        Me.Label37.Text = "Password 3"
+        Me.Label37.Text = "Pass. 3"
         Me.Password_3 = New System.Windows.Forms.TextBox()
         Me.Password_3.Location = New Point(64, 18)
         Me.Password_3.Name = "Password_3"
@@ -897,7 +897,7 @@ Partial Class Form_Gsm
         Me.Label48.Name = "Label48"
         Me.Label48.Size = New Size(52, 20)
         Me.Label48.TabIndex = 0
-        Me.Label48.Text = "Password 4"
+        Me.Label48.Text = "Pass. 4"
         Me.Password_4 = New System.Windows.Forms.TextBox()
         Me.Password_4.Location = New Point(64, 18)
         Me.Password_4.Name = "Password_4"

@@ -178,7 +178,7 @@ Partial Class Form_Gsm
         Me.Label173.Name = "Label173"
         Me.Label173.Size = New Size(58, 20)
         Me.Label173.TabIndex = 2
-        Me.Label173.Text = "Destinatario 1"
+        Me.Label173.Text = "Dest. 1"
         Me.Telefono1IN_1 = New MTGCComboBox()
         Me.Telefono1IN_1.ColumnNum = 3
         Me.Telefono1IN_1.ColumnWidth = "100; 110; 40"
@@ -191,7 +191,7 @@ Partial Class Form_Gsm
         Me.Label174.Name = "Label174"
         Me.Label174.Size = New Size(58, 20)
         Me.Label174.TabIndex = 4
-        Me.Label174.Text = "Destinatario 2"
+        Me.Label174.Text = "Dest. 2"
         Me.Telefono2IN_1 = New MTGCComboBox()
         Me.Telefono2IN_1.ColumnNum = 3
         Me.Telefono2IN_1.ColumnWidth = "100; 110; 40"
@@ -204,7 +204,7 @@ Partial Class Form_Gsm
         Me.Label175.Name = "Label175"
         Me.Label175.Size = New Size(58, 20)
         Me.Label175.TabIndex = 6
-        Me.Label175.Text = "Destinatario 3"
+        Me.Label175.Text = "Dest. 3"
         Me.Telefono3IN_1 = New MTGCComboBox()
         Me.Telefono3IN_1.ColumnNum = 3
         Me.Telefono3IN_1.ColumnWidth = "100; 110; 40"
@@ -217,7 +217,7 @@ Partial Class Form_Gsm
         Me.Label176.Name = "Label176"
         Me.Label176.Size = New Size(58, 20)
         Me.Label176.TabIndex = 8
-        Me.Label176.Text = "Destinatario 4"
+        Me.Label176.Text = "Dest. 4"
         Me.Telefono4IN_1 = New MTGCComboBox()
         Me.Telefono4IN_1.ColumnNum = 3
         Me.Telefono4IN_1.ColumnWidth = "100; 110; 40"
@@ -230,7 +230,7 @@ Partial Class Form_Gsm
         Me.Label177.Name = "Label177"
         Me.Label177.Size = New Size(58, 20)
         Me.Label177.TabIndex = 10
-        Me.Label177.Text = "Destinatario 5"
+        Me.Label177.Text = "Dest. 5"
         Me.Telefono5IN_1 = New MTGCComboBox()
         Me.Telefono5IN_1.ColumnNum = 3
         Me.Telefono5IN_1.ColumnWidth = "100; 110; 40"
@@ -243,7 +243,7 @@ Partial Class Form_Gsm
         Me.Label178.Name = "Label178"
         Me.Label178.Size = New Size(58, 20)
         Me.Label178.TabIndex = 12
-        Me.Label178.Text = "Destinatario 6"
+        Me.Label178.Text = "Dest. 6"
         Me.Telefono6IN_1 = New MTGCComboBox()
         Me.Telefono6IN_1.ColumnNum = 3
         Me.Telefono6IN_1.ColumnWidth = "100; 110; 40"
@@ -256,7 +256,7 @@ Partial Class Form_Gsm
         Me.Label179.Name = "Label179"
         Me.Label179.Size = New Size(58, 20)
         Me.Label179.TabIndex = 14
-        Me.Label179.Text = "Destinatario 7"
+        Me.Label179.Text = "Dest. 7"
         Me.Telefono7IN_1 = New MTGCComboBox()
         Me.Telefono7IN_1.ColumnNum = 3
         Me.Telefono7IN_1.ColumnWidth = "100; 110; 40"
@@ -269,7 +269,7 @@ Partial Class Form_Gsm
         Me.Label180.Name = "Label180"
         Me.Label180.Size = New Size(58, 20)
         Me.Label180.TabIndex = 16
-        Me.Label180.Text = "Destinatario 8"
+        Me.Label180.Text = "Dest. 8"
         Me.Telefono8IN_1 = New MTGCComboBox()
         Me.Telefono8IN_1.ColumnNum = 3
         Me.Telefono8IN_1.ColumnWidth = "100; 110; 40"
@@ -535,7 +535,7 @@ Partial Class Form_Gsm
         Me.Label125.Name = "Label125"
         Me.Label125.Size = New Size(58, 20)
         Me.Label125.TabIndex = 2
-        Me.Label125.Text = "Destinatario 1"
+        Me.Label125.Text = "Dest. 1"
         Me.Telefono1IN_2 = New MTGCComboBox()
         Me.Telefono1IN_2.ColumnNum = 3
         Me.Telefono1IN_2.ColumnWidth = "100; 110; 40"
@@ -548,7 +548,7 @@ Partial Class Form_Gsm
         Me.Label126.Name = "Label126"
         Me.Label126.Size = New Size(58, 20)
         Me.Label126.TabIndex = 4
-        Me.Label126.Text = "Destinatario 2"
+        Me.Label126.Text = "Dest. 2"
         Me.Telefono2IN_2 = New MTGCComboBox()
         Me.Telefono2IN_2.ColumnNum = 3
         Me.Telefono2IN_2.ColumnWidth = "100; 110; 40"
@@ -561,7 +561,7 @@ Partial Class Form_Gsm
         Me.Label127.Name = "Label127"
         Me.Label127.Size = New Size(58, 20)
         Me.Label127.TabIndex = 6
-        Me.Label127.Text = "Destinatario 3"
+        Me.Label127.Text = "Dest. 3"
         Me.Telefono3IN_2 = New MTGCComboBox()
         Me.Telefono3IN_2.ColumnNum = 3
         Me.Telefono3IN_2.ColumnWidth = "100; 110; 40"
@@ -574,7 +574,7 @@ Partial Class Form_Gsm
         Me.Label128.Name = "Label128"
         Me.Label128.Size = New Size(58, 20)
         Me.Label128.TabIndex = 8
-        Me.Label128.Text = "Destinatario 4"
+        Me.Label128.Text = "Dest. 4"
         Me.Telefono4IN_2 = New MTGCComboBox()
         Me.Telefono4IN_2.ColumnNum = 3
         Me.Telefono4IN_2.ColumnWidth = "100; 110; 40"
@@ -587,7 +587,7 @@ Partial Class Form_Gsm
         Me.Label129.Name = "Label129"
         Me.Label129.Size = New Size(58, 20)
         Me.Label129.TabIndex = 10
-        Me.Label129.Text = "Destinatario 5"
+        Me.Label129.Text = "Dest. 5"
         Me.Telefono5IN_2 = New MTGCComboBox()
         Me.Telefono5IN_2.ColumnNum = 3
         Me.Telefono5IN_2.ColumnWidth = "100; 110; 40"
@@ -600,7 +600,7 @@ Partial Class Form_Gsm
         Me.Label130.Name = "Label130"
         Me.Label130.Size = New Size(58, 20)
         Me.Label130.TabIndex = 12
-        Me.Label130.Text = "Destinatario 6"
+        Me.Label130.Text = "Dest. 6"
         Me.Telefono6IN_2 = New MTGCComboBox()
         Me.Telefono6IN_2.ColumnNum = 3
         Me.Telefono6IN_2.ColumnWidth = "100; 110; 40"
@@ -613,7 +613,7 @@ Partial Class Form_Gsm
         Me.Label131.Name = "Label131"
         Me.Label131.Size = New Size(58, 20)
         Me.Label131.TabIndex = 14
-        Me.Label131.Text = "Destinatario 7"
+        Me.Label131.Text = "Dest. 7"
         Me.Telefono7IN_2 = New MTGCComboBox()
         Me.Telefono7IN_2.ColumnNum = 3
         Me.Telefono7IN_2.ColumnWidth = "100; 110; 40"
@@ -626,7 +626,7 @@ Partial Class Form_Gsm
         Me.Label132.Name = "Label132"
         Me.Label132.Size = New Size(58, 20)
         Me.Label132.TabIndex = 16
-        Me.Label132.Text = "Destinatario 8"
+        Me.Label132.Text = "Dest. 8"
         Me.Telefono8IN_2 = New MTGCComboBox()
         Me.Telefono8IN_2.ColumnNum = 3
         Me.Telefono8IN_2.ColumnWidth = "100; 110; 40"
@@ -892,7 +892,7 @@ Partial Class Form_Gsm
         Me.Label261.Name = "Label261"
         Me.Label261.Size = New Size(58, 20)
         Me.Label261.TabIndex = 2
-        Me.Label261.Text = "Destinatario 1"
+        Me.Label261.Text = "Dest. 1"
         Me.Telefono1IN_3 = New MTGCComboBox()
         Me.Telefono1IN_3.ColumnNum = 3
         Me.Telefono1IN_3.ColumnWidth = "100; 110; 40"
@@ -905,7 +905,7 @@ Partial Class Form_Gsm
         Me.Label262.Name = "Label262"
         Me.Label262.Size = New Size(58, 20)
         Me.Label262.TabIndex = 4
-        Me.Label262.Text = "Destinatario 2"
+        Me.Label262.Text = "Dest. 2"
         Me.Telefono2IN_3 = New MTGCComboBox()
         Me.Telefono2IN_3.ColumnNum = 3
         Me.Telefono2IN_3.ColumnWidth = "100; 110; 40"
@@ -918,7 +918,7 @@ Partial Class Form_Gsm
         Me.Label263.Name = "Label263"
         Me.Label263.Size = New Size(58, 20)
         Me.Label263.TabIndex = 6
-        Me.Label263.Text = "Destinatario 3"
+        Me.Label263.Text = "Dest. 3"
         Me.Telefono3IN_3 = New MTGCComboBox()
         Me.Telefono3IN_3.ColumnNum = 3
         Me.Telefono3IN_3.ColumnWidth = "100; 110; 40"
@@ -931,7 +931,7 @@ Partial Class Form_Gsm
         Me.Label264.Name = "Label264"
         Me.Label264.Size = New Size(58, 20)
         Me.Label264.TabIndex = 8
-        Me.Label264.Text = "Destinatario 4"
+        Me.Label264.Text = "Dest. 4"
         Me.Telefono4IN_3 = New MTGCComboBox()
         Me.Telefono4IN_3.ColumnNum = 3
         Me.Telefono4IN_3.ColumnWidth = "100; 110; 40"
@@ -944,7 +944,7 @@ Partial Class Form_Gsm
         Me.Label265.Name = "Label265"
         Me.Label265.Size = New Size(58, 20)
         Me.Label265.TabIndex = 10
-        Me.Label265.Text = "Destinatario 5"
+        Me.Label265.Text = "Dest. 5"
         Me.Telefono5IN_3 = New MTGCComboBox()
         Me.Telefono5IN_3.ColumnNum = 3
         Me.Telefono5IN_3.ColumnWidth = "100; 110; 40"
@@ -957,7 +957,7 @@ Partial Class Form_Gsm
         Me.Label266.Name = "Label266"
         Me.Label266.Size = New Size(58, 20)
         Me.Label266.TabIndex = 12
-        Me.Label266.Text = "Destinatario 6"
+        Me.Label266.Text = "Dest. 6"
         Me.Telefono6IN_3 = New MTGCComboBox()
         Me.Telefono6IN_3.ColumnNum = 3
         Me.Telefono6IN_3.ColumnWidth = "100; 110; 40"
@@ -970,7 +970,7 @@ Partial Class Form_Gsm
         Me.Label267.Name = "Label267"
         Me.Label267.Size = New Size(58, 20)
         Me.Label267.TabIndex = 14
-        Me.Label267.Text = "Destinatario 7"
+        Me.Label267.Text = "Dest. 7"
         Me.Telefono7IN_3 = New MTGCComboBox()
         Me.Telefono7IN_3.ColumnNum = 3
         Me.Telefono7IN_3.ColumnWidth = "100; 110; 40"
@@ -983,7 +983,7 @@ Partial Class Form_Gsm
         Me.Label268.Name = "Label268"
         Me.Label268.Size = New Size(58, 20)
         Me.Label268.TabIndex = 16
-        Me.Label268.Text = "Destinatario 8"
+        Me.Label268.Text = "Dest. 8"
         Me.Telefono8IN_3 = New MTGCComboBox()
         Me.Telefono8IN_3.ColumnNum = 3
         Me.Telefono8IN_3.ColumnWidth = "100; 110; 40"
@@ -1249,7 +1249,7 @@ Partial Class Form_Gsm
         Me.Label349.Name = "Label349"
         Me.Label349.Size = New Size(58, 20)
         Me.Label349.TabIndex = 2
-        Me.Label349.Text = "Destinatario 1"
+        Me.Label349.Text = "Dest. 1"
         Me.Telefono1IN_4 = New MTGCComboBox()
         Me.Telefono1IN_4.ColumnNum = 3
         Me.Telefono1IN_4.ColumnWidth = "100; 110; 40"
@@ -1262,7 +1262,7 @@ Partial Class Form_Gsm
         Me.Label350.Name = "Label350"
         Me.Label350.Size = New Size(58, 20)
         Me.Label350.TabIndex = 4
-        Me.Label350.Text = "Destinatario 2"
+        Me.Label350.Text = "Dest. 2"
         Me.Telefono2IN_4 = New MTGCComboBox()
         Me.Telefono2IN_4.ColumnNum = 3
         Me.Telefono2IN_4.ColumnWidth = "100; 110; 40"
@@ -1275,7 +1275,7 @@ Partial Class Form_Gsm
         Me.Label351.Name = "Label351"
         Me.Label351.Size = New Size(58, 20)
         Me.Label351.TabIndex = 6
-        Me.Label351.Text = "Destinatario 3"
+        Me.Label351.Text = "Dest. 3"
         Me.Telefono3IN_4 = New MTGCComboBox()
         Me.Telefono3IN_4.ColumnNum = 3
         Me.Telefono3IN_4.ColumnWidth = "100; 110; 40"
@@ -1288,7 +1288,7 @@ Partial Class Form_Gsm
         Me.Label352.Name = "Label352"
         Me.Label352.Size = New Size(58, 20)
         Me.Label352.TabIndex = 8
-        Me.Label352.Text = "Destinatario 4"
+        Me.Label352.Text = "Dest. 4"
         Me.Telefono4IN_4 = New MTGCComboBox()
         Me.Telefono4IN_4.ColumnNum = 3
         Me.Telefono4IN_4.ColumnWidth = "100; 110; 40"
@@ -1301,7 +1301,7 @@ Partial Class Form_Gsm
         Me.Label353.Name = "Label353"
         Me.Label353.Size = New Size(58, 20)
         Me.Label353.TabIndex = 10
-        Me.Label353.Text = "Destinatario 5"
+        Me.Label353.Text = "Dest. 5"
         Me.Telefono5IN_4 = New MTGCComboBox()
         Me.Telefono5IN_4.ColumnNum = 3
         Me.Telefono5IN_4.ColumnWidth = "100; 110; 40"
@@ -1314,7 +1314,7 @@ Partial Class Form_Gsm
         Me.Label354.Name = "Label354"
         Me.Label354.Size = New Size(58, 20)
         Me.Label354.TabIndex = 12
-        Me.Label354.Text = "Destinatario 6"
+        Me.Label354.Text = "Dest. 6"
         Me.Telefono6IN_4 = New MTGCComboBox()
         Me.Telefono6IN_4.ColumnNum = 3
         Me.Telefono6IN_4.ColumnWidth = "100; 110; 40"
@@ -1327,7 +1327,7 @@ Partial Class Form_Gsm
         Me.Label355.Name = "Label355"
         Me.Label355.Size = New Size(58, 20)
         Me.Label355.TabIndex = 14
-        Me.Label355.Text = "Destinatario 7"
+        Me.Label355.Text = "Dest. 7"
         Me.Telefono7IN_4 = New MTGCComboBox()
         Me.Telefono7IN_4.ColumnNum = 3
         Me.Telefono7IN_4.ColumnWidth = "100; 110; 40"
@@ -1340,7 +1340,7 @@ Partial Class Form_Gsm
         Me.Label356.Name = "Label356"
         Me.Label356.Size = New Size(58, 20)
         Me.Label356.TabIndex = 16
-        Me.Label356.Text = "Destinatario 8"
+        Me.Label356.Text = "Dest. 8"
         Me.Telefono8IN_4 = New MTGCComboBox()
         Me.Telefono8IN_4.ColumnNum = 3
         Me.Telefono8IN_4.ColumnWidth = "100; 110; 40"
@@ -1606,7 +1606,7 @@ Partial Class Form_Gsm
         Me.Label333.Name = "Label333"
         Me.Label333.Size = New Size(58, 20)
         Me.Label333.TabIndex = 2
-        Me.Label333.Text = "Destinatario 1"
+        Me.Label333.Text = "Dest. 1"
         Me.Telefono1IN_5 = New MTGCComboBox()
         Me.Telefono1IN_5.ColumnNum = 3
         Me.Telefono1IN_5.ColumnWidth = "100; 110; 40"
@@ -1619,7 +1619,7 @@ Partial Class Form_Gsm
         Me.Label334.Name = "Label334"
         Me.Label334.Size = New Size(58, 20)
         Me.Label334.TabIndex = 4
-        Me.Label334.Text = "Destinatario 2"
+        Me.Label334.Text = "Dest. 2"
         Me.Telefono2IN_5 = New MTGCComboBox()
         Me.Telefono2IN_5.ColumnNum = 3
         Me.Telefono2IN_5.ColumnWidth = "100; 110; 40"
@@ -1632,7 +1632,7 @@ Partial Class Form_Gsm
         Me.Label335.Name = "Label335"
         Me.Label335.Size = New Size(58, 20)
         Me.Label335.TabIndex = 6
-        Me.Label335.Text = "Destinatario 3"
+        Me.Label335.Text = "Dest. 3"
         Me.Telefono3IN_5 = New MTGCComboBox()
         Me.Telefono3IN_5.ColumnNum = 3
         Me.Telefono3IN_5.ColumnWidth = "100; 110; 40"
@@ -1645,7 +1645,7 @@ Partial Class Form_Gsm
         Me.Label336.Name = "Label336"
         Me.Label336.Size = New Size(58, 20)
         Me.Label336.TabIndex = 8
-        Me.Label336.Text = "Destinatario 4"
+        Me.Label336.Text = "Dest. 4"
         Me.Telefono4IN_5 = New MTGCComboBox()
         Me.Telefono4IN_5.ColumnNum = 3
         Me.Telefono4IN_5.ColumnWidth = "100; 110; 40"
@@ -1658,7 +1658,7 @@ Partial Class Form_Gsm
         Me.Label337.Name = "Label337"
         Me.Label337.Size = New Size(58, 20)
         Me.Label337.TabIndex = 10
-        Me.Label337.Text = "Destinatario 5"
+        Me.Label337.Text = "Dest. 5"
         Me.Telefono5IN_5 = New MTGCComboBox()
         Me.Telefono5IN_5.ColumnNum = 3
         Me.Telefono5IN_5.ColumnWidth = "100; 110; 40"
@@ -1671,7 +1671,7 @@ Partial Class Form_Gsm
         Me.Label338.Name = "Label338"
         Me.Label338.Size = New Size(58, 20)
         Me.Label338.TabIndex = 12
-        Me.Label338.Text = "Destinatario 6"
+        Me.Label338.Text = "Dest. 6"
         Me.Telefono6IN_5 = New MTGCComboBox()
         Me.Telefono6IN_5.ColumnNum = 3
         Me.Telefono6IN_5.ColumnWidth = "100; 110; 40"
@@ -1684,7 +1684,7 @@ Partial Class Form_Gsm
         Me.Label339.Name = "Label339"
         Me.Label339.Size = New Size(58, 20)
         Me.Label339.TabIndex = 14
-        Me.Label339.Text = "Destinatario 7"
+        Me.Label339.Text = "Dest. 7"
         Me.Telefono7IN_5 = New MTGCComboBox()
         Me.Telefono7IN_5.ColumnNum = 3
         Me.Telefono7IN_5.ColumnWidth = "100; 110; 40"
@@ -1697,7 +1697,7 @@ Partial Class Form_Gsm
         Me.Label340.Name = "Label340"
         Me.Label340.Size = New Size(58, 20)
         Me.Label340.TabIndex = 16
-        Me.Label340.Text = "Destinatario 8"
+        Me.Label340.Text = "Dest. 8"
         Me.Telefono8IN_5 = New MTGCComboBox()
         Me.Telefono8IN_5.ColumnNum = 3
         Me.Telefono8IN_5.ColumnWidth = "100; 110; 40"
@@ -1963,7 +1963,7 @@ Partial Class Form_Gsm
         Me.Label269.Name = "Label269"
         Me.Label269.Size = New Size(58, 20)
         Me.Label269.TabIndex = 2
-        Me.Label269.Text = "Destinatario 1"
+        Me.Label269.Text = "Dest. 1"
         Me.Telefono1IN_6 = New MTGCComboBox()
         Me.Telefono1IN_6.ColumnNum = 3
         Me.Telefono1IN_6.ColumnWidth = "100; 110; 40"
@@ -1976,7 +1976,7 @@ Partial Class Form_Gsm
         Me.Label270.Name = "Label270"
         Me.Label270.Size = New Size(58, 20)
         Me.Label270.TabIndex = 4
-        Me.Label270.Text = "Destinatario 2"
+        Me.Label270.Text = "Dest. 2"
         Me.Telefono2IN_6 = New MTGCComboBox()
         Me.Telefono2IN_6.ColumnNum = 3
         Me.Telefono2IN_6.ColumnWidth = "100; 110; 40"
@@ -1989,7 +1989,7 @@ Partial Class Form_Gsm
         Me.Label271.Name = "Label271"
         Me.Label271.Size = New Size(58, 20)
         Me.Label271.TabIndex = 6
-        Me.Label271.Text = "Destinatario 3"
+        Me.Label271.Text = "Dest. 3"
         Me.Telefono3IN_6 = New MTGCComboBox()
         Me.Telefono3IN_6.ColumnNum = 3
         Me.Telefono3IN_6.ColumnWidth = "100; 110; 40"
@@ -2002,7 +2002,7 @@ Partial Class Form_Gsm
         Me.Label272.Name = "Label272"
         Me.Label272.Size = New Size(58, 20)
         Me.Label272.TabIndex = 8
-        Me.Label272.Text = "Destinatario 4"
+        Me.Label272.Text = "Dest. 4"
         Me.Telefono4IN_6 = New MTGCComboBox()
         Me.Telefono4IN_6.ColumnNum = 3
         Me.Telefono4IN_6.ColumnWidth = "100; 110; 40"
@@ -2015,7 +2015,7 @@ Partial Class Form_Gsm
         Me.Label273.Name = "Label273"
         Me.Label273.Size = New Size(58, 20)
         Me.Label273.TabIndex = 10
-        Me.Label273.Text = "Destinatario 5"
+        Me.Label273.Text = "Dest. 5"
         Me.Telefono5IN_6 = New MTGCComboBox()
         Me.Telefono5IN_6.ColumnNum = 3
         Me.Telefono5IN_6.ColumnWidth = "100; 110; 40"
@@ -2028,7 +2028,7 @@ Partial Class Form_Gsm
         Me.Label274.Name = "Label274"
         Me.Label274.Size = New Size(58, 20)
         Me.Label274.TabIndex = 12
-        Me.Label274.Text = "Destinatario 6"
+        Me.Label274.Text = "Dest. 6"
         Me.Telefono6IN_6 = New MTGCComboBox()
         Me.Telefono6IN_6.ColumnNum = 3
         Me.Telefono6IN_6.ColumnWidth = "100; 110; 40"
@@ -2041,7 +2041,7 @@ Partial Class Form_Gsm
         Me.Label275.Name = "Label275"
         Me.Label275.Size = New Size(58, 20)
         Me.Label275.TabIndex = 14
-        Me.Label275.Text = "Destinatario 7"
+        Me.Label275.Text = "Dest. 7"
         Me.Telefono7IN_6 = New MTGCComboBox()
         Me.Telefono7IN_6.ColumnNum = 3
         Me.Telefono7IN_6.ColumnWidth = "100; 110; 40"
@@ -2054,7 +2054,7 @@ Partial Class Form_Gsm
         Me.Label276.Name = "Label276"
         Me.Label276.Size = New Size(58, 20)
         Me.Label276.TabIndex = 16
-        Me.Label276.Text = "Destinatario 8"
+        Me.Label276.Text = "Dest. 8"
         Me.Telefono8IN_6 = New MTGCComboBox()
         Me.Telefono8IN_6.ColumnNum = 3
         Me.Telefono8IN_6.ColumnWidth = "100; 110; 40"
@@ -2320,7 +2320,7 @@ Partial Class Form_Gsm
         Me.Label317.Name = "Label317"
         Me.Label317.Size = New Size(58, 20)
         Me.Label317.TabIndex = 2
-        Me.Label317.Text = "Destinatario 1"
+        Me.Label317.Text = "Dest. 1"
         Me.Telefono1IN_7 = New MTGCComboBox()
         Me.Telefono1IN_7.ColumnNum = 3
         Me.Telefono1IN_7.ColumnWidth = "100; 110; 40"
@@ -2333,7 +2333,7 @@ Partial Class Form_Gsm
         Me.Label318.Name = "Label318"
         Me.Label318.Size = New Size(58, 20)
         Me.Label318.TabIndex = 4
-        Me.Label318.Text = "Destinatario 2"
+        Me.Label318.Text = "Dest. 2"
         Me.Telefono2IN_7 = New MTGCComboBox()
         Me.Telefono2IN_7.ColumnNum = 3
         Me.Telefono2IN_7.ColumnWidth = "100; 110; 40"
@@ -2346,7 +2346,7 @@ Partial Class Form_Gsm
         Me.Label319.Name = "Label319"
         Me.Label319.Size = New Size(58, 20)
         Me.Label319.TabIndex = 6
-        Me.Label319.Text = "Destinatario 3"
+        Me.Label319.Text = "Dest. 3"
         Me.Telefono3IN_7 = New MTGCComboBox()
         Me.Telefono3IN_7.ColumnNum = 3
         Me.Telefono3IN_7.ColumnWidth = "100; 110; 40"
@@ -2359,7 +2359,7 @@ Partial Class Form_Gsm
         Me.Label320.Name = "Label320"
         Me.Label320.Size = New Size(58, 20)
         Me.Label320.TabIndex = 8
-        Me.Label320.Text = "Destinatario 4"
+        Me.Label320.Text = "Dest. 4"
         Me.Telefono4IN_7 = New MTGCComboBox()
         Me.Telefono4IN_7.ColumnNum = 3
         Me.Telefono4IN_7.ColumnWidth = "100; 110; 40"
@@ -2372,7 +2372,7 @@ Partial Class Form_Gsm
         Me.Label321.Name = "Label321"
         Me.Label321.Size = New Size(58, 20)
         Me.Label321.TabIndex = 10
-        Me.Label321.Text = "Destinatario 5"
+        Me.Label321.Text = "Dest. 5"
         Me.Telefono5IN_7 = New MTGCComboBox()
         Me.Telefono5IN_7.ColumnNum = 3
         Me.Telefono5IN_7.ColumnWidth = "100; 110; 40"
@@ -2385,7 +2385,7 @@ Partial Class Form_Gsm
         Me.Label322.Name = "Label322"
         Me.Label322.Size = New Size(58, 20)
         Me.Label322.TabIndex = 12
-        Me.Label322.Text = "Destinatario 6"
+        Me.Label322.Text = "Dest. 6"
         Me.Telefono6IN_7 = New MTGCComboBox()
         Me.Telefono6IN_7.ColumnNum = 3
         Me.Telefono6IN_7.ColumnWidth = "100; 110; 40"
@@ -2398,7 +2398,7 @@ Partial Class Form_Gsm
         Me.Label323.Name = "Label323"
         Me.Label323.Size = New Size(58, 20)
         Me.Label323.TabIndex = 14
-        Me.Label323.Text = "Destinatario 7"
+        Me.Label323.Text = "Dest. 7"
         Me.Telefono7IN_7 = New MTGCComboBox()
         Me.Telefono7IN_7.ColumnNum = 3
         Me.Telefono7IN_7.ColumnWidth = "100; 110; 40"
@@ -2411,7 +2411,7 @@ Partial Class Form_Gsm
         Me.Label324.Name = "Label324"
         Me.Label324.Size = New Size(58, 20)
         Me.Label324.TabIndex = 16
-        Me.Label324.Text = "Destinatario 8"
+        Me.Label324.Text = "Dest. 8"
         Me.Telefono8IN_7 = New MTGCComboBox()
         Me.Telefono8IN_7.ColumnNum = 3
         Me.Telefono8IN_7.ColumnWidth = "100; 110; 40"
@@ -2677,7 +2677,7 @@ Partial Class Form_Gsm
         Me.Label301.Name = "Label301"
         Me.Label301.Size = New Size(58, 20)
         Me.Label301.TabIndex = 2
-        Me.Label301.Text = "Destinatario 1"
+        Me.Label301.Text = "Dest. 1"
         Me.Telefono1IN_8 = New MTGCComboBox()
         Me.Telefono1IN_8.ColumnNum = 3
         Me.Telefono1IN_8.ColumnWidth = "100; 110; 40"
@@ -2690,7 +2690,7 @@ Partial Class Form_Gsm
         Me.Label302.Name = "Label302"
         Me.Label302.Size = New Size(58, 20)
         Me.Label302.TabIndex = 4
-        Me.Label302.Text = "Destinatario 2"
+        Me.Label302.Text = "Dest. 2"
         Me.Telefono2IN_8 = New MTGCComboBox()
         Me.Telefono2IN_8.ColumnNum = 3
         Me.Telefono2IN_8.ColumnWidth = "100; 110; 40"
@@ -2703,7 +2703,7 @@ Partial Class Form_Gsm
         Me.Label303.Name = "Label303"
         Me.Label303.Size = New Size(58, 20)
         Me.Label303.TabIndex = 6
-        Me.Label303.Text = "Destinatario 3"
+        Me.Label303.Text = "Dest. 3"
         Me.Telefono3IN_8 = New MTGCComboBox()
         Me.Telefono3IN_8.ColumnNum = 3
         Me.Telefono3IN_8.ColumnWidth = "100; 110; 40"
@@ -2716,7 +2716,7 @@ Partial Class Form_Gsm
         Me.Label304.Name = "Label304"
         Me.Label304.Size = New Size(58, 20)
         Me.Label304.TabIndex = 8
-        Me.Label304.Text = "Destinatario 4"
+        Me.Label304.Text = "Dest. 4"
         Me.Telefono4IN_8 = New MTGCComboBox()
         Me.Telefono4IN_8.ColumnNum = 3
         Me.Telefono4IN_8.ColumnWidth = "100; 110; 40"
@@ -2729,7 +2729,7 @@ Partial Class Form_Gsm
         Me.Label305.Name = "Label305"
         Me.Label305.Size = New Size(58, 20)
         Me.Label305.TabIndex = 10
-        Me.Label305.Text = "Destinatario 5"
+        Me.Label305.Text = "Dest. 5"
         Me.Telefono5IN_8 = New MTGCComboBox()
         Me.Telefono5IN_8.ColumnNum = 3
         Me.Telefono5IN_8.ColumnWidth = "100; 110; 40"
@@ -2742,7 +2742,7 @@ Partial Class Form_Gsm
         Me.Label306.Name = "Label306"
         Me.Label306.Size = New Size(58, 20)
         Me.Label306.TabIndex = 12
-        Me.Label306.Text = "Destinatario 6"
+        Me.Label306.Text = "Dest. 6"
         Me.Telefono6IN_8 = New MTGCComboBox()
         Me.Telefono6IN_8.ColumnNum = 3
         Me.Telefono6IN_8.ColumnWidth = "100; 110; 40"
@@ -2755,7 +2755,7 @@ Partial Class Form_Gsm
         Me.Label307.Name = "Label307"
         Me.Label307.Size = New Size(58, 20)
         Me.Label307.TabIndex = 14
-        Me.Label307.Text = "Destinatario 7"
+        Me.Label307.Text = "Dest. 7"
         Me.Telefono7IN_8 = New MTGCComboBox()
         Me.Telefono7IN_8.ColumnNum = 3
         Me.Telefono7IN_8.ColumnWidth = "100; 110; 40"
@@ -2768,7 +2768,7 @@ Partial Class Form_Gsm
         Me.Label308.Name = "Label308"
         Me.Label308.Size = New Size(58, 20)
         Me.Label308.TabIndex = 16
-        Me.Label308.Text = "Destinatario 8"
+        Me.Label308.Text = "Dest. 8"
         Me.Telefono8IN_8 = New MTGCComboBox()
         Me.Telefono8IN_8.ColumnNum = 3
         Me.Telefono8IN_8.ColumnWidth = "100; 110; 40"
@@ -2911,7 +2911,7 @@ Partial Class Form_Gsm
         Me.Sel_mex_9.Name = "Sel_mex_9"
         Me.Sel_mex_9.Size = New Size(75, 25)
         Me.Sel_mex_9.TabIndex = 6
-        Me.Sel_mex_9.Text = "Scegli file"
+        Me.Sel_mex_9.Text = "Scegli"
         Me.Ultimo_fonia = New System.Windows.Forms.TextBox()
         Me.Ultimo_fonia.Location = New Point(570, 315)
         Me.Ultimo_fonia.Name = "Ultimo_fonia"
@@ -2937,7 +2937,7 @@ Partial Class Form_Gsm
         Me.Label62.Name = "Label62"
         Me.Label62.Size = New Size(52, 20)
         Me.Label62.TabIndex = 11
-        Me.Label62.Text = "Durata messaggio"
+        Me.Label62.Text = "Durata"
         Me.Durata_mex = New System.Windows.Forms.ComboBox()
         Me.Durata_mex.Items.AddRange(New Object() {"10", "15", "20", "25", "30", "35", "40", "45", "50", "55"})
         Me.Durata_mex.Location = New Point(64, 353)
@@ -2954,7 +2954,7 @@ Partial Class Form_Gsm
         Me.Label63.Name = "Label63"
         Me.Label63.Size = New Size(52, 20)
         Me.Label63.TabIndex = 14
-        Me.Label63.Text = "Cicli chiamata"
+        Me.Label63.Text = "Cicli"
         Me.Ciclo_mex = New System.Windows.Forms.ComboBox()
         Me.Ciclo_mex.Items.AddRange(New Object() {"1", "2", "3", "4"})
         Me.Ciclo_mex.Location = New Point(374, 353)

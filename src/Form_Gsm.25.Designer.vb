@@ -40,7 +40,7 @@ Partial Class Form_Gsm
         Me.Label21.Name = "Label21"
         Me.Label21.Size = New Size(52, 20)
         Me.Label21.TabIndex = 2
-        Me.Label21.Text = "Comando Sms"
+        Me.Label21.Text = "Comando"
         Me.Attiva_Sms1 = New System.Windows.Forms.TextBox()
         Me.Attiva_Sms1.Location = New Point(64, 44)
         Me.Attiva_Sms1.Name = "Attiva_Sms1"
@@ -107,7 +107,7 @@ Partial Class Form_Gsm
         Me.Label43.Name = "Label43"
         Me.Label43.Size = New Size(52, 20)
         Me.Label43.TabIndex = 2
-        Me.Label43.Text = "Comando Sms"
+        Me.Label43.Text = "Comando"
         Me.Attiva_Sms2 = New System.Windows.Forms.TextBox()
         Me.Attiva_Sms2.Location = New Point(64, 44)
         Me.Attiva_Sms2.Name = "Attiva_Sms2"
@@ -187,7 +187,7 @@ Partial Class Form_Gsm
         Me.Label141.Name = "Label141"
         Me.Label141.Size = New Size(58, 20)
         Me.Label141.TabIndex = 2
-        Me.Label141.Text = "Comando Sms"
+        Me.Label141.Text = "Comando"
         Me.Attiva_Sms3 = New System.Windows.Forms.TextBox()
         Me.Attiva_Sms3.Location = New Point(70, 44)
         Me.Attiva_Sms3.Name = "Attiva_Sms3"
@@ -226,7 +226,7 @@ Partial Class Form_Gsm
         Me.Label143.Name = "Label143"
         Me.Label143.Size = New Size(58, 20)
         Me.Label143.TabIndex = 2
-        Me.Label143.Text = "Comando Sms"
+        Me.Label143.Text = "Comando"
         Me.Attiva_Sms4 = New System.Windows.Forms.TextBox()
         Me.Attiva_Sms4.Location = New Point(70, 44)
         Me.Attiva_Sms4.Name = "Attiva_Sms4"
@@ -663,7 +663,7 @@ Partial Class Form_Gsm
         Me.Label145.Name = "Label145"
         Me.Label145.Size = New Size(58, 20)
         Me.Label145.TabIndex = 3
-        Me.Label145.Text = "Comando Sms"
+        Me.Label145.Text = "Comando"
         Me.TextBox1 = New System.Windows.Forms.TextBox()
         Me.TextBox1.Location = New Point(270, 15)
         Me.TextBox1.Name = "TextBox1"
@@ -674,7 +674,7 @@ Partial Class Form_Gsm
         Me.Label146.Name = "Label146"
         Me.Label146.Size = New Size(58, 20)
         Me.Label146.TabIndex = 5
-        Me.Label146.Text = "Periferica"
+        Me.Label146.Text = "Perif."
         Me.TextPerif1 = New System.Windows.Forms.TextBox()
         Me.TextPerif1.Location = New Point(450, 15)
         Me.TextPerif1.Name = "TextPerif1"
@@ -720,7 +720,7 @@ Partial Class Form_Gsm
         Me.Label147.Name = "Label147"
         Me.Label147.Size = New Size(58, 20)
         Me.Label147.TabIndex = 3
-        Me.Label147.Text = "Comando Sms"
+        Me.Label147.Text = "Comando"
         Me.TextBox2 = New System.Windows.Forms.TextBox()
         Me.TextBox2.Location = New Point(270, 15)
         Me.TextBox2.Name = "TextBox2"
@@ -731,7 +731,7 @@ Partial Class Form_Gsm
         Me.Label148.Name = "Label148"
         Me.Label148.Size = New Size(58, 20)
         Me.Label148.TabIndex = 5
-        Me.Label148.Text = "Periferica"
+        Me.Label148.Text = "Perif."
         Me.TextPerif2 = New System.Windows.Forms.TextBox()
         Me.TextPerif2.Location = New Point(450, 15)
         Me.TextPerif2.Name = "TextPerif2"
@@ -777,7 +777,7 @@ Partial Class Form_Gsm
         Me.Label149.Name = "Label149"
         Me.Label149.Size = New Size(58, 20)
         Me.Label149.TabIndex = 3
-        Me.Label149.Text = "Comando Sms"
+        Me.Label149.Text = "Comando"
         Me.TextBox3 = New System.Windows.Forms.TextBox()
         Me.TextBox3.Location = New Point(270, 15)
         Me.TextBox3.Name = "TextBox3"
@@ -788,7 +788,7 @@ Partial Class Form_Gsm
         Me.Label150.Name = "Label150"
         Me.Label150.Size = New Size(58, 20)
         Me.Label150.TabIndex = 5
-        Me.Label150.Text = "Periferica"
+        Me.Label150.Text = "Perif."
         Me.TextPerif3 = New System.Windows.Forms.TextBox()
         Me.TextPerif3.Location = New Point(450, 15)
         Me.TextPerif3.Name = "TextPerif3"
@@ -834,7 +834,7 @@ Partial Class Form_Gsm
         Me.Label151.Name = "Label151"
         Me.Label151.Size = New Size(58, 20)
         Me.Label151.TabIndex = 3
-        Me.Label151.Text = "Comando Sms"
+        Me.Label151.Text = "Comando"
         Me.TextBox4 = New System.Windows.Forms.TextBox()
         Me.TextBox4.Location = New Point(264, 15)
         Me.TextBox4.Name = "TextBox4"
@@ -845,7 +845,7 @@ Partial Class Form_Gsm
         Me.Label152.Name = "Label152"
         Me.Label152.Size = New Size(58, 20)
         Me.Label152.TabIndex = 5
-        Me.Label152.Text = "Periferica"
+        Me.Label152.Text = "Perif."
         Me.TextPerif4 = New System.Windows.Forms.TextBox()
         Me.TextPerif4.Location = New Point(444, 15)
         Me.TextPerif4.Name = "TextPerif4"
@@ -891,7 +891,7 @@ Partial Class Form_Gsm
         Me.Label153.Name = "Label153"
         Me.Label153.Size = New Size(58, 20)
         Me.Label153.TabIndex = 3
-        Me.Label153.Text = "Comando Sms"
+        Me.Label153.Text = "Comando"
         Me.TextBox5 = New System.Windows.Forms.TextBox()
         Me.TextBox5.Location = New Point(264, 15)
         Me.TextBox5.Name = "TextBox5"
@@ -902,7 +902,7 @@ Partial Class Form_Gsm
         Me.Label154.Name = "Label154"
         Me.Label154.Size = New Size(58, 20)
         Me.Label154.TabIndex = 5
-        Me.Label154.Text = "Periferica"
+        Me.Label154.Text = "Perif."
         Me.TextPerif5 = New System.Windows.Forms.TextBox()
         Me.TextPerif5.Location = New Point(444, 15)
         Me.TextPerif5.Name = "TextPerif5"
@@ -948,7 +948,7 @@ Partial Class Form_Gsm
         Me.Label155.Name = "Label155"
         Me.Label155.Size = New Size(58, 20)
         Me.Label155.TabIndex = 3
-        Me.Label155.Text = "Comando Sms"
+        Me.Label155.Text = "Comando"
         Me.TextBox6 = New System.Windows.Forms.TextBox()
         Me.TextBox6.Location = New Point(264, 15)
         Me.TextBox6.Name = "TextBox6"
@@ -959,7 +959,7 @@ Partial Class Form_Gsm
         Me.Label156.Name = "Label156"
         Me.Label156.Size = New Size(58, 20)
         Me.Label156.TabIndex = 5
-        Me.Label156.Text = "Periferica"
+        Me.Label156.Text = "Perif."
         Me.TextPerif6 = New System.Windows.Forms.TextBox()
         Me.TextPerif6.Location = New Point(444, 15)
         Me.TextPerif6.Name = "TextPerif6"
@@ -1005,7 +1005,7 @@ Partial Class Form_Gsm
         Me.Label157.Name = "Label157"
         Me.Label157.Size = New Size(58, 20)
         Me.Label157.TabIndex = 3
-        Me.Label157.Text = "Comando Sms"
+        Me.Label157.Text = "Comando"
         Me.TextBox7 = New System.Windows.Forms.TextBox()
         Me.TextBox7.Location = New Point(270, 15)
         Me.TextBox7.Name = "TextBox7"
@@ -1016,7 +1016,7 @@ Partial Class Form_Gsm
         Me.Label158.Name = "Label158"
         Me.Label158.Size = New Size(58, 20)
         Me.Label158.TabIndex = 5
-        Me.Label158.Text = "Periferica"
+        Me.Label158.Text = "Perif."
         Me.TextPerif7 = New System.Windows.Forms.TextBox()
         Me.TextPerif7.Location = New Point(450, 15)
         Me.TextPerif7.Name = "TextPerif7"
@@ -1062,7 +1062,7 @@ Partial Class Form_Gsm
         Me.Label159.Name = "Label159"
         Me.Label159.Size = New Size(58, 20)
         Me.Label159.TabIndex = 3
-        Me.Label159.Text = "Comando Sms"
+        Me.Label159.Text = "Comando"
         Me.TextBox8 = New System.Windows.Forms.TextBox()
         Me.TextBox8.Location = New Point(270, 15)
         Me.TextBox8.Name = "TextBox8"
@@ -1073,7 +1073,7 @@ Partial Class Form_Gsm
         Me.Label160.Name = "Label160"
         Me.Label160.Size = New Size(58, 20)
         Me.Label160.TabIndex = 5
-        Me.Label160.Text = "Periferica"
+        Me.Label160.Text = "Perif."
         Me.TextPerif8 = New System.Windows.Forms.TextBox()
         Me.TextPerif8.Location = New Point(450, 15)
         Me.TextPerif8.Name = "TextPerif8"
@@ -1119,7 +1119,7 @@ Partial Class Form_Gsm
         Me.Label161.Name = "Label161"
         Me.Label161.Size = New Size(58, 20)
         Me.Label161.TabIndex = 3
-        Me.Label161.Text = "Comando Sms"
+        Me.Label161.Text = "Comando"
         Me.TextBox9 = New System.Windows.Forms.TextBox()
         Me.TextBox9.Location = New Point(270, 15)
         Me.TextBox9.Name = "TextBox9"
@@ -1130,7 +1130,7 @@ Partial Class Form_Gsm
         Me.Label162.Name = "Label162"
         Me.Label162.Size = New Size(58, 20)
         Me.Label162.TabIndex = 5
-        Me.Label162.Text = "Periferica"
+        Me.Label162.Text = "Perif."
         Me.TextPerif9 = New System.Windows.Forms.TextBox()
         Me.TextPerif9.Location = New Point(450, 15)
         Me.TextPerif9.Name = "TextPerif9"
@@ -1176,7 +1176,7 @@ Partial Class Form_Gsm
         Me.Label163.Name = "Label163"
         Me.Label163.Size = New Size(58, 20)
         Me.Label163.TabIndex = 3
-        Me.Label163.Text = "Comando Sms"
+        Me.Label163.Text = "Comando"
         Me.TextBox10 = New System.Windows.Forms.TextBox()
         Me.TextBox10.Location = New Point(270, 15)
         Me.TextBox10.Name = "TextBox10"
@@ -1187,7 +1187,7 @@ Partial Class Form_Gsm
         Me.Label166.Name = "Label166"
         Me.Label166.Size = New Size(58, 20)
         Me.Label166.TabIndex = 5
-        Me.Label166.Text = "Periferica"
+        Me.Label166.Text = "Perif."
         Me.TextPerif10 = New System.Windows.Forms.TextBox()
         Me.TextPerif10.Location = New Point(450, 15)
         Me.TextPerif10.Name = "TextPerif10"
@@ -1520,7 +1520,7 @@ Partial Class Form_Gsm
         Me.Label3.Name = "Label3"
         Me.Label3.Size = New Size(45, 20)
         Me.Label3.TabIndex = 0
-        Me.Label3.Text = "Messaggio"
+        Me.Label3.Text = "Testo"
         Me.Text_mexser1 = New System.Windows.Forms.TextBox()
         Me.Text_mexser1.Location = New Point(57, 18)
         Me.Text_mexser1.Name = "Text_mexser1"
@@ -1601,7 +1601,7 @@ Partial Class Form_Gsm
         Me.Label5.Name = "Label5"
         Me.Label5.Size = New Size(45, 20)
         Me.Label5.TabIndex = 0
-        Me.Label5.Text = "Messaggio"
+        Me.Label5.Text = "Testo"
         Me.Text_mexser2 = New System.Windows.Forms.TextBox()
         Me.Text_mexser2.Location = New Point(57, 18)
         Me.Text_mexser2.Name = "Text_mexser2"
@@ -1676,7 +1676,7 @@ Partial Class Form_Gsm
         Me.Label7.Name = "Label7"
         Me.Label7.Size = New Size(45, 20)
         Me.Label7.TabIndex = 0
-        Me.Label7.Text = "Messaggio"
+        Me.Label7.Text = "Testo"
         Me.Text_mexser3 = New System.Windows.Forms.TextBox()
         Me.Text_mexser3.Location = New Point(57, 18)
         Me.Text_mexser3.Name = "Text_mexser3"
@@ -1757,7 +1757,7 @@ Partial Class Form_Gsm
         Me.Label6.Name = "Label6"
         Me.Label6.Size = New Size(45, 20)
         Me.Label6.TabIndex = 0
-        Me.Label6.Text = "Messaggio"
+        Me.Label6.Text = "Testo"
         Me.Text_mexser4 = New System.Windows.Forms.TextBox()
         Me.Text_mexser4.Location = New Point(57, 18)
         Me.Text_mexser4.Name = "Text_mexser4"
@@ -1832,7 +1832,7 @@ Partial Class Form_Gsm
         Me.Label17.Name = "Label17"
         Me.Label17.Size = New Size(52, 20)
         Me.Label17.TabIndex = 0
-        Me.Label17.Text = "Messaggio"
+        Me.Label17.Text = "Testo"
         Me.Text_mexser5 = New System.Windows.Forms.TextBox()
         Me.Text_mexser5.Location = New Point(64, 18)
         Me.Text_mexser5.Name = "Text_mexser5"
@@ -1913,7 +1913,7 @@ Partial Class Form_Gsm
         Me.Label16.Name = "Label16"
         Me.Label16.Size = New Size(52, 20)
         Me.Label16.TabIndex = 0
-        Me.Label16.Text = "Messaggio"
+        Me.Label16.Text = "Testo"
         Me.Text_mexser6 = New System.Windows.Forms.TextBox()
         Me.Text_mexser6.Location = New Point(64, 18)
         Me.Text_mexser6.Name = "Text_mexser6"
@@ -2000,7 +2000,7 @@ Partial Class Form_Gsm
         Me.Label15.Name = "Label15"
         Me.Label15.Size = New Size(52, 20)
         Me.Label15.TabIndex = 0
-        Me.Label15.Text = "Messaggio"
+        Me.Label15.Text = "Testo"
         Me.Text_mexser7 = New System.Windows.Forms.TextBox()
         Me.Text_mexser7.Location = New Point(64, 18)
         Me.Text_mexser7.Name = "Text_mexser7"
@@ -2081,7 +2081,7 @@ Partial Class Form_Gsm
         Me.Label14.Name = "Label14"
         Me.Label14.Size = New Size(52, 20)
         Me.Label14.TabIndex = 0
-        Me.Label14.Text = "Messaggio"
+        Me.Label14.Text = "Testo"
         Me.Text_mexser8 = New System.Windows.Forms.TextBox()
         Me.Text_mexser8.Location = New Point(64, 18)
         Me.Text_mexser8.Name = "Text_mexser8"
@@ -2156,7 +2156,7 @@ Partial Class Form_Gsm
         Me.Label41.Name = "Label41"
         Me.Label41.Size = New Size(52, 20)
         Me.Label41.TabIndex = 0
-        Me.Label41.Text = "Messaggio"
+        Me.Label41.Text = "Testo"
         Me.Text_mexser9 = New System.Windows.Forms.TextBox()
         Me.Text_mexser9.Location = New Point(64, 18)
         Me.Text_mexser9.Name = "Text_mexser9"
@@ -2243,7 +2243,7 @@ Partial Class Form_Gsm
         Me.Label40.Name = "Label40"
         Me.Label40.Size = New Size(52, 20)
         Me.Label40.TabIndex = 0
-        Me.Label40.Text = "Messaggio"
+        Me.Label40.Text = "Testo"
         Me.Text_mexser10 = New System.Windows.Forms.TextBox()
         Me.Text_mexser10.Location = New Point(64, 18)
         Me.Text_mexser10.Name = "Text_mexser10"
@@ -2318,7 +2318,7 @@ Partial Class Form_Gsm
         Me.Label39.Name = "Label39"
         Me.Label39.Size = New Size(52, 20)
         Me.Label39.TabIndex = 0
-        Me.Label39.Text = "Messaggio"
+        Me.Label39.Text = "Testo"
         Me.Text_mexser11 = New System.Windows.Forms.TextBox()
         Me.Text_mexser11.Location = New Point(64, 18)
         Me.Text_mexser11.Name = "Text_mexser11"
@@ -2405,7 +2405,7 @@ Partial Class Form_Gsm
         Me.Label38.Name = "Label38"
         Me.Label38.Size = New Size(52, 20)
         Me.Label38.TabIndex = 0
-        Me.Label38.Text = "Messaggio"
+        Me.Label38.Text = "Testo"
         Me.Text_mexser12 = New System.Windows.Forms.TextBox()
         Me.Text_mexser12.Location = New Point(64, 18)
         Me.Text_mexser12.Name = "Text_mexser12"
@@ -2480,7 +2480,7 @@ Partial Class Form_Gsm
         Me.Label42.Name = "Label42"
         Me.Label42.Size = New Size(52, 20)
         Me.Label42.TabIndex = 0
-        Me.Label42.Text = "Messaggio"
+        Me.Label42.Text = "Testo"
         Me.Text_mexser13 = New System.Windows.Forms.TextBox()
         Me.Text_mexser13.Location = New Point(64, 18)
         Me.Text_mexser13.Name = "Text_mexser13"
@@ -2561,7 +2561,7 @@ Partial Class Form_Gsm
         Me.Label111.Name = "Label111"
         Me.Label111.Size = New Size(58, 20)
         Me.Label111.TabIndex = 0
-        Me.Label111.Text = "Messaggio"
+        Me.Label111.Text = "Testo"
         Me.Panel30 = New System.Windows.Forms.Panel()
         Me.Panel30.Location = New Point(70, 18)
         Me.Panel30.Name = "Panel30"
@@ -2710,7 +2710,7 @@ Partial Class Form_Gsm
         Me.Label110.Name = "Label110"
         Me.Label110.Size = New Size(58, 20)
         Me.Label110.TabIndex = 0
-        Me.Label110.Text = "Messaggio"
+        Me.Label110.Text = "Testo"
         Me.Text_mexser15 = New System.Windows.Forms.TextBox()
         Me.Text_mexser15.Location = New Point(70, 18)
         Me.Text_mexser15.Name = "Text_mexser15"
@@ -2785,7 +2785,7 @@ Partial Class Form_Gsm
         Me.Label109.Name = "Label109"
         Me.Label109.Size = New Size(58, 20)
         Me.Label109.TabIndex = 0
-        Me.Label109.Text = "Messaggio"
+        Me.Label109.Text = "Testo"
         Me.Text_mexser16 = New System.Windows.Forms.TextBox()
         Me.Text_mexser16.Location = New Point(70, 18)
         Me.Text_mexser16.Name = "Text_mexser16"
@@ -2872,7 +2872,7 @@ Partial Class Form_Gsm
         Me.Label108.Name = "Label108"
         Me.Label108.Size = New Size(58, 20)
         Me.Label108.TabIndex = 0
-        Me.Label108.Text = "Messaggio"
+        Me.Label108.Text = "Testo"
         Me.Text_mexser17 = New System.Windows.Forms.TextBox()
         Me.Text_mexser17.Location = New Point(70, 18)
         Me.Text_mexser17.Name = "Text_mexser17"
@@ -2947,7 +2947,7 @@ Partial Class Form_Gsm
         Me.Label107.Name = "Label107"
         Me.Label107.Size = New Size(58, 20)
         Me.Label107.TabIndex = 0
-        Me.Label107.Text = "Messaggio"
+        Me.Label107.Text = "Testo"
         Me.Text_mexser18 = New System.Windows.Forms.TextBox()
         Me.Text_mexser18.Location = New Point(70, 18)
         Me.Text_mexser18.Name = "Text_mexser18"
@@ -3034,7 +3034,7 @@ Partial Class Form_Gsm
         Me.Label106.Name = "Label106"
         Me.Label106.Size = New Size(58, 20)
         Me.Label106.TabIndex = 0
-        Me.Label106.Text = "Messaggio"
+        Me.Label106.Text = "Testo"
         Me.Text_mexser19 = New System.Windows.Forms.TextBox()
         Me.Text_mexser19.Location = New Point(70, 18)
         Me.Text_mexser19.Name = "Text_mexser19"
@@ -3109,7 +3109,7 @@ Partial Class Form_Gsm
         Me.Label105.Name = "Label105"
         Me.Label105.Size = New Size(58, 20)
         Me.Label105.TabIndex = 0
-        Me.Label105.Text = "Messaggio"
+        Me.Label105.Text = "Testo"
         Me.Text_mexser20 = New System.Windows.Forms.TextBox()
         Me.Text_mexser20.Location = New Point(70, 18)
         Me.Text_mexser20.Name = "Text_mexser20"

@@ -23,7 +23,7 @@ Partial Class Form_Gsm
         Me.Label116.Name = "Label116"
         Me.Label116.Size = New Size(58, 20)
         Me.Label116.TabIndex = 0
-        Me.Label116.Text = "Amministratore 1"
+        Me.Label116.Text = "Admin 1"
         Me.Textnomeam1 = New System.Windows.Forms.TextBox()
         Me.Textnomeam1.Location = New Point(67, 3)
         Me.Textnomeam1.Name = "Textnomeam1"
@@ -52,7 +52,7 @@ Partial Class Form_Gsm
         Me.Label117.Name = "Label117"
         Me.Label117.Size = New Size(58, 20)
         Me.Label117.TabIndex = 0
-        Me.Label117.Text = "Amministratore 2"
+        Me.Label117.Text = "Admin 2"
         Me.Textnomeam2 = New System.Windows.Forms.TextBox()
         Me.Textnomeam2.Location = New Point(67, 3)
         Me.Textnomeam2.Name = "Textnomeam2"
@@ -81,7 +81,7 @@ Partial Class Form_Gsm
         Me.Label119.Name = "Label119"
         Me.Label119.Size = New Size(58, 20)
         Me.Label119.TabIndex = 0
-        Me.Label119.Text = "Amministratore 3"
+        Me.Label119.Text = "Admin 3"
         Me.Textnomeam3 = New System.Windows.Forms.TextBox()
         Me.Textnomeam3.Location = New Point(67, 3)
         Me.Textnomeam3.Name = "Textnomeam3"
@@ -110,7 +110,7 @@ Partial Class Form_Gsm
         Me.Label118.Name = "Label118"
         Me.Label118.Size = New Size(58, 20)
         Me.Label118.TabIndex = 0
-        Me.Label118.Text = "Amministratore 4"
+        Me.Label118.Text = "Admin 4"
         Me.Textnomeam4 = New System.Windows.Forms.TextBox()
         Me.Textnomeam4.Location = New Point(67, 3)
         Me.Textnomeam4.Name = "Textnomeam4"
@@ -139,7 +139,7 @@ Partial Class Form_Gsm
         Me.Label121.Name = "Label121"
         Me.Label121.Size = New Size(58, 20)
         Me.Label121.TabIndex = 0
-        Me.Label121.Text = "Amministratore 5"
+        Me.Label121.Text = "Admin 5"
         Me.Textnomeam5 = New System.Windows.Forms.TextBox()
         Me.Textnomeam5.Location = New Point(67, 3)
         Me.Textnomeam5.Name = "Textnomeam5"
@@ -168,7 +168,7 @@ Partial Class Form_Gsm
         Me.Label120.Name = "Label120"
         Me.Label120.Size = New Size(58, 20)
         Me.Label120.TabIndex = 0
-        Me.Label120.Text = "Amministratore 6"
+        Me.Label120.Text = "Admin 6"
         Me.Textnomeam6 = New System.Windows.Forms.TextBox()
         Me.Textnomeam6.Location = New Point(67, 3)
         Me.Textnomeam6.Name = "Textnomeam6"
@@ -197,7 +197,7 @@ Partial Class Form_Gsm
         Me.Label123.Name = "Label123"
         Me.Label123.Size = New Size(58, 20)
         Me.Label123.TabIndex = 0
-        Me.Label123.Text = "Amministratore 7"
+        Me.Label123.Text = "Admin 7"
         Me.Textnomeam7 = New System.Windows.Forms.TextBox()
         Me.Textnomeam7.Location = New Point(67, 3)
         Me.Textnomeam7.Name = "Textnomeam7"
@@ -226,7 +226,7 @@ Partial Class Form_Gsm
         Me.Label122.Name = "Label122"
         Me.Label122.Size = New Size(58, 20)
         Me.Label122.TabIndex = 0
-        Me.Label122.Text = "Amministratore 8"
+        Me.Label122.Text = "Admin 8"
         Me.Textnomeam8 = New System.Windows.Forms.TextBox()
         Me.Textnomeam8.Location = New Point(67, 3)
         Me.Textnomeam8.Name = "Textnomeam8"
@@ -280,7 +280,7 @@ Partial Class Form_Gsm
         Me.Label378.Name = "Label378"
         Me.Label378.Size = New Size(58, 20)
         Me.Label378.TabIndex = 5
-        Me.Label378.Text = "Utente APN"
+        Me.Label378.Text = "User APN"
         Me.Text_Apn_user = New System.Windows.Forms.TextBox()
         Me.Text_Apn_user.Location = New Point(70, 71)
         Me.Text_Apn_user.Name = "Text_Apn_user"
@@ -291,7 +291,7 @@ Partial Class Form_Gsm
         Me.Label379.Name = "Label379"
         Me.Label379.Size = New Size(58, 20)
         Me.Label379.TabIndex = 7
-        Me.Label379.Text = "Password APN"
+        Me.Label379.Text = "Pass APN"
         Me.Text_Apn_pass = New System.Windows.Forms.TextBox()
         Me.Text_Apn_pass.Location = New Point(70, 97)
         Me.Text_Apn_pass.Name = "Text_Apn_pass"
@@ -302,7 +302,7 @@ Partial Class Form_Gsm
         Me.Label380.Name = "Label380"
         Me.Label380.Size = New Size(58, 20)
         Me.Label380.TabIndex = 9
-        Me.Label380.Text = "Numero credito"
+        Me.Label380.Text = "Credito"
         Me.Text_Numerocredi = New System.Windows.Forms.TextBox()
         Me.Text_Numerocredi.Location = New Point(70, 123)
         Me.Text_Numerocredi.Name = "Text_Numerocredi"
@@ -313,7 +313,7 @@ Partial Class Form_Gsm
         Me.Label381.Name = "Label381"
         Me.Label381.Size = New Size(58, 20)
         Me.Label381.TabIndex = 11
-        Me.Label381.Text = "Sms credito"
+        Me.Label381.Text = "Sms cred."
         Me.Text_mex_cred = New System.Windows.Forms.TextBox()
         Me.Text_mex_cred.Location = New Point(70, 149)
         Me.Text_mex_cred.Name = "Text_mex_cred"
@@ -324,7 +324,7 @@ Partial Class Form_Gsm
         Me.Label382.Name = "Label382"
         Me.Label382.Size = New Size(58, 20)
         Me.Label382.TabIndex = 13
-        Me.Label382.Text = "Sms gestore 1"
+        Me.Label382.Text = "Msg 1"
         Me.Text_mex_gest1 = New System.Windows.Forms.TextBox()
         Me.Text_mex_gest1.Location = New Point(70, 175)
         Me.Text_mex_gest1.Name = "Text_mex_gest1"
@@ -335,7 +335,7 @@ Partial Class Form_Gsm
         Me.Label383.Name = "Label383"
         Me.Label383.Size = New Size(58, 20)
         Me.Label383.TabIndex = 15
-        Me.Label383.Text = "Sms gestore 2"
+        Me.Label383.Text = "Msg 2"
         Me.Text_mex_gest2 = New System.Windows.Forms.TextBox()
         Me.Text_mex_gest2.Location = New Point(70, 201)
         Me.Text_mex_gest2.Name = "Text_mex_gest2"
@@ -346,7 +346,7 @@ Partial Class Form_Gsm
         Me.Label384.Name = "Label384"
         Me.Label384.Size = New Size(58, 20)
         Me.Label384.TabIndex = 17
-        Me.Label384.Text = "Sms gestore 3"
+        Me.Label384.Text = "Msg 3"
         Me.Text_mex_gest3 = New System.Windows.Forms.TextBox()
         Me.Text_mex_gest3.Location = New Point(70, 227)
         Me.Text_mex_gest3.Name = "Text_mex_gest3"
@@ -357,7 +357,7 @@ Partial Class Form_Gsm
         Me.Label385.Name = "Label385"
         Me.Label385.Size = New Size(58, 20)
         Me.Label385.TabIndex = 19
-        Me.Label385.Text = "Amministratore"
+        Me.Label385.Text = "Admin"
         Me.Ricerca_Numero = New MTGCComboBox()
         Me.Ricerca_Numero.ColumnNum = 3
         Me.Ricerca_Numero.ColumnWidth = "100; 110; 40"
@@ -428,7 +428,7 @@ Partial Class Form_Gsm
         Me.ButtonPIN.Name = "ButtonPIN"
         Me.ButtonPIN.Size = New Size(75, 25)
         Me.ButtonPIN.TabIndex = 2
-        Me.ButtonPIN.Text = "Disattiva PIN"
+        Me.ButtonPIN.Text = "Togli PIN"
         Me.Verifica_pin = New System.Windows.Forms.Button()
         Me.Verifica_pin.Location = New Point(264, 18)
         Me.Verifica_pin.Name = "Verifica_pin"
@@ -452,7 +452,7 @@ Partial Class Form_Gsm
         Me.Operatore_usato.Name = "Operatore_usato"
         Me.Operatore_usato.Size = New Size(112, 25)
         Me.Operatore_usato.TabIndex = 6
-        Me.Operatore_usato.Text = "Operatore in uso"
+        Me.Operatore_usato.Text = "Operatore"
         Me.Livello = New System.Windows.Forms.Button()
         Me.Livello.Location = New Point(242, 80)
         Me.Livello.Name = "Livello"
@@ -564,7 +564,7 @@ Partial Class Form_Gsm
         Me.Label56.Name = "Label56"
         Me.Label56.Size = New Size(52, 20)
         Me.Label56.TabIndex = 0
-        Me.Label56.Text = "ID apparato"
+        Me.Label56.Text = "ID"
         Me.TextBox_ID_App = New System.Windows.Forms.TextBox()
         Me.TextBox_ID_App.Location = New Point(64, 18)
         Me.TextBox_ID_App.Name = "TextBox_ID_App"
@@ -647,7 +647,7 @@ Partial Class Form_Gsm
         Me.Label373.Name = "Label373"
         Me.Label373.Size = New Size(58, 20)
         Me.Label373.TabIndex = 0
-        Me.Label373.Text = "IP locale"
+        Me.Label373.Text = "IP LAN"
         Me.IP_Local = New System.Windows.Forms.TextBox()
         Me.IP_Local.Location = New Point(67, 3)
         Me.IP_Local.Name = "IP_Local"
@@ -658,7 +658,7 @@ Partial Class Form_Gsm
         Me.Label374.Name = "Label374"
         Me.Label374.Size = New Size(58, 20)
         Me.Label374.TabIndex = 2
-        Me.Label374.Text = "IP pubblico"
+        Me.Label374.Text = "IP WAN"
         Me.IP_Public = New System.Windows.Forms.TextBox()
         Me.IP_Public.Location = New Point(67, 29)
         Me.IP_Public.Name = "IP_Public"
@@ -805,7 +805,7 @@ Partial Class Form_Gsm
         Me.Label60.Name = "Label60"
         Me.Label60.Size = New Size(52, 20)
         Me.Label60.TabIndex = 0
-        Me.Label60.Text = "Nome Bluetooth"
+        Me.Label60.Text = "Nome BT"
         Me.Label289 = New System.Windows.Forms.Label()
         Me.Label289.Location = New Point(61, 3)
         Me.Label289.Name = "Label289"
@@ -1021,7 +1021,7 @@ Partial Class Form_Gsm
         Me.Label74.Name = "Label74"
         Me.Label74.Size = New Size(52, 20)
         Me.Label74.TabIndex = 8
-        Me.Label74.Text = "Analogico"
+        Me.Label74.Text = "Analog."
         Me.Spia_1_on = New System.Windows.Forms.Button()
         Me.Spia_1_on.Location = New Point(516, 56)
         Me.Spia_1_on.Name = "Spia_1_on"
@@ -1079,7 +1079,7 @@ Partial Class Form_Gsm
         Me.Label54.Name = "Label54"
         Me.Label54.Size = New Size(52, 20)
         Me.Label54.TabIndex = 18
-        Me.Label54.Text = "Analogico"
+        Me.Label54.Text = "Analog."
         Me.Spia_2_on = New System.Windows.Forms.Button()
         Me.Spia_2_on.Location = New Point(516, 87)
         Me.Spia_2_on.Name = "Spia_2_on"
@@ -1137,7 +1137,7 @@ Partial Class Form_Gsm
         Me.Label90.Name = "Label90"
         Me.Label90.Size = New Size(52, 20)
         Me.Label90.TabIndex = 28
-        Me.Label90.Text = "Analogico"
+        Me.Label90.Text = "Analog."
         Me.Spia_3_on = New System.Windows.Forms.Button()
         Me.Spia_3_on.Location = New Point(516, 118)
         Me.Spia_3_on.Name = "Spia_3_on"
@@ -1195,7 +1195,7 @@ Partial Class Form_Gsm
         Me.Label88.Name = "Label88"
         Me.Label88.Size = New Size(52, 20)
         Me.Label88.TabIndex = 38
-        Me.Label88.Text = "Analogico"
+        Me.Label88.Text = "Analog."
         Me.Spia_4_on = New System.Windows.Forms.Button()
         Me.Spia_4_on.Location = New Point(516, 149)
         Me.Spia_4_on.Name = "Spia_4_on"
@@ -1253,7 +1253,7 @@ Partial Class Form_Gsm
         Me.Label78.Name = "Label78"
         Me.Label78.Size = New Size(52, 20)
         Me.Label78.TabIndex = 48
-        Me.Label78.Text = "Analogico"
+        Me.Label78.Text = "Analog."
         Me.Spia_5_on = New System.Windows.Forms.Button()
         Me.Spia_5_on.Location = New Point(516, 180)
         Me.Spia_5_on.Name = "Spia_5_on"
@@ -1311,7 +1311,7 @@ Partial Class Form_Gsm
         Me.Label99.Name = "Label99"
         Me.Label99.Size = New Size(52, 20)
         Me.Label99.TabIndex = 58
-        Me.Label99.Text = "Analogico"
+        Me.Label99.Text = "Analog."
         Me.Spia_6_on = New System.Windows.Forms.Button()
         Me.Spia_6_on.Location = New Point(528, 211)
         Me.Spia_6_on.Name = "Spia_6_on"
@@ -1369,7 +1369,7 @@ Partial Class Form_Gsm
         Me.Label293.Name = "Label293"
         Me.Label293.Size = New Size(58, 20)
         Me.Label293.TabIndex = 68
-        Me.Label293.Text = "Analogico"
+        Me.Label293.Text = "Analog."
         Me.Spia_7_on = New System.Windows.Forms.Button()
         Me.Spia_7_on.Location = New Point(522, 242)
         Me.Spia_7_on.Name = "Spia_7_on"
@@ -1427,7 +1427,7 @@ Partial Class Form_Gsm
         Me.Label299.Name = "Label299"
         Me.Label299.Size = New Size(58, 20)
         Me.Label299.TabIndex = 78
-        Me.Label299.Text = "Analogico"
+        Me.Label299.Text = "Analog."
         Me.Spia_8_on = New System.Windows.Forms.Button()
         Me.Spia_8_on.Location = New Point(540, 273)
         Me.Spia_8_on.Name = "Spia_8_on"
@@ -1563,7 +1563,7 @@ Partial Class Form_Gsm
         Me.Label_stato_out2.Name = "Label_stato_out2"
         Me.Label_stato_out2.Size = New Size(110, 20)
         Me.Label_stato_out2.TabIndex = 4
-        Me.Label_stato_out2.Text = "Uscita 2 su settori"
+        Me.Label_stato_out2.Text = "Out 2 su settori"
         Me.GroupBox_uscite.Controls.Add(Me.Attiva_Uscita_1)
         Me.GroupBox_uscite.Controls.Add(Me.Test_OUT1)
         Me.GroupBox_uscite.Controls.Add(Me.Attiva_Uscita_2)
