@@ -40,7 +40,7 @@ Partial Class Form_Gsm
         Me.Label21.Name = "Label21"
         Me.Label21.Size = New Size(52, 20)
         Me.Label21.TabIndex = 2
-        Me.Label21.Text = "Comando"
+        Me.Label21.Text = "Sms"
         Me.Attiva_Sms1 = New System.Windows.Forms.TextBox()
         Me.Attiva_Sms1.Location = New Point(64, 44)
         Me.Attiva_Sms1.Name = "Attiva_Sms1"
@@ -107,7 +107,7 @@ Partial Class Form_Gsm
         Me.Label43.Name = "Label43"
         Me.Label43.Size = New Size(52, 20)
         Me.Label43.TabIndex = 2
-        Me.Label43.Text = "Comando"
+        Me.Label43.Text = "Sms"
         Me.Attiva_Sms2 = New System.Windows.Forms.TextBox()
         Me.Attiva_Sms2.Location = New Point(64, 44)
         Me.Attiva_Sms2.Name = "Attiva_Sms2"
@@ -187,7 +187,7 @@ Partial Class Form_Gsm
         Me.Label141.Name = "Label141"
         Me.Label141.Size = New Size(58, 20)
         Me.Label141.TabIndex = 2
-        Me.Label141.Text = "Comando"
+        Me.Label141.Text = "Sms"
         Me.Attiva_Sms3 = New System.Windows.Forms.TextBox()
         Me.Attiva_Sms3.Location = New Point(70, 44)
         Me.Attiva_Sms3.Name = "Attiva_Sms3"
@@ -226,7 +226,7 @@ Partial Class Form_Gsm
         Me.Label143.Name = "Label143"
         Me.Label143.Size = New Size(58, 20)
         Me.Label143.TabIndex = 2
-        Me.Label143.Text = "Comando"
+        Me.Label143.Text = "Sms"
         Me.Attiva_Sms4 = New System.Windows.Forms.TextBox()
         Me.Attiva_Sms4.Location = New Point(70, 44)
         Me.Attiva_Sms4.Name = "Attiva_Sms4"
@@ -663,7 +663,7 @@ Partial Class Form_Gsm
         Me.Label145.Name = "Label145"
         Me.Label145.Size = New Size(58, 20)
         Me.Label145.TabIndex = 3
-        Me.Label145.Text = "Comando"
+        Me.Label145.Text = "Sms"
         Me.TextBox1 = New System.Windows.Forms.TextBox()
         Me.TextBox1.Location = New Point(270, 15)
         Me.TextBox1.Name = "TextBox1"
@@ -720,7 +720,7 @@ Partial Class Form_Gsm
         Me.Label147.Name = "Label147"
         Me.Label147.Size = New Size(58, 20)
         Me.Label147.TabIndex = 3
-        Me.Label147.Text = "Comando"
+        Me.Label147.Text = "Sms"
         Me.TextBox2 = New System.Windows.Forms.TextBox()
         Me.TextBox2.Location = New Point(270, 15)
         Me.TextBox2.Name = "TextBox2"
@@ -777,7 +777,7 @@ Partial Class Form_Gsm
         Me.Label149.Name = "Label149"
         Me.Label149.Size = New Size(58, 20)
         Me.Label149.TabIndex = 3
-        Me.Label149.Text = "Comando"
+        Me.Label149.Text = "Sms"
         Me.TextBox3 = New System.Windows.Forms.TextBox()
         Me.TextBox3.Location = New Point(270, 15)
         Me.TextBox3.Name = "TextBox3"
@@ -834,7 +834,7 @@ Partial Class Form_Gsm
         Me.Label151.Name = "Label151"
         Me.Label151.Size = New Size(58, 20)
         Me.Label151.TabIndex = 3
-        Me.Label151.Text = "Comando"
+        Me.Label151.Text = "Sms"
         Me.TextBox4 = New System.Windows.Forms.TextBox()
         Me.TextBox4.Location = New Point(264, 15)
         Me.TextBox4.Name = "TextBox4"
@@ -891,7 +891,7 @@ Partial Class Form_Gsm
         Me.Label153.Name = "Label153"
         Me.Label153.Size = New Size(58, 20)
         Me.Label153.TabIndex = 3
-        Me.Label153.Text = "Comando"
+        Me.Label153.Text = "Sms"
         Me.TextBox5 = New System.Windows.Forms.TextBox()
         Me.TextBox5.Location = New Point(264, 15)
         Me.TextBox5.Name = "TextBox5"
@@ -948,7 +948,7 @@ Partial Class Form_Gsm
         Me.Label155.Name = "Label155"
         Me.Label155.Size = New Size(58, 20)
         Me.Label155.TabIndex = 3
-        Me.Label155.Text = "Comando"
+        Me.Label155.Text = "Sms"
         Me.TextBox6 = New System.Windows.Forms.TextBox()
         Me.TextBox6.Location = New Point(264, 15)
         Me.TextBox6.Name = "TextBox6"
@@ -1005,7 +1005,7 @@ Partial Class Form_Gsm
         Me.Label157.Name = "Label157"
         Me.Label157.Size = New Size(58, 20)
         Me.Label157.TabIndex = 3
-        Me.Label157.Text = "Comando"
+        Me.Label157.Text = "Sms"
         Me.TextBox7 = New System.Windows.Forms.TextBox()
         Me.TextBox7.Location = New Point(270, 15)
         Me.TextBox7.Name = "TextBox7"
@@ -1062,7 +1062,7 @@ Partial Class Form_Gsm
         Me.Label159.Name = "Label159"
         Me.Label159.Size = New Size(58, 20)
         Me.Label159.TabIndex = 3
-        Me.Label159.Text = "Comando"
+        Me.Label159.Text = "Sms"
         Me.TextBox8 = New System.Windows.Forms.TextBox()
         Me.TextBox8.Location = New Point(270, 15)
         Me.TextBox8.Name = "TextBox8"
@@ -1119,7 +1119,7 @@ Partial Class Form_Gsm
         Me.Label161.Name = "Label161"
         Me.Label161.Size = New Size(58, 20)
         Me.Label161.TabIndex = 3
-        Me.Label161.Text = "Comando"
+        Me.Label161.Text = "Sms"
         Me.TextBox9 = New System.Windows.Forms.TextBox()
         Me.TextBox9.Location = New Point(270, 15)
         Me.TextBox9.Name = "TextBox9"
@@ -1176,7 +1176,7 @@ Partial Class Form_Gsm
         Me.Label163.Name = "Label163"
         Me.Label163.Size = New Size(58, 20)
         Me.Label163.TabIndex = 3
-        Me.Label163.Text = "Comando"
+        Me.Label163.Text = "Sms"
         Me.TextBox10 = New System.Windows.Forms.TextBox()
         Me.TextBox10.Location = New Point(270, 15)
         Me.TextBox10.Name = "TextBox10"
