@@ -397,7 +397,7 @@ Public Class GsmDeviceTests
         modulo = AvviaDispositivo("GS", "127.0.0.1:747")
         Attendi(2000, Function() f.Label_ID_nodo.Text = "App Remoto")
         Clic(f.Orario_gsm)
-        Assert.Equal({"00.00", "00/00/2000"}, {f.Ora_gsm.Text, f.Data_gsm.Text})
+        Assert.Equal({"00:00", "00/00/2000"}, {f.Ora_gsm.Text, f.Data_gsm.Text})
         For Each b In {f.Livello, f.Lista_Operatori, f.Button_verifica_blu, f.Button_RS232}
             f.Messaggio.Text = ""
             Clic(b)
