@@ -6,7 +6,7 @@ Partial Class Form_Gsm
         Me.TabPage0 = New System.Windows.Forms.TabPage()
         Me.TabPage0.Name = "TabPage0"
         Me.TabPage0.TabIndex = 0
-        Me.TabPage0.Text = "TabPage0"
+        Me.TabPage0.Text = "Utenti"
         Me.TabPage0.AutoScroll = True
         Me.GroupBox_profili_database = New System.Windows.Forms.GroupBox()
         Me.GroupBox_profili_database.Location = New Point(965, 18)
@@ -19,13 +19,13 @@ Partial Class Form_Gsm
         Me.Button_indietro_prof.Name = "Button_indietro_prof"
         Me.Button_indietro_prof.Size = New Size(144, 25)
         Me.Button_indietro_prof.TabIndex = 0
-        Me.Button_indietro_prof.Text = "Button_indietro_prof"
+        Me.Button_indietro_prof.Text = "<< Indietro"
         Me.Button_avanti_prof = New System.Windows.Forms.Button()
         Me.Button_avanti_prof.Location = New Point(156, 18)
         Me.Button_avanti_prof.Name = "Button_avanti_prof"
         Me.Button_avanti_prof.Size = New Size(131, 25)
         Me.Button_avanti_prof.TabIndex = 1
-        Me.Button_avanti_prof.Text = "Button_avanti_prof"
+        Me.Button_avanti_prof.Text = "Avanti >>"
         Me.Etichetta_profilo_accessi = New System.Windows.Forms.TextBox()
         Me.Etichetta_profilo_accessi.Location = New Point(6, 49)
         Me.Etichetta_profilo_accessi.Name = "Etichetta_profilo_accessi"
@@ -36,31 +36,31 @@ Partial Class Form_Gsm
         Me.Label10.Name = "Label10"
         Me.Label10.Size = New Size(52, 20)
         Me.Label10.TabIndex = 3
-        Me.Label10.Text = "Label10"
+        Me.Label10.Text = "Entrata"
         Me.Label33 = New System.Windows.Forms.Label()
         Me.Label33.Location = New Point(140, 75)
         Me.Label33.Name = "Label33"
         Me.Label33.Size = New Size(52, 20)
         Me.Label33.TabIndex = 4
-        Me.Label33.Text = "Label33"
+        Me.Label33.Text = "Pausa"
         Me.Label34 = New System.Windows.Forms.Label()
         Me.Label34.Location = New Point(198, 75)
         Me.Label34.Name = "Label34"
         Me.Label34.Size = New Size(52, 20)
         Me.Label34.TabIndex = 5
-        Me.Label34.Text = "Label34"
+        Me.Label34.Text = "Rientro"
         Me.Label35 = New System.Windows.Forms.Label()
         Me.Label35.Location = New Point(256, 75)
         Me.Label35.Name = "Label35"
         Me.Label35.Size = New Size(52, 20)
         Me.Label35.TabIndex = 6
-        Me.Label35.Text = "Label35"
+        Me.Label35.Text = "Uscita"
         Me.Label25 = New System.Windows.Forms.Label()
         Me.Label25.Location = New Point(6, 101)
         Me.Label25.Name = "Label25"
         Me.Label25.Size = New Size(52, 20)
         Me.Label25.TabIndex = 7
-        Me.Label25.Text = "Label25"
+        Me.Label25.Text = "Lun"
         Me.Lunedi_accessi_entrata = New System.Windows.Forms.MaskedTextBox()
         Me.Lunedi_accessi_entrata.Location = New Point(64, 101)
         Me.Lunedi_accessi_entrata.Name = "Lunedi_accessi_entrata"
@@ -86,7 +86,7 @@ Partial Class Form_Gsm
         Me.Label26.Name = "Label26"
         Me.Label26.Size = New Size(52, 20)
         Me.Label26.TabIndex = 12
-        Me.Label26.Text = "Label26"
+        Me.Label26.Text = "Mar"
         Me.Martedi_accessi_entrata = New System.Windows.Forms.MaskedTextBox()
         Me.Martedi_accessi_entrata.Location = New Point(64, 127)
         Me.Martedi_accessi_entrata.Name = "Martedi_accessi_entrata"
@@ -112,7 +112,7 @@ Partial Class Form_Gsm
         Me.Label27.Name = "Label27"
         Me.Label27.Size = New Size(52, 20)
         Me.Label27.TabIndex = 17
-        Me.Label27.Text = "Label27"
+        Me.Label27.Text = "Mer"
         Me.Mercoledi_accessi_entrata = New System.Windows.Forms.MaskedTextBox()
         Me.Mercoledi_accessi_entrata.Location = New Point(64, 153)
         Me.Mercoledi_accessi_entrata.Name = "Mercoledi_accessi_entrata"
@@ -138,7 +138,7 @@ Partial Class Form_Gsm
         Me.Label28.Name = "Label28"
         Me.Label28.Size = New Size(52, 20)
         Me.Label28.TabIndex = 22
-        Me.Label28.Text = "Label28"
+        Me.Label28.Text = "Gio"
         Me.Giovedi_accessi_entrata = New System.Windows.Forms.MaskedTextBox()
         Me.Giovedi_accessi_entrata.Location = New Point(64, 179)
         Me.Giovedi_accessi_entrata.Name = "Giovedi_accessi_entrata"
@@ -164,7 +164,7 @@ Partial Class Form_Gsm
         Me.Label29.Name = "Label29"
         Me.Label29.Size = New Size(52, 20)
         Me.Label29.TabIndex = 27
-        Me.Label29.Text = "Label29"
+        Me.Label29.Text = "Ven"
         Me.Venerdi_accessi_entrata = New System.Windows.Forms.MaskedTextBox()
         Me.Venerdi_accessi_entrata.Location = New Point(64, 205)
         Me.Venerdi_accessi_entrata.Name = "Venerdi_accessi_entrata"
@@ -190,7 +190,7 @@ Partial Class Form_Gsm
         Me.Label30.Name = "Label30"
         Me.Label30.Size = New Size(52, 20)
         Me.Label30.TabIndex = 32
-        Me.Label30.Text = "Label30"
+        Me.Label30.Text = "Sab"
         Me.Sabato_accessi_entrata = New System.Windows.Forms.MaskedTextBox()
         Me.Sabato_accessi_entrata.Location = New Point(64, 231)
         Me.Sabato_accessi_entrata.Name = "Sabato_accessi_entrata"
@@ -216,7 +216,7 @@ Partial Class Form_Gsm
         Me.Label31.Name = "Label31"
         Me.Label31.Size = New Size(52, 20)
         Me.Label31.TabIndex = 37
-        Me.Label31.Text = "Label31"
+        Me.Label31.Text = "Dom"
         Me.Domenica_accessi_entrata = New System.Windows.Forms.MaskedTextBox()
         Me.Domenica_accessi_entrata.Location = New Point(64, 257)
         Me.Domenica_accessi_entrata.Name = "Domenica_accessi_entrata"
@@ -242,19 +242,19 @@ Partial Class Form_Gsm
         Me.Tasto_modifica_accessi.Name = "Tasto_modifica_accessi"
         Me.Tasto_modifica_accessi.Size = New Size(157, 25)
         Me.Tasto_modifica_accessi.TabIndex = 42
-        Me.Tasto_modifica_accessi.Text = "Tasto_modifica_accessi"
+        Me.Tasto_modifica_accessi.Text = "Modifica"
         Me.Tasto_salva_accessi = New System.Windows.Forms.Button()
         Me.Tasto_salva_accessi.Location = New Point(169, 283)
         Me.Tasto_salva_accessi.Name = "Tasto_salva_accessi"
         Me.Tasto_salva_accessi.Size = New Size(138, 25)
         Me.Tasto_salva_accessi.TabIndex = 43
-        Me.Tasto_salva_accessi.Text = "Tasto_salva_accessi"
+        Me.Tasto_salva_accessi.Text = "Salva"
         Me.Leggi_Profilo_Orario = New System.Windows.Forms.Button()
         Me.Leggi_Profilo_Orario.Location = New Point(6, 314)
         Me.Leggi_Profilo_Orario.Name = "Leggi_Profilo_Orario"
         Me.Leggi_Profilo_Orario.Size = New Size(144, 25)
         Me.Leggi_Profilo_Orario.TabIndex = 44
-        Me.Leggi_Profilo_Orario.Text = "Leggi_Profilo_Orario"
+        Me.Leggi_Profilo_Orario.Text = "Leggi profili"
         Me.GroupBox_profili_database.Controls.Add(Me.Button_indietro_prof)
         Me.GroupBox_profili_database.Controls.Add(Me.Button_avanti_prof)
         Me.GroupBox_profili_database.Controls.Add(Me.Etichetta_profilo_accessi)
@@ -316,7 +316,7 @@ Partial Class Form_Gsm
         Me.ButtonChiudiProfiliorario.Name = "ButtonChiudiProfiliorario"
         Me.ButtonChiudiProfiliorario.Size = New Size(177, 25)
         Me.ButtonChiudiProfiliorario.TabIndex = 1
-        Me.ButtonChiudiProfiliorario.Text = "ButtonChiudiProfiliorario"
+        Me.ButtonChiudiProfiliorario.Text = "Chiudi"
         Me.Group_profili_rx.Controls.Add(Me.Lista_profili)
         Me.Group_profili_rx.Controls.Add(Me.ButtonChiudiProfiliorario)
         Me.Label1 = New System.Windows.Forms.Label()
@@ -324,7 +324,7 @@ Partial Class Form_Gsm
         Me.Label1.Name = "Label1"
         Me.Label1.Size = New Size(45, 20)
         Me.Label1.TabIndex = 2
-        Me.Label1.Text = "Label1"
+        Me.Label1.Text = "Cerca"
         Me.Telefono_Ricerca = New MTGCComboBox()
         Me.Telefono_Ricerca.ColumnNum = 3
         Me.Telefono_Ricerca.ColumnWidth = "100; 110; 40"
@@ -337,7 +337,7 @@ Partial Class Form_Gsm
         Me.Label2.Name = "Label2"
         Me.Label2.Size = New Size(45, 20)
         Me.Label2.TabIndex = 4
-        Me.Label2.Text = "Label2"
+        Me.Label2.Text = ""
         Me.PictureBox3 = New System.Windows.Forms.PictureBox()
         Me.PictureBox3.Location = New Point(364, 6)
         Me.PictureBox3.Name = "PictureBox3"
@@ -348,31 +348,31 @@ Partial Class Form_Gsm
         Me.Tasto_nuovo.Name = "Tasto_nuovo"
         Me.Tasto_nuovo.Size = New Size(86, 25)
         Me.Tasto_nuovo.TabIndex = 6
-        Me.Tasto_nuovo.Text = "Tasto_nuovo"
+        Me.Tasto_nuovo.Text = "Nuovo"
         Me.Tasto_elimina = New System.Windows.Forms.Button()
         Me.Tasto_elimina.Location = New Point(98, 44)
         Me.Tasto_elimina.Name = "Tasto_elimina"
         Me.Tasto_elimina.Size = New Size(99, 25)
         Me.Tasto_elimina.TabIndex = 7
-        Me.Tasto_elimina.Text = "Tasto_elimina"
+        Me.Tasto_elimina.Text = "Elimina"
         Me.Button_modifica_utenti = New System.Windows.Forms.Button()
         Me.Button_modifica_utenti.Location = New Point(203, 44)
         Me.Button_modifica_utenti.Name = "Button_modifica_utenti"
         Me.Button_modifica_utenti.Size = New Size(157, 25)
         Me.Button_modifica_utenti.TabIndex = 8
-        Me.Button_modifica_utenti.Text = "Button_modifica_utenti"
+        Me.Button_modifica_utenti.Text = "Modifica"
         Me.Tasto_salva = New System.Windows.Forms.Button()
         Me.Tasto_salva.Location = New Point(366, 44)
         Me.Tasto_salva.Name = "Tasto_salva"
         Me.Tasto_salva.Size = New Size(86, 25)
         Me.Tasto_salva.TabIndex = 9
-        Me.Tasto_salva.Text = "Tasto_salva"
+        Me.Tasto_salva.Text = "Salva"
         Me.Button_orario = New System.Windows.Forms.Button()
         Me.Button_orario.Location = New Point(458, 44)
         Me.Button_orario.Name = "Button_orario"
         Me.Button_orario.Size = New Size(99, 25)
         Me.Button_orario.TabIndex = 10
-        Me.Button_orario.Text = "Button_orario"
+        Me.Button_orario.Text = "Orario"
         Me.Orario_accessi = New MTGCComboBox()
         Me.Orario_accessi.ColumnNum = 2
         Me.Orario_accessi.ColumnWidth = "120; 40"
@@ -385,19 +385,19 @@ Partial Class Form_Gsm
         Me.Button_Utenti_rx.Name = "Button_Utenti_rx"
         Me.Button_Utenti_rx.Size = New Size(118, 25)
         Me.Button_Utenti_rx.TabIndex = 12
-        Me.Button_Utenti_rx.Text = "Button_Utenti_rx"
+        Me.Button_Utenti_rx.Text = "Leggi utenti"
         Me.Button_invio_utenti_sel = New System.Windows.Forms.Button()
         Me.Button_invio_utenti_sel.Location = New Point(130, 75)
         Me.Button_invio_utenti_sel.Name = "Button_invio_utenti_sel"
         Me.Button_invio_utenti_sel.Size = New Size(164, 25)
         Me.Button_invio_utenti_sel.TabIndex = 13
-        Me.Button_invio_utenti_sel.Text = "Button_invio_utenti_sel"
+        Me.Button_invio_utenti_sel.Text = "Invia selezionati"
         Me.Button_invio_utenti_tutti = New System.Windows.Forms.Button()
         Me.Button_invio_utenti_tutti.Location = New Point(300, 75)
         Me.Button_invio_utenti_tutti.Name = "Button_invio_utenti_tutti"
         Me.Button_invio_utenti_tutti.Size = New Size(177, 25)
         Me.Button_invio_utenti_tutti.TabIndex = 14
-        Me.Button_invio_utenti_tutti.Text = "Button_invio_utenti_tutti"
+        Me.Button_invio_utenti_tutti.Text = "Invia tutti"
         Me.GroupBox18 = New System.Windows.Forms.GroupBox()
         Me.GroupBox18.Location = New Point(6, 106)
         Me.GroupBox18.Name = "GroupBox18"
@@ -431,7 +431,7 @@ Partial Class Form_Gsm
         Me.TabPage6 = New System.Windows.Forms.TabPage()
         Me.TabPage6.Name = "TabPage6"
         Me.TabPage6.TabIndex = 1
-        Me.TabPage6.Text = "TabPage6"
+        Me.TabPage6.Text = "Sicurezza"
         Me.TabPage6.AutoScroll = True
         Me.GroupBox_set = New System.Windows.Forms.GroupBox()
         Me.GroupBox_set.Location = New Point(6, 6)
@@ -477,7 +477,7 @@ Partial Class Form_Gsm
         Me.Label390.Name = "Label390"
         Me.Label390.Size = New Size(58, 20)
         Me.Label390.TabIndex = 6
-        Me.Label390.Text = "Label390"
+        Me.Label390.Text = "T. uscita"
         Me.Tempo_uscita = New System.Windows.Forms.ComboBox()
         Me.Tempo_uscita.Items.AddRange(New Object() {"5", "10", "15", "20", "30", "45", "60"})
         Me.Tempo_uscita.Location = New Point(70, 219)
@@ -509,7 +509,7 @@ Partial Class Form_Gsm
         Me.Label11.Name = "Label11"
         Me.Label11.Size = New Size(52, 20)
         Me.Label11.TabIndex = 0
-        Me.Label11.Text = "Label11"
+        Me.Label11.Text = "Pass. 1"
         Me.Password_1 = New System.Windows.Forms.TextBox()
         Me.Password_1.Location = New Point(64, 18)
         Me.Password_1.Name = "Password_1"
@@ -520,7 +520,7 @@ Partial Class Form_Gsm
         Me.Button_PW1_delete.Name = "Button_PW1_delete"
         Me.Button_PW1_delete.Size = New Size(125, 25)
         Me.Button_PW1_delete.TabIndex = 2
-        Me.Button_PW1_delete.Text = "Button_PW1_delete"
+        Me.Button_PW1_delete.Text = "Cancella"
         Me.Pass1_S1 = New System.Windows.Forms.CheckBox()
         Me.Pass1_S1.Location = New Point(6, 49)
         Me.Pass1_S1.Name = "Pass1_S1"
@@ -550,25 +550,25 @@ Partial Class Form_Gsm
         Me.Label_S1_1.Name = "Label_S1_1"
         Me.Label_S1_1.Size = New Size(90, 20)
         Me.Label_S1_1.TabIndex = 7
-        Me.Label_S1_1.Text = "Label_S1_1"
+        Me.Label_S1_1.Text = "Settore 1"
         Me.Label_S2_1 = New System.Windows.Forms.Label()
         Me.Label_S2_1.Location = New Point(102, 75)
         Me.Label_S2_1.Name = "Label_S2_1"
         Me.Label_S2_1.Size = New Size(90, 20)
         Me.Label_S2_1.TabIndex = 8
-        Me.Label_S2_1.Text = "Label_S2_1"
+        Me.Label_S2_1.Text = "Settore 2"
         Me.Label_S3_1 = New System.Windows.Forms.Label()
         Me.Label_S3_1.Location = New Point(198, 75)
         Me.Label_S3_1.Name = "Label_S3_1"
         Me.Label_S3_1.Size = New Size(90, 20)
         Me.Label_S3_1.TabIndex = 9
-        Me.Label_S3_1.Text = "Label_S3_1"
+        Me.Label_S3_1.Text = "Settore 3"
         Me.Label_S4_1 = New System.Windows.Forms.Label()
         Me.Label_S4_1.Location = New Point(294, 75)
         Me.Label_S4_1.Name = "Label_S4_1"
         Me.Label_S4_1.Size = New Size(90, 20)
         Me.Label_S4_1.TabIndex = 10
-        Me.Label_S4_1.Text = "Label_S4_1"
+        Me.Label_S4_1.Text = "Settore 4"
         Me.GroupBox_tas1.Controls.Add(Me.Label11)
         Me.GroupBox_tas1.Controls.Add(Me.Password_1)
         Me.GroupBox_tas1.Controls.Add(Me.Button_PW1_delete)
@@ -585,13 +585,13 @@ Partial Class Form_Gsm
         Me.Label329.Name = "Label329"
         Me.Label329.Size = New Size(58, 20)
         Me.Label329.TabIndex = 2
-        Me.Label329.Text = "Label329"
+        Me.Label329.Text = "Utenti"
         Me.Label310 = New System.Windows.Forms.Label()
         Me.Label310.Location = New Point(680, 32)
         Me.Label310.Name = "Label310"
         Me.Label310.Size = New Size(58, 20)
         Me.Label310.TabIndex = 3
-        Me.Label310.Text = "Label310"
+        Me.Label310.Text = "Utente 1"
         Me.TextUt1 = New System.Windows.Forms.TextBox()
         Me.TextUt1.Location = New Point(744, 32)
         Me.TextUt1.Name = "TextUt1"
@@ -602,13 +602,13 @@ Partial Class Form_Gsm
         Me.Button_Ass_badge_U1.Name = "Button_Ass_badge_U1"
         Me.Button_Ass_badge_U1.Size = New Size(138, 25)
         Me.Button_Ass_badge_U1.TabIndex = 5
-        Me.Button_Ass_badge_U1.Text = "Button_Ass_badge_U1"
+        Me.Button_Ass_badge_U1.Text = "Badge"
         Me.Label311 = New System.Windows.Forms.Label()
         Me.Label311.Location = New Point(680, 63)
         Me.Label311.Name = "Label311"
         Me.Label311.Size = New Size(58, 20)
         Me.Label311.TabIndex = 6
-        Me.Label311.Text = "Label311"
+        Me.Label311.Text = "Utente 2"
         Me.TextUt2 = New System.Windows.Forms.TextBox()
         Me.TextUt2.Location = New Point(744, 63)
         Me.TextUt2.Name = "TextUt2"
@@ -619,13 +619,13 @@ Partial Class Form_Gsm
         Me.Button_Ass_badge_U2.Name = "Button_Ass_badge_U2"
         Me.Button_Ass_badge_U2.Size = New Size(138, 25)
         Me.Button_Ass_badge_U2.TabIndex = 8
-        Me.Button_Ass_badge_U2.Text = "Button_Ass_badge_U2"
+        Me.Button_Ass_badge_U2.Text = "Badge"
         Me.Label312 = New System.Windows.Forms.Label()
         Me.Label312.Location = New Point(680, 94)
         Me.Label312.Name = "Label312"
         Me.Label312.Size = New Size(58, 20)
         Me.Label312.TabIndex = 9
-        Me.Label312.Text = "Label312"
+        Me.Label312.Text = "Utente 3"
         Me.TextUt3 = New System.Windows.Forms.TextBox()
         Me.TextUt3.Location = New Point(744, 94)
         Me.TextUt3.Name = "TextUt3"
@@ -636,13 +636,13 @@ Partial Class Form_Gsm
         Me.Button_Ass_badge_U3.Name = "Button_Ass_badge_U3"
         Me.Button_Ass_badge_U3.Size = New Size(138, 25)
         Me.Button_Ass_badge_U3.TabIndex = 11
-        Me.Button_Ass_badge_U3.Text = "Button_Ass_badge_U3"
+        Me.Button_Ass_badge_U3.Text = "Badge"
         Me.Label313 = New System.Windows.Forms.Label()
         Me.Label313.Location = New Point(680, 125)
         Me.Label313.Name = "Label313"
         Me.Label313.Size = New Size(58, 20)
         Me.Label313.TabIndex = 12
-        Me.Label313.Text = "Label313"
+        Me.Label313.Text = "Utente 4"
         Me.TextUt4 = New System.Windows.Forms.TextBox()
         Me.TextUt4.Location = New Point(744, 125)
         Me.TextUt4.Name = "TextUt4"
@@ -653,13 +653,13 @@ Partial Class Form_Gsm
         Me.Button_Ass_badge_U4.Name = "Button_Ass_badge_U4"
         Me.Button_Ass_badge_U4.Size = New Size(138, 25)
         Me.Button_Ass_badge_U4.TabIndex = 14
-        Me.Button_Ass_badge_U4.Text = "Button_Ass_badge_U4"
+        Me.Button_Ass_badge_U4.Text = "Badge"
         Me.Label314 = New System.Windows.Forms.Label()
         Me.Label314.Location = New Point(680, 156)
         Me.Label314.Name = "Label314"
         Me.Label314.Size = New Size(58, 20)
         Me.Label314.TabIndex = 15
-        Me.Label314.Text = "Label314"
+        Me.Label314.Text = "Utente 5"
         Me.TextUt5 = New System.Windows.Forms.TextBox()
         Me.TextUt5.Location = New Point(744, 156)
         Me.TextUt5.Name = "TextUt5"
@@ -670,13 +670,13 @@ Partial Class Form_Gsm
         Me.Button3.Name = "Button3"
         Me.Button3.Size = New Size(75, 25)
         Me.Button3.TabIndex = 17
-        Me.Button3.Text = "Button3"
+        Me.Button3.Text = "Badge"
         Me.Label315 = New System.Windows.Forms.Label()
         Me.Label315.Location = New Point(680, 187)
         Me.Label315.Name = "Label315"
         Me.Label315.Size = New Size(58, 20)
         Me.Label315.TabIndex = 18
-        Me.Label315.Text = "Label315"
+        Me.Label315.Text = "Utente 6"
         Me.TextUt6 = New System.Windows.Forms.TextBox()
         Me.TextUt6.Location = New Point(744, 187)
         Me.TextUt6.Name = "TextUt6"
@@ -687,13 +687,13 @@ Partial Class Form_Gsm
         Me.Button4.Name = "Button4"
         Me.Button4.Size = New Size(75, 25)
         Me.Button4.TabIndex = 20
-        Me.Button4.Text = "Button4"
+        Me.Button4.Text = "Badge"
         Me.Label316 = New System.Windows.Forms.Label()
         Me.Label316.Location = New Point(680, 218)
         Me.Label316.Name = "Label316"
         Me.Label316.Size = New Size(58, 20)
         Me.Label316.TabIndex = 21
-        Me.Label316.Text = "Label316"
+        Me.Label316.Text = "Utente 7"
         Me.TextUt7 = New System.Windows.Forms.TextBox()
         Me.TextUt7.Location = New Point(744, 218)
         Me.TextUt7.Name = "TextUt7"
@@ -704,13 +704,13 @@ Partial Class Form_Gsm
         Me.Button6.Name = "Button6"
         Me.Button6.Size = New Size(75, 25)
         Me.Button6.TabIndex = 23
-        Me.Button6.Text = "Button6"
+        Me.Button6.Text = "Badge"
         Me.Label325 = New System.Windows.Forms.Label()
         Me.Label325.Location = New Point(680, 249)
         Me.Label325.Name = "Label325"
         Me.Label325.Size = New Size(58, 20)
         Me.Label325.TabIndex = 24
-        Me.Label325.Text = "Label325"
+        Me.Label325.Text = "Utente 8"
         Me.TextUt8 = New System.Windows.Forms.TextBox()
         Me.TextUt8.Location = New Point(744, 249)
         Me.TextUt8.Name = "TextUt8"
@@ -721,7 +721,7 @@ Partial Class Form_Gsm
         Me.Button8.Name = "Button8"
         Me.Button8.Size = New Size(75, 25)
         Me.Button8.TabIndex = 26
-        Me.Button8.Text = "Button8"
+        Me.Button8.Text = "Badge"
         Me.GroupBox_tast2 = New System.Windows.Forms.GroupBox()
         Me.GroupBox_tast2.Location = New Point(6, 284)
         Me.GroupBox_tast2.Name = "GroupBox_tast2"
@@ -733,7 +733,7 @@ Partial Class Form_Gsm
         Me.Label36.Name = "Label36"
         Me.Label36.Size = New Size(52, 20)
         Me.Label36.TabIndex = 0
-        Me.Label36.Text = "Label36"
+        Me.Label36.Text = "Pass. 2"
         Me.Password_2 = New System.Windows.Forms.TextBox()
         Me.Password_2.Location = New Point(64, 18)
         Me.Password_2.Name = "Password_2"
@@ -744,7 +744,7 @@ Partial Class Form_Gsm
         Me.Button_PW2_delete.Name = "Button_PW2_delete"
         Me.Button_PW2_delete.Size = New Size(125, 25)
         Me.Button_PW2_delete.TabIndex = 2
-        Me.Button_PW2_delete.Text = "Button_PW2_delete"
+        Me.Button_PW2_delete.Text = "Cancella"
         Me.Pass2_S1 = New System.Windows.Forms.CheckBox()
         Me.Pass2_S1.Location = New Point(6, 49)
         Me.Pass2_S1.Name = "Pass2_S1"
@@ -774,25 +774,25 @@ Partial Class Form_Gsm
         Me.Label_S1_2.Name = "Label_S1_2"
         Me.Label_S1_2.Size = New Size(90, 20)
         Me.Label_S1_2.TabIndex = 7
-        Me.Label_S1_2.Text = "Label_S1_2"
+        Me.Label_S1_2.Text = "Settore 1"
         Me.Label_S2_2 = New System.Windows.Forms.Label()
         Me.Label_S2_2.Location = New Point(102, 75)
         Me.Label_S2_2.Name = "Label_S2_2"
         Me.Label_S2_2.Size = New Size(90, 20)
         Me.Label_S2_2.TabIndex = 8
-        Me.Label_S2_2.Text = "Label_S2_2"
+        Me.Label_S2_2.Text = "Settore 2"
         Me.Label_S3_2 = New System.Windows.Forms.Label()
         Me.Label_S3_2.Location = New Point(198, 75)
         Me.Label_S3_2.Name = "Label_S3_2"
         Me.Label_S3_2.Size = New Size(90, 20)
         Me.Label_S3_2.TabIndex = 9
-        Me.Label_S3_2.Text = "Label_S3_2"
+        Me.Label_S3_2.Text = "Settore 3"
         Me.Label_S4_2 = New System.Windows.Forms.Label()
         Me.Label_S4_2.Location = New Point(294, 75)
         Me.Label_S4_2.Name = "Label_S4_2"
         Me.Label_S4_2.Size = New Size(90, 20)
         Me.Label_S4_2.TabIndex = 10
-        Me.Label_S4_2.Text = "Label_S4_2"
+        Me.Label_S4_2.Text = "Settore 4"
         Me.GroupBox_tast2.Controls.Add(Me.Label36)
         Me.GroupBox_tast2.Controls.Add(Me.Password_2)
         Me.GroupBox_tast2.Controls.Add(Me.Button_PW2_delete)
@@ -815,7 +815,7 @@ Partial Class Form_Gsm
         Me.Label37.Name = "Label37"
         Me.Label37.Size = New Size(52, 20)
         Me.Label37.TabIndex = 0
-        Me.Label37.Text = "Label37"
+        Me.Label37.Text = "Pass. 3"
         Me.Password_3 = New System.Windows.Forms.TextBox()
         Me.Password_3.Location = New Point(64, 18)
         Me.Password_3.Name = "Password_3"
@@ -826,7 +826,7 @@ Partial Class Form_Gsm
         Me.Button_PW3_delete.Name = "Button_PW3_delete"
         Me.Button_PW3_delete.Size = New Size(125, 25)
         Me.Button_PW3_delete.TabIndex = 2
-        Me.Button_PW3_delete.Text = "Button_PW3_delete"
+        Me.Button_PW3_delete.Text = "Cancella"
         Me.Pass3_S1 = New System.Windows.Forms.CheckBox()
         Me.Pass3_S1.Location = New Point(6, 49)
         Me.Pass3_S1.Name = "Pass3_S1"
@@ -856,25 +856,25 @@ Partial Class Form_Gsm
         Me.Label_S1_3.Name = "Label_S1_3"
         Me.Label_S1_3.Size = New Size(90, 20)
         Me.Label_S1_3.TabIndex = 7
-        Me.Label_S1_3.Text = "Label_S1_3"
+        Me.Label_S1_3.Text = "Settore 1"
         Me.Label_S2_3 = New System.Windows.Forms.Label()
         Me.Label_S2_3.Location = New Point(102, 75)
         Me.Label_S2_3.Name = "Label_S2_3"
         Me.Label_S2_3.Size = New Size(90, 20)
         Me.Label_S2_3.TabIndex = 8
-        Me.Label_S2_3.Text = "Label_S2_3"
+        Me.Label_S2_3.Text = "Settore 2"
         Me.Label_S3_3 = New System.Windows.Forms.Label()
         Me.Label_S3_3.Location = New Point(198, 75)
         Me.Label_S3_3.Name = "Label_S3_3"
         Me.Label_S3_3.Size = New Size(90, 20)
         Me.Label_S3_3.TabIndex = 9
-        Me.Label_S3_3.Text = "Label_S3_3"
+        Me.Label_S3_3.Text = "Settore 3"
         Me.Label_S4_3 = New System.Windows.Forms.Label()
         Me.Label_S4_3.Location = New Point(294, 75)
         Me.Label_S4_3.Name = "Label_S4_3"
         Me.Label_S4_3.Size = New Size(90, 20)
         Me.Label_S4_3.TabIndex = 10
-        Me.Label_S4_3.Text = "Label_S4_3"
+        Me.Label_S4_3.Text = "Settore 4"
         Me.GroupBox_tast3.Controls.Add(Me.Label37)
         Me.GroupBox_tast3.Controls.Add(Me.Password_3)
         Me.GroupBox_tast3.Controls.Add(Me.Button_PW3_delete)
@@ -897,7 +897,7 @@ Partial Class Form_Gsm
         Me.Label48.Name = "Label48"
         Me.Label48.Size = New Size(52, 20)
         Me.Label48.TabIndex = 0
-        Me.Label48.Text = "Label48"
+        Me.Label48.Text = "Pass. 4"
         Me.Password_4 = New System.Windows.Forms.TextBox()
         Me.Password_4.Location = New Point(64, 18)
         Me.Password_4.Name = "Password_4"
@@ -908,7 +908,7 @@ Partial Class Form_Gsm
         Me.Button_PW4_delete.Name = "Button_PW4_delete"
         Me.Button_PW4_delete.Size = New Size(125, 25)
         Me.Button_PW4_delete.TabIndex = 2
-        Me.Button_PW4_delete.Text = "Button_PW4_delete"
+        Me.Button_PW4_delete.Text = "Cancella"
         Me.Pass4_S1 = New System.Windows.Forms.CheckBox()
         Me.Pass4_S1.Location = New Point(6, 49)
         Me.Pass4_S1.Name = "Pass4_S1"
@@ -938,25 +938,25 @@ Partial Class Form_Gsm
         Me.Label_S1_4.Name = "Label_S1_4"
         Me.Label_S1_4.Size = New Size(90, 20)
         Me.Label_S1_4.TabIndex = 7
-        Me.Label_S1_4.Text = "Label_S1_4"
+        Me.Label_S1_4.Text = "Settore 1"
         Me.Label_S2_4 = New System.Windows.Forms.Label()
         Me.Label_S2_4.Location = New Point(102, 75)
         Me.Label_S2_4.Name = "Label_S2_4"
         Me.Label_S2_4.Size = New Size(90, 20)
         Me.Label_S2_4.TabIndex = 8
-        Me.Label_S2_4.Text = "Label_S2_4"
+        Me.Label_S2_4.Text = "Settore 2"
         Me.Label_S3_4 = New System.Windows.Forms.Label()
         Me.Label_S3_4.Location = New Point(198, 75)
         Me.Label_S3_4.Name = "Label_S3_4"
         Me.Label_S3_4.Size = New Size(90, 20)
         Me.Label_S3_4.TabIndex = 9
-        Me.Label_S3_4.Text = "Label_S3_4"
+        Me.Label_S3_4.Text = "Settore 3"
         Me.Label_S4_4 = New System.Windows.Forms.Label()
         Me.Label_S4_4.Location = New Point(294, 75)
         Me.Label_S4_4.Name = "Label_S4_4"
         Me.Label_S4_4.Size = New Size(90, 20)
         Me.Label_S4_4.TabIndex = 10
-        Me.Label_S4_4.Text = "Label_S4_4"
+        Me.Label_S4_4.Text = "Settore 4"
         Me.GroupBox_tast4.Controls.Add(Me.Label48)
         Me.GroupBox_tast4.Controls.Add(Me.Password_4)
         Me.GroupBox_tast4.Controls.Add(Me.Button_PW4_delete)
@@ -998,6 +998,13 @@ Partial Class Form_Gsm
         Me.TabPage6.Controls.Add(Me.GroupBox_tast2)
         Me.TabPage6.Controls.Add(Me.GroupBox_tast3)
         Me.TabPage6.Controls.Add(Me.GroupBox_tast4)
+        Me.Button_Pass_Azioni = New System.Windows.Forms.Button()
+        Me.Button_Pass_Azioni.Location = New Point(284, 113)
+        Me.Button_Pass_Azioni.Name = "Button_Pass_Azioni"
+        Me.Button_Pass_Azioni.Size = New Size(200, 25)
+        Me.Button_Pass_Azioni.TabIndex = 30
+        Me.Button_Pass_Azioni.Text = "Invia password e settori"
+        Me.TabPage6.Controls.Add(Me.Button_Pass_Azioni)
     End Sub
 
 End Class
