@@ -433,7 +433,7 @@ Errore:
         ' assignment would raise this event again.
         RemoveHandler Lista_Comandi.CellValueChanged, AddressOf Lista_Comandi_CellValueChanged
         If Lista_Comandi.Columns(e.ColumnIndex).Name = "Descrizione" Then
-            If IsDBNull(Lista_Comandi.Rows(e.RowIndex).Cells("Descrizione").Value) Then
+            If IsDBNull(Lista_Comandi.Rows(e.RowIndex).Cells("Descrizione").Value) OrElse Lista_Comandi.Rows(e.RowIndex).Cells("Descrizione").Value = "" Then
                 ' A cleared label is restored to the text saved in CurrentCellChanged.
                 Lista_Comandi.Rows(e.RowIndex).Cells("Descrizione").Value = Intestazione_passa
             Else

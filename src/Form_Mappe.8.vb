@@ -111,7 +111,7 @@ Err:
         Barra_icone.Value = 0
         Barra_icone.Visible = True
 
-        Progressivo_Attuatore = CInt(PerifericheTableAdapter.PerifericaUltima(id_nodo_attivo) + 1)
+        Progressivo_Attuatore = CInt(PerifericheTableAdapter.PerifericaUltimoNumero(id_nodo_attivo) + 1)
 
         ' indirizzo is a Byte, so going past 255 raises an error. The handler then stops the
         ' insert, and the rows already saved remain.
@@ -235,7 +235,7 @@ Err:
                 'Inserimento aggiornamento Della barra di progresso
                 Call Aggiorna_Barra(Barra_icone, 0, 100, num_periferica, Indirizzi_impiegati)
             Next
-            Progressivo_Attuatore = Progressivo_Attuatore + 1
+            Progressivo_Attuatore = indirizzo
         Next
         Verifica_aggi_NODO()
         modifica_database = True

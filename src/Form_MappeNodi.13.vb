@@ -507,6 +507,7 @@ err_:
         ' shows it, and nothing is saved.
         R1 = Me.DatiDataSet.Nodo.FindByID_Nodo(id_prog)
         R1.Item("Descrizione") = Nodo_etichetta.Text
+        R1.Item("Tipo_Nodo") = Classe_Nodo_Tipo.Text
         R1.Item("Allarme_1") = All_Text1.Text
         R1.Item("Allarme_2") = All_Text2.Text
         R1.Item("Allarme_3") = All_Text3.Text

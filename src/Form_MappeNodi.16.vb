@@ -53,10 +53,12 @@ Partial Public Class Form_MappeNodi
             Next i
 
             ' The icon columns are added after binding, so they are unbound and hold no data from
-            ' the table.
-            Lista_Periferiche_Sinottico.Columns.Add(Icona_classe)
-            Lista_Periferiche_Sinottico.Columns.Add(Icona_tipo_password)
-            Lista_Periferiche_Sinottico.Columns.Add(icona_badge)
+            ' the table. They stay through a new binding, so they are added once.
+            If Not Lista_Periferiche_Sinottico.Columns.Contains("Classe_imag") Then
+                Lista_Periferiche_Sinottico.Columns.Add(Icona_classe)
+                Lista_Periferiche_Sinottico.Columns.Add(Icona_tipo_password)
+                Lista_Periferiche_Sinottico.Columns.Add(icona_badge)
+            End If
 
             ' Every column named here and below must exist in the table passed in. A missing name
             ' makes Columns(name) return Nothing, and the error handler then shows the message and

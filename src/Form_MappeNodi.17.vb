@@ -578,7 +578,7 @@ fine_lettura_allarmi:
 
                 Next azione
 
-                Label_sinottico.Text = "Lista SINOTTICO dal - NODO " & Format(Nodo_selezionato)
+                Label_sinottico.Text = "Lista SINOTTICO dal - NODO " & Format(App_nodo)
                 Call Carica_lista_sinottico(Tab_Azioni_temporanee)
 
 

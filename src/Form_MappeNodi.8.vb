@@ -184,15 +184,14 @@ Errore:
             Button_test_nodi.Text = "Test OFF"
         End If
 
-        ' An unknown tipo sends nothing. Master and WebServer reads both use address 250, while
-        ' writes use 250 for Master and 252 for WebServer.
+        ' An unknown tipo sends nothing. Reads and writes use 250 for Master and 252 for WebServer.
         Select Case tipo
             Case "Master-Leggi-Sinottico" : Leggi_dati_sinottico("Master-Master", App_N, 250, Serial_temp(1))
-            Case "WebServer-Leggi-Sinottico" : Leggi_dati_sinottico("Master-Master", App_N, 250, Serial_temp(1))
+            Case "WebServer-Leggi-Sinottico" : Leggi_dati_sinottico("Master-Master", App_N, 252, Serial_temp(1))
             Case "Master-Leggi-Set" : Leggi_set_parametri_master(250, Serial_temp(1))
-            Case "WebServer-Leggi-Set" : Leggi_set_parametri_master(250, Serial_temp(1))
+            Case "WebServer-Leggi-Set" : Leggi_set_parametri_master(252, Serial_temp(1))
             Case "Master-Leggi-Scenari" : Leggi_set_scenari("Master-Master", App_N, 250, Serial_temp(1))
-            Case "WebServer-Leggi-Scenari" : Leggi_set_scenari("Master-Master", App_N, 250, Serial_temp(1))
+            Case "WebServer-Leggi-Scenari" : Leggi_set_scenari("Master-Master", App_N, 252, Serial_temp(1))
 
 
             Case "M/Nodo-Leggi-Sinottico" : Leggi_dati_sinottico("Master-Nodo", App_N, 250, Serial_temp(1))

@@ -411,7 +411,7 @@ Errore:
 
         Lista_Scenari = ScenariTableAdapter.GetData
 
-        ' "TUTTI" refreshes rows 0..38. "SINGOLO" refreshes the current row and the next one. Any
+        ' "TUTTI" refreshes rows 0..38. "SINGOLO" refreshes the current row. Any
         ' other value leaves x and ix at 0, so only row 0 is refreshed.
         If Aggiorna = "TUTTI" Then
             x = 0
@@ -419,7 +419,7 @@ Errore:
         End If
         If Aggiorna = "SINGOLO" Then
             x = Contatore_scenario
-            ix = Contatore_scenario + 1
+            ix = Contatore_scenario
         End If
 
         ' Builds the control lists in the same order the grid numbers them (k + kkk * 13), so list

@@ -70,7 +70,6 @@ Err_:
         If modifica_database Then
             Form_MappeNodi.Button_Esporta_file.Enabled = True
         End If
-        Me.Dispose()
         If stati_off_line Then
             Form_MappeNodi.Label_ID_nodo.Text = "---"
             ' Images are read from Resources under the current working directory, which may differ
@@ -84,6 +83,7 @@ Err_:
             Form_MappeNodi.Immagine_nodo.Image = Image.FromFile(IO.Directory.GetCurrentDirectory & "/Resources/connessione.gif")
         End If
         Me.Close()
+        Me.Dispose()
 Uscita:
         Exit Sub
 Credenziali_err:

@@ -6,6 +6,10 @@ Public Class Famiglia
         Return Nothing
     End Function
 
+    ''' <summary>A line typed on the stand-in's standard input; a family that takes none ignores it.</summary>
+    Public Overridable Sub Comando(riga As String)
+    End Sub
+
     Public Shared Function Crea(tipo As String) As Famiglia
         Select Case tipo
             Case "ND" : Return New Nodo

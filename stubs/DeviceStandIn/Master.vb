@@ -6,6 +6,7 @@ Public Class Master
 
     Private ReadOnly lan As Boolean
     Private ReadOnly proprio As New Scheda ' the master's own memory
+    Private ReadOnly web As New Scheda ' the WebServer's own memory (frames to FC)
     Private ReadOnly storico As Byte() = Enumerable.Repeat(CByte(&HFF), 125 * 64).ToArray()
     Private ReadOnly orologio(6) As Byte
     Private ReadOnly nodi As New Dictionary(Of Integer, Scheda)
@@ -27,17 +28,17 @@ Public Class Master
 
     ''' <summary>The reply to master frame f, Nothing for none (a node that is not there, a command it does not know).</summary>
     Private Function Esegui(f As Byte()) As Byte()
-        Dim indirizzo = If(f.Length > 5, f(4) * 256 + f(5), 0)
+        Dim indirizzo = If(f.Length > 5, f(4) * 256 + f(5), 0), memoria = If(f(2) = &HFC, web, proprio)
         Select Case f(3)
-            Case &H55 : Return Risposta(67, 2, proprio.Leggi(indirizzo, 64))
-            Case &H50 : proprio.Scrivi(indirizzo, f, 6, f.Length - 6) : Return Risposta(3)
+            Case &H55 : Return Risposta(67, 2, memoria.Leggi(indirizzo, 64))
+            Case &H50 : memoria.Scrivi(indirizzo, f, 6, f.Length - 6) : Return Risposta(3)
             Case &H64, &H69 ' clock [sec?, min, hour, weekday, day, month, year]
                 If f(3) = &H69 Then Array.Copy(f, 4, orologio, 0, 7)
                 Return Risposta(11, 3, orologio)
             Case &H7D, &H96 : Return Risposta(If(f(3) = &H7D, 10, 3)) ' clock taken, scenario run
             Case &H46 ' node states, block f(4) of 50
                 If f(4) = 4 Then Allarmi()
-                Return Risposta(53, 2, Enumerable.Range(f(4) * 50, 50).Select(Function(n) Nodo(n).Uscite))
+                Return Risposta(53, 2, Enumerable.Range(f(4) * 50, 50).Select(Function(n) Nodo(n).StatoBus))
             Case &H4B : Return Risposta(67, 2, storico.Skip(f(4) * 64).Take(64)) ' log page f(4)
         End Select
         If f(4) <> 251 AndAlso Nodo(f(4)) Is Nothing Then Return Nothing
@@ -82,10 +83,25 @@ Public Class Master
         End If
     End Sub
 
-    ''' <summary>After a poll, the 12-byte frame [FA,0C,status,node,...,inputs in use @10] of each node not at rest.</summary>
+    ''' <summary>After a poll, the 12-byte frame of each node not at rest.</summary>
     Private Sub Allarmi()
-        Dim frames = nodi.Where(Function(n) n.Value.Uscite <> 0).SelectMany(Function(n) Risposta(12, 2, {n.Value.Uscite, CByte(n.Key), 0, 0, 0, 0, 0, 0, CByte(n.Value.Esegui({0, 0, &HA})(0) And &HF)})).ToArray()
+        Dim frames = nodi.Where(Function(n) n.Value.StatoBus <> 0).SelectMany(Function(n) Trama(n.Key)).ToArray()
         If frames.Length > 0 Then Poi(frames, 1000)
+    End Sub
+
+    ''' <summary>Node n's unsolicited frame [FA,0C,status,node,...,inputs in use @10].</summary>
+    Private Function Trama(n As Integer) As Byte()
+        Return Risposta(12, 2, {Nodo(n).StatoBus, CByte(n), 0, 0, 0, 0, 0, 0, CByte(Nodo(n).Esegui({0, 0, &HA})(0) And &HF)})
+    End Function
+
+    ''' <summary>"allarme N I" trips input I (1-4) of node N, "ripristino N I" restores it; the master sends the node's frame at once.</summary>
+    Public Overrides Sub Comando(riga As String)
+        Dim p = riga.Split({" "c}, StringSplitOptions.RemoveEmptyEntries)
+        If p.Length <> 3 OrElse Nodo(CInt(p(1))) Is Nothing Then Return
+        Dim n = Nodo(CInt(p(1))), m = CByte(1 << (CInt(p(2)) - 1))
+        If p(0) = "allarme" Then n.Allarmi = n.Allarmi Or m
+        If p(0) = "ripristino" Then n.Allarmi = n.Allarmi And Not m
+        Poi(Trama(CInt(p(1))), 0)
     End Sub
 
 End Class

@@ -18,7 +18,7 @@ Public Class Nodo
 End Class
 
 ''' <summary>One node: its 64 KB memory (blank = FF; peripheral slot s at 400h + 64s, type in slot byte 56, group base in 57),
-''' its clock, its two relays (bits 0-1 of its bus status) and the alarm units on it.</summary>
+''' its clock, its two relays (bits 0-1 of its bus status), its four inputs (bits 2-5) and the alarm units on it.</summary>
 Public Class Scheda
 
     Private Const Nome = &H200, Ingressi = &H210, Slot0 = &H400
@@ -26,6 +26,12 @@ Public Class Scheda
     Private ReadOnly orologio(7) As Byte
     Private ReadOnly centrali As New Dictionary(Of Integer, Byte())
     Public Uscite As Byte
+    Public Allarmi As Byte ' inputs tripped, input 1 = bit 0
+
+    ''' <summary>The node's bus status: relays in bits 0-1, inputs tripped in bits 2-5.</summary>
+    Public Function StatoBus() As Byte
+        Return Uscite Or CByte(Allarmi << 2)
+    End Function
 
     ''' <summary>The data of the reply to node frame f (what goes between length and XOR), Nothing for no reply.</summary>
     Public Function Esegui(f As Byte()) As Byte()

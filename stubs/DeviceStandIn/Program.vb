@@ -1,7 +1,8 @@
 ' Stand-in for one hardware device of the program, by its DeviceID type code (ND, MS, GS, AL, CG, PB, MG, PR; LAN = Master Lan).
 ' mono DeviceStandIn.exe TYPE COMn: serves a pty ./COMn (made with socat) and writes ./COMn.wmi for the WMI stand-in.
 ' mono DeviceStandIn.exe TYPE HOST:PORT: connects to the program's TCP listener ("TCP - App Remoto").
-' Prints "ready" once the link is up; stops (and removes COMn) when its standard input closes.
+' Prints "ready" once the link is up; stops (and removes COMn) when its standard input closes. Each line of its standard
+' input goes to the device (the master takes "allarme N I" and "ripristino N I": see Master.Comando).
 ' Logs each frame it answers ("< 01 04 0A 0F") and each reply ("> 01 04 0A 0F") to ./COMn.log (tcp.log for TCP).
 Imports System.IO
 Imports System.Net.Sockets
@@ -32,7 +33,11 @@ Module Program
         Dim servizio As New Thread(Sub() Servi(dispositivo, ingresso, uscita)) With {.IsBackground = True}
         servizio.Start()
         Console.WriteLine("ready")
-        Console.In.ReadToEnd()
+        Dim riga = Console.ReadLine()
+        Do While riga IsNot Nothing
+            dispositivo.Comando(riga)
+            riga = Console.ReadLine()
+        Loop
         If socat IsNot Nothing Then
             File.Delete(porta & ".wmi")
             uscita.Close()
