@@ -147,10 +147,11 @@ Public Class MappeTests
         f.TabControl_SET.SelectedTab = f.TabPage2
         Attendi(100)
         f.Nodo_etichetta.Text = "Cucina"
+        Scegli(f.Classe_Nodo_Tipo, 1) ' Tecnico
         f.All_Text1.Text = "Fumo"
         Clic(f.All_Button1)
         Clic(f.Button_salva_set)
-        Assert.Equal("Cucina|Fumo|True|Out 1", Campi(New NodoTableAdapter().GetData()(0), "Descrizione", "Allarme_1", "A_In1", "Out_1"))
+        Assert.Equal("Cucina|Tecnico|Fumo|True|Out 1", Campi(New NodoTableAdapter().GetData()(0), "Descrizione", "Tipo_Nodo", "Allarme_1", "A_In1", "Out_1"))
         Assert.Equal("Cucina", f.Controls("Etichetta_nodo1").Text)
     End Sub
 
@@ -177,9 +178,9 @@ Public Class MappeTests
         Clic(f.Button_Nuovo_Nodo)
         Dim m = Mappa(1)
         Inserisci(m, "REL-02", "2")
-        ' One row per address: two relays and two inputs for each module, the modules numbered by Attuatore.
+        ' One row per address: two relays and two inputs for each module, Attuatore = the module's first address.
         Assert.Equal({"REL-02|1|REL-02CH-1|1", "REL-02|2|REL-02CH-2|1", "REL-02-I1|3|REL-02-I1CH-3|1", "REL-02-I2|4|REL-02-I2CH-4|1",
-                      "REL-02|5|REL-02CH-1|2", "REL-02|6|REL-02CH-2|2", "REL-02-I1|7|REL-02-I1CH-3|2", "REL-02-I2|8|REL-02-I2CH-4|2"},
+                      "REL-02|5|REL-02CH-1|5", "REL-02|6|REL-02CH-2|5", "REL-02-I1|7|REL-02-I1CH-3|5", "REL-02-I2|8|REL-02-I2CH-4|5"},
                      Righe(Periferiche(1), "Tipo", "Numero", "Descrizione", "Attuatore").Where(Function(r) r.StartsWith("REL-02")))
 
         Clic(m.Button_elenco)
@@ -189,8 +190,10 @@ Public Class MappeTests
         m.Lista_Comandi.BeginEdit(True)
         m.Lista_Comandi.EditingControl.Text = "Luce sala da pranzo"
         m.Lista_Comandi.EndEdit()
+        ScriviCella(m.Lista_Comandi, m.Lista_Comandi.Rows.Cast(Of DataGridViewRow)().First(Function(r) CInt(r.Cells("Numero").Value) = 2).Index, "Descrizione", "")
         Clic(m.Button_salva_etichette)
         Assert.Equal("Luce sala da pra", Periferiche(1).Select("Numero = 1")(0)("Descrizione")) ' 16 characters at most
+        Assert.Equal("REL-02CH-2", Periferiche(1).Select("Numero = 2")(0)("Descrizione")) ' an emptied name keeps the old one
         Clic(m.Chiudi_elenco_perif)
 
         Premi(m, 1, 5)
@@ -325,6 +328,36 @@ Public Class MappeTests
                      Campi(scenario, "Numero", "Tipo", "Descrizione", "Sede", "Set1", "Set2", "Set3", "Set4", "Set5", "Set6", "Set7", "Time", "Web", "Password", "Abilita_Badge"))
         Assert.Equal("07:30", CDate(scenario("Orario")).ToString("HH:mm"))
         Assert.Equal({"1|251|RL ON|" & scenario("ID_Scenari")}, Righe(New Elenco_ScenariTableAdapter().GetData(), "Nodo", "Periferica", "Dato_H", "ID_Scenario"))
+    End Sub
+
+    <Fact>
+    Public Sub Uscito_da_Form_Scenari_il_menu_e_la_mappa_rispondono_e_Scenari_rilegge_Dati_mdb()
+        Using menu As New Form_Menu()
+            menu.Show()
+            Clic(menu.Controllo)
+            Scenari(Sub(s) Sql("UPDATE Scenari SET Tipo='Luce', Descrizione='Notte', Sede=1 WHERE Numero=1"))
+            Dim abilitata = Function(x As Form) CBool(GetType(Form).Assembly.GetType("System.Windows.Forms.XplatUI").GetMethod("IsEnabled", Reflection.BindingFlags.Static Or Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Public).Invoke(Nothing, {x.Handle}))
+            Assert.Equal({True, True}, {abilitata(menu), abilitata(f)})
+        End Using
+        Dim etichetta = ""
+        Scenari(Sub(s) etichetta = s.Controls("Label_Etichetta1").Text)
+        Assert.Equal("Notte", etichetta)
+    End Sub
+
+    <Fact>
+    Public Sub Lo_scenario_39_si_salva()
+        Clic(f.Button_Nuovo_Nodo)
+        Dim etichetta = ""
+        Scenari(Sub(s)
+                    Clic(s.Controls("Button_lista39"))
+                    s.ComboBox_tipo_scenario.SelectedIndex = 3
+                    s.Etichetta_Scenario.Text = "Cantina"
+                    Clic(s.ButtonSalva_scenario)
+                    etichetta = s.Controls("Label_Etichetta39").Text
+                End Sub)
+        Assert.Equal("39|Luce|Cantina", Campi(New ScenariTableAdapter().GetData()(38), "Numero", "Tipo", "Descrizione"))
+        Assert.Equal("Cantina", etichetta)
+        Assert.Empty(Messaggi)
     End Sub
 
     ''' <summary>The project's rows that a DOMOCONTROL file carries, by number rather than by ID (IDs, map positions, empty classes and the date part of times are not carried).</summary>

@@ -7,7 +7,7 @@ Public Class Famiglia
     End Function
 
     ''' <summary>A line typed on the stand-in's standard input; a family that takes none ignores it.</summary>
-    Public Overridable Sub Comando(riga As String)
+    Public Overridable Sub Digitato(riga As String)
     End Sub
 
     Public Shared Function Crea(tipo As String) As Famiglia
