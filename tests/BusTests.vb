@@ -214,6 +214,8 @@ Public Class BusTests
         Parametri(f, f.TabPage4)
         Esegui(f.seriale_setup, Sub() f.Invia_Dati.PerformClick())
         f.Ricevi_Dati.PerformClick()
+        f.Ricevi_Dati.PerformClick() ' a second read into the grid
+        Assert.DoesNotContain(Messaggi, Function(m) m.Contains("Numero_Profilo"))
         Assert.Equal({"Proflo ID 1", "Lunedi", "Martedi"}, Griglia(f.Lista_profili_orari, "Numero_Profilo").Take(3))
         Assert.Equal({"", "00:00", "00:00"}, Griglia(f.Lista_profili_orari, "Entrata1").Take(3))
         Assert.Equal({"", "23:59", "23:59"}, Griglia(f.Lista_profili_orari, "Uscita2").Take(3))
@@ -265,6 +267,8 @@ Public Class BusTests
         Assert.Subset(sinottico().ToHashSet(), New HashSet(Of String) From {"Out 1/1/251/Luce", "Nodo - 1///Azioni-Scen", "Allarme 4///Azioni-Scen"})
         Scegli(f.Ricevi_Dati, f.Nodi_Abilitati_rx, 2)
         Assert.Equal({"Out 1/1/251/Luce"}, sinottico())
+        Assert.Equal("Lista SINOTTICO dal - NODO 1", f.Label_sinottico.Text)
+        Assert.Equal(3, f.Lista_Periferiche_Sinottico.Columns.Cast(Of DataGridViewColumn).Count(Function(c) c.Name.EndsWith("_imag"))) ' the icon columns, once after two reads
 
         f.TabControl_SET.SelectedTab = f.TabPage5
         Scegli(f.Invia_Dati, f.Nodi_Abilitati_tx, 0)
@@ -364,6 +368,13 @@ Public Class BusTests
         Assert.Equal({1, 0}, {Stato_Nodi(1), Stato_Nodi(2)}) ' relay 1 of node 1 on, node 2 at rest
         Assert.Contains("> FA 0C 01 01 00 00 00 00 00 00 0F 00", File.ReadAllLines("COM7.log"))
         Assert.Equal(5, Ricevuti("COM7").Count(Function(r) r.StartsWith("FD 05 FA 46")))
+        dispositivo.StandardInput.WriteLine("allarme 1 2") ' input 2 of node 1 trips
+        Attendi(3000, Function() f.Panel_allarmi.BackColor = Drawing.Color.Blue)
+        Assert.Equal({"Nodo - 1", "Allarme 2"}, {f.Testo_allarme_nodo.Text, f.Testo_allarme_tipo.Text})
+        dispositivo.StandardInput.WriteLine("ripristino 1 2")
+        Attendi(3000, Function() f.Panel_allarmi.BackColor = Drawing.Color.Gainsboro)
+        Assert.Equal(Drawing.Color.Gainsboro, f.Panel_allarmi.BackColor)
+        f.Master_sede_1.PerformClick() ' the site's panel again, to stop the test
         f.Button_test_nodi.PerformClick()
     End Sub
 
@@ -463,7 +474,7 @@ Public Class BusTests
         Scegli(f.Invia_Dati, f.Nodi_Abilitati_tx, 1)
         Scegli(f.Ricevi_Dati, f.Nodi_Abilitati_rx, 1)
         Assert.Contains(CType(f.Lista_Set_Master.DataSource, DataTable).Rows.Cast(Of DataRow), Function(r) r.ItemArray.Contains("Porta 587"))
-        Assert.Equal(24, File.ReadAllLines("COM7.log").Count(Function(l) l.StartsWith("> FD ") AndAlso l.EndsWith(" 00"))) ' each frame to FC echoed first
+        Assert.Equal(48, File.ReadAllLines("COM7.log").Count(Function(l) l.StartsWith("> FD ") AndAlso l.EndsWith(" 00"))) ' each frame to FC, written and read, echoed first
     End Sub
 
 End Class
