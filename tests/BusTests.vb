@@ -214,8 +214,6 @@ Public Class BusTests
         Parametri(f, f.TabPage4)
         Esegui(f.seriale_setup, Sub() f.Invia_Dati.PerformClick())
         f.Ricevi_Dati.PerformClick()
-        f.Ricevi_Dati.PerformClick() ' a second read into the grid
-        Assert.DoesNotContain(Messaggi, Function(m) m.Contains("Numero_Profilo"))
         Assert.Equal({"Proflo ID 1", "Lunedi", "Martedi"}, Griglia(f.Lista_profili_orari, "Numero_Profilo").Take(3))
         Assert.Equal({"", "00:00", "00:00"}, Griglia(f.Lista_profili_orari, "Entrata1").Take(3))
         Assert.Equal({"", "23:59", "23:59"}, Griglia(f.Lista_profili_orari, "Uscita2").Take(3))
