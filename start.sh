@@ -9,6 +9,8 @@ dotnet build "$root/stubs/PublicIP/PublicIP.vbproj" -nologo -v q
 ip="$root/stubs/PublicIP/bin/Debug/net48/PublicIP.exe"
 mkdir -p "$root/stubs/winmm/bin" && cc -shared -fPIC -o "$root/stubs/winmm/bin/libwinmm-standin.so" "$root/stubs/winmm/winmm.c"
 cd "$root/src/bin/Debug/net48"
+# The voice-message folder that the program's Windows installation holds (C:\SwCyvirix\... is read from here).
+mkdir -p "C:/SwCyvirix/Domotecnico/Messaggi"
 export MONO_IOMAP=all
 [ -n "$DISPLAY" ] || exec xvfb-run -a -s "-screen 0 1600x1000x24" "$root/stubs/mono-serial.sh" mono "$ip" mono WelneRen.exe
 exec "$root/stubs/mono-serial.sh" mono "$ip" mono WelneRen.exe

@@ -363,10 +363,6 @@ Namespace DatiDataSetTableAdapters
             Return Me.Query("SELECT *" & SulBus & " ORDER BY Numero, ID_Periferiche", Nodo)
         End Function
 
-        Public Overridable Function PerifericaUltima(ByVal Nodo As Object) As Object
-            Return Scalar("SELECT MAX(Attuatore) FROM Periferiche WHERE Nodo = ?", Nodo)
-        End Function
-
         Public Overridable Function PerifericaUltimoNumero(ByVal Nodo As Object) As Object
             Return Scalar("SELECT MAX(Numero)" & SulBus, Nodo)
         End Function

@@ -112,7 +112,6 @@ Public Class DataLayerTests
         ' Bus numbering leaves out the node's own inputs (0) and relays (251, 252).
         Assert.Equal(3, CInt(periferiche.PerifericaUltimoNumero(idNodo)))
         Assert.Equal(3, CInt(periferiche.Periferiche_Presenti_N_Totale(idNodo)))
-        Assert.Equal(2, CInt(periferiche.PerifericaUltima(idNodo)))
         Assert.Equal({1, 2, 3}, periferiche.PeriferichesulBusNodo(idNodo).Select(Function(r) CInt(r.Numero)))
         Assert.Equal(1, CInt(periferiche.PerifericaUltimoNumero(0) + 1))
         Assert.Equal(ds.Periferiche.Max(Function(r) r.ID_Periferiche), CInt(periferiche.Periferiche_Max_ID()))
