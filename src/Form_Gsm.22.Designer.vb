@@ -218,7 +218,7 @@ Partial Class Form_Gsm
         Me.GroupBox_memoria.Name = "GroupBox_memoria"
         Me.GroupBox_memoria.Size = New Size(471, 49)
         Me.GroupBox_memoria.TabIndex = 0
-        Me.GroupBox_memoria.Text = "GroupBox_memoria"
+        Me.GroupBox_memoria.Text = "Memoria modulo"
         Me.Leggi_Profilo = New System.Windows.Forms.Button()
         Me.Leggi_Profilo.Location = New Point(6, 18)
         Me.Leggi_Profilo.Name = "Leggi_Profilo"

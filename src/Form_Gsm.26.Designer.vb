@@ -411,7 +411,7 @@ Partial Class Form_Gsm
         Me.GroupBox_terminale.Name = "GroupBox_terminale"
         Me.GroupBox_terminale.Size = New Size(432, 336)
         Me.GroupBox_terminale.TabIndex = 17
-        Me.GroupBox_terminale.Text = "GroupBox_terminale"
+        Me.GroupBox_terminale.Text = "Modulo GSM"
         Me.Label8 = New System.Windows.Forms.Label()
         Me.Label8.Location = New Point(6, 18)
         Me.Label8.Name = "Label8"
@@ -558,7 +558,7 @@ Partial Class Form_Gsm
         Me.GroupBox_ID.Name = "GroupBox_ID"
         Me.GroupBox_ID.Size = New Size(399, 163)
         Me.GroupBox_ID.TabIndex = 18
-        Me.GroupBox_ID.Text = "GroupBox_ID"
+        Me.GroupBox_ID.Text = "ID e numero di serie"
         Me.Label56 = New System.Windows.Forms.Label()
         Me.Label56.Location = New Point(6, 18)
         Me.Label56.Name = "Label56"
@@ -971,7 +971,7 @@ Partial Class Form_Gsm
         Me.GroupBox_ingressi.Name = "GroupBox_ingressi"
         Me.GroupBox_ingressi.Size = New Size(737, 304)
         Me.GroupBox_ingressi.TabIndex = 12
-        Me.GroupBox_ingressi.Text = "GroupBox_ingressi"
+        Me.GroupBox_ingressi.Text = "Ingressi"
         Me.PictureBox14 = New System.Windows.Forms.PictureBox()
         Me.PictureBox14.Location = New Point(6, 18)
         Me.PictureBox14.Name = "PictureBox14"
@@ -1533,7 +1533,7 @@ Partial Class Form_Gsm
         Me.GroupBox_uscite.Name = "GroupBox_uscite"
         Me.GroupBox_uscite.Size = New Size(250, 106)
         Me.GroupBox_uscite.TabIndex = 13
-        Me.GroupBox_uscite.Text = "GroupBox_uscite"
+        Me.GroupBox_uscite.Text = "Uscite"
         Me.Attiva_Uscita_1 = New System.Windows.Forms.Button()
         Me.Attiva_Uscita_1.Location = New Point(6, 18)
         Me.Attiva_Uscita_1.Name = "Attiva_Uscita_1"
@@ -1574,7 +1574,7 @@ Partial Class Form_Gsm
         Me.GroupBox_memorie.Name = "GroupBox_memorie"
         Me.GroupBox_memorie.Size = New Size(518, 234)
         Me.GroupBox_memorie.TabIndex = 14
-        Me.GroupBox_memorie.Text = "GroupBox_memorie"
+        Me.GroupBox_memorie.Text = "Memorie allarme"
         Me.Label409 = New System.Windows.Forms.Label()
         Me.Label409.Location = New Point(6, 18)
         Me.Label409.Name = "Label409"
@@ -1780,7 +1780,7 @@ Partial Class Form_Gsm
         Me.GroupBox_settori.Name = "GroupBox_settori"
         Me.GroupBox_settori.Size = New Size(502, 101)
         Me.GroupBox_settori.TabIndex = 15
-        Me.GroupBox_settori.Text = "GroupBox_settori"
+        Me.GroupBox_settori.Text = "Settori"
         Me.Label389 = New System.Windows.Forms.Label()
         Me.Label389.Location = New Point(6, 18)
         Me.Label389.Name = "Label389"
