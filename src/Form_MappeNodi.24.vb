@@ -15,9 +15,8 @@ Partial Public Class Form_MappeNodi
         ' progress bar is hidden and the port closed.
         On Error GoTo Errore
         Dim Buffer_ritorno(100) As Byte
-        ' Both tables are rebuilt on every call, so rows from a read that stopped part way are
+        ' The table is rebuilt on every call, so rows from a read that stopped part way are
         ' never shown or reused.
-        Tab_Profili_orari_temporanee = New DataTable
         Tab_DBase_Oraritemporanee = New DataTable
 
         Dim Indice_indirizzamento_Bassa, Indice_indirizzamento_Alta As Byte

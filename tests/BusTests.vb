@@ -218,6 +218,18 @@ Public Class BusTests
         Assert.Equal({"", "00:00", "00:00"}, Griglia(f.Lista_profili_orari, "Entrata1").Take(3))
         Assert.Equal({"", "23:59", "23:59"}, Griglia(f.Lista_profili_orari, "Uscita2").Take(3))
         Assert.Equal("__:__", Griglia(f.Lista_profili_orari, "Entrata1")(9))
+
+        Dim t As New Timer With {.Interval = 50, .Enabled = True} ' a second time-slot read, clicked while the users are being read
+        AddHandler t.Tick, Sub()
+                               If Not f.Barra_par.Visible OrElse f.Barra_par.Value = 0 Then Return
+                               t.Dispose()
+                               f.TabControl_SET.SelectedTab = f.TabPage4
+                               f.Ricevi_Dati.PerformClick()
+                           End Sub
+        f.TabControl_SET.SelectedTab = f.TabPage3
+        f.Ricevi_Dati.PerformClick()
+        Assert.Equal(3, Messaggi.Where(Function(m) m.StartsWith("ATTENZIONE")).Count()) ' the first read, the users, the second read
+        Assert.DoesNotContain(Messaggi, Function(m) m.Contains("Numero_Profilo"))
     End Sub
 
     <Fact>
