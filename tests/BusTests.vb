@@ -84,15 +84,6 @@ Public Class BusTests
         Return CType(g.DataSource, DataTable).Rows.Cast(Of DataRow).Select(Function(r) r(colonna).ToString()).ToArray()
     End Function
 
-    Private Shared Function Riga(tabella As DataTable, ParamArray colonneValori() As Object) As DataRow
-        Dim r = tabella.NewRow()
-        For i = 0 To colonneValori.Length - 1 Step 2
-            r(CStr(colonneValori(i))) = colonneValori(i + 1)
-        Next
-        tabella.Rows.Add(r)
-        Return r
-    End Function
-
     ''' <summary>Node 1 gets a REL-02 (IDs 1-4) and an alarm unit (IDs 5-8, SIC-ELMO unless told), with one action on relay 1, as Form_Mappe saves them.</summary>
     Private Shared Sub Periferiche(Optional ingressi As String = "SIC-ELMO-I", Optional centrale As String = "SIC-ELMO-C")
         Dim ds As New DatiDataSet(), periferiche As New PerifericheTableAdapter(), azioni As New AzioneTableAdapter()
@@ -319,6 +310,18 @@ Public Class BusTests
         Return m
     End Function
 
+    ''' <summary>Form_Mappe of node 1, written to the node stand-in, in test mode on peripheral numero.</summary>
+    Private Function ProvaDalNodo(numero As Integer) As Form_Mappe
+        Dim f = Mappa("ND")
+        Periferiche()
+        Risposta = MsgBoxResult.Yes
+        Esegui(f.seriale_setup, Sub() f.Button_Scrivi_generale.PerformClick())
+        Dim m = Mappe(f)
+        Icona(m, numero)
+        m.Button_test.PerformClick()
+        Return m
+    End Function
+
     ''' <summary>Switches relay 1 of node 1 on from Form_Mappe through the master.</summary>
     Private Function AccendiRelè() As Form_Mappe
         Dim m = ProvaDalMaster(251)
@@ -329,13 +332,7 @@ Public Class BusTests
 
     <Fact>
     Public Sub Stato_e_comandi_di_una_periferica_dal_nodo()
-        Dim f = Mappa("ND")
-        Periferiche()
-        Risposta = MsgBoxResult.Yes
-        Esegui(f.seriale_setup, Sub() f.Button_Scrivi_generale.PerformClick())
-        Dim m = Mappe(f)
-        Icona(m, 1)
-        m.Button_test.PerformClick()
+        Dim m = ProvaDalNodo(1)
         m.Ricevi_invia_periferiche.PerformClick()
         Assert.Equal({"Tipo: REL-02", "Connessione riuscita! OK "}, {m.Label_Parametro2A.Text, m.Messaggio.Text})
         m.Dato_H_Edit_Test.SelectedIndex = 1 ' RL OFF
@@ -405,13 +402,7 @@ Public Class BusTests
 
     <Fact>
     Public Sub Gli_strumenti_ID_trovano_resettano_e_riassegnano_una_periferica()
-        Dim f = Mappa("ND")
-        Periferiche()
-        Risposta = MsgBoxResult.Yes
-        Esegui(f.seriale_setup, Sub() f.Button_Scrivi_generale.PerformClick())
-        Dim m = Mappe(f)
-        Icona(m, 2)
-        m.Button_test.PerformClick()
+        Dim m = ProvaDalNodo(2)
         m.Rileva_Periferiche.PerformClick()
         m.Reset_ID_Periferica.PerformClick()
         m.Rileva_Periferiche.PerformClick()

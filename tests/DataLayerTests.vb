@@ -7,16 +7,6 @@ Public Class DataLayerTests
         FreshFolder()
     End Sub
 
-    ''' <summary>Adds a row with the given column/value pairs to the table and returns it.</summary>
-    Private Shared Function Riga(ByVal table As DataTable, ByVal ParamArray colonneValori() As Object) As DataRow
-        Dim r = table.NewRow()
-        For i = 0 To colonneValori.Length - 1 Step 2
-            r(CStr(colonneValori(i))) = colonneValori(i + 1)
-        Next
-        table.Rows.Add(r)
-        Return r
-    End Function
-
     ''' <summary>Node 1 of site 1 with its alarm input (Numero 0) and relay (251), a group of two bus peripherals (1, 2) and a panel (3), and one action on peripheral 1.</summary>
     Private Shared Function NodoConPeriferiche(ByVal ds As DatiDataSet) As Integer
         Dim nodi As New NodoTableAdapter(), periferiche As New PerifericheTableAdapter(), azioni As New AzioneTableAdapter()

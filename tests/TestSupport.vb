@@ -93,6 +93,16 @@ Public Module TestSupport
         griglia.EndEdit()
     End Sub
 
+    ''' <summary>Adds a row with the given column/value pairs to the table and returns it.</summary>
+    Public Function Riga(tabella As DataTable, ParamArray colonneValori() As Object) As DataRow
+        Dim r = tabella.NewRow()
+        For i = 0 To colonneValori.Length - 1 Step 2
+            r(CStr(colonneValori(i))) = colonneValori(i + 1)
+        Next
+        tabella.Rows.Add(r)
+        Return r
+    End Function
+
     Public Sub Sql(comando As String)
         Using p = Process.Start(New ProcessStartInfo("sqlite3", "Dati.mdb """ & comando & """") With {.UseShellExecute = False})
             p.WaitForExit()
