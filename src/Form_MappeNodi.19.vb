@@ -30,7 +30,7 @@ Partial Public Class Form_MappeNodi
 
             ' aggiunto le immagini in lista profili
 
-            Lista_badge.Columns.Add(imag)
+            If Not Lista_badge.Columns.Contains("Classe_imag") Then Lista_badge.Columns.Add(imag)
             ' The image column is added last but shown second, after Numero_Profilo.
             Lista_badge.Columns("Numero_Profilo").DisplayIndex = 0
             Lista_badge.Columns("Classe_imag").DisplayIndex = 1

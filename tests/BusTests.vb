@@ -194,6 +194,7 @@ Public Class BusTests
         f.TabControl_SET.SelectedTab = f.TabPage3
         f.Ricevi_Dati.PerformClick()
         Assert.Equal({"----", "Disabilitato"}, {profilo5()("Tipo").ToString(), profilo5()("Campo2").ToString()})
+        Assert.Single(f.Lista_badge.Columns.Cast(Of DataGridViewColumn)(), Function(c) c.Name = "Classe_imag") ' two reads, one icon column
         Assert.Equal(1 + 2 + 1 + 250 + 1 + 1 + 1 + 250, Ricevuti("COM7").Length)
     End Sub
 
