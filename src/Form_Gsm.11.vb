@@ -160,33 +160,38 @@ Errore:
                     error_code = mciSendString("set capture bitspersample 8", vbNullString, 0, 0)
                 Else
                     MsgBox("Having probs setting time format")
+                    error_code = -1
                 End If
                 If error_code = 0 Then
                     error_code = mciSendString("set capture channels 1", vbNullString, 0, 0)
-                Else
+                ElseIf error_code > 0 Then
                     MsgBox("Having probs setting bitspersample")
+                    error_code = -1
                 End If
 
                 If error_code = 0 Then
                     error_code = mciSendString("set capture samplespersec 16000", vbNullString, 0, 0)
-                Else
+                ElseIf error_code > 0 Then
                     MsgBox("Having probs setting number of channels")
+                    error_code = -1
                 End If
                 If error_code = 0 Then
                     error_code = mciSendString("set capture bytespersec 16000", vbNullString, 0, 0)
-                Else
+                ElseIf error_code > 0 Then
                     MsgBox("Having probs setting samplespersec")
+                    error_code = -1
                 End If
 
                 If error_code = 0 Then
                     error_code = mciSendString("record capture", vbNullString, 0, 0)
-                Else
+                ElseIf error_code > 0 Then
                     MsgBox("Having probs setting bytespersec")
 
                 End If
 
             Else
                 MsgBox("Error opening")
+                Exit Sub
             End If
             recording = True
             Rec.Text = "STOP"
@@ -235,6 +240,7 @@ Errore:
         End If
 
         If TimerREC = 15 Then
+            If recording = True Then Rec_Click(Rec, EventArgs.Empty)
             Timer_mex.Enabled = False
             recording = False
             playfile = False
@@ -305,7 +311,7 @@ Errore:
             If Z Then Exit For
         Next
 
-        If Z <> 0 And InStr(ingresso, ".wav") <> 0 Then
+        If Z <> 0 And InStr(ingresso, ".wav", CompareMethod.Text) <> 0 Then
             ' Drops the leading "\" or "/"; the Mid below removes the trailing ".wav".
             text_ritorno = Mid(ingresso, 2)
 
@@ -345,7 +351,7 @@ Errore:
         If OpenFile.ShowDialog = DialogResult.None Then
             Return ""
         End If
-        If InStr(OpenFile.FileName, ".wav") = 0 Then
+        If InStr(OpenFile.FileName, ".wav", CompareMethod.Text) = 0 Then
             Return ""
         End If
 
