@@ -31,6 +31,7 @@ Partial Public Class Form_Gsm
         lettere = ""
         indice = 0
         preambolo = reader.ReadBytes(44)
+        If preambolo.Length < 44 Then GoTo errore_data
         For Each lettera In preambolo
             Select Case indice
                 Case Is <= 3
@@ -142,8 +143,8 @@ errore:
         ' Four 64 KiB steps (262144 bytes) cover the largest accepted file of 256000 + 8 bytes.
         ' The unit must answer each step, or the send stops at errore_rx.
         For letti_LO = 0 To 3
-            flash_UP = Mem_temp / 65536  ' Parte alta di 256 
-            flash_HI = (Mem_temp Mod 65536) / 256  ' Parte media
+            flash_UP = Mem_temp \ 65536  ' Parte alta di 256 
+            flash_HI = (Mem_temp Mod 65536) \ 256  ' Parte media
             flash_LO = (Mem_temp Mod 65536) Mod 256 ' Parte bassa
             indirizzo_ram(0) = 230 : indirizzo_ram(1) = 30 : indirizzo_ram(2) = flash_UP : indirizzo_ram(3) = flash_HI : indirizzo_ram(4) = flash_LO
             porta_rs232.DiscardInBuffer()
@@ -199,6 +200,7 @@ errore_rx:
         GoTo fine
 errore:
         MsgBox(Err.Description)
+        If reader IsNot Nothing Then reader.Close()
         Resume fine
 
     End Sub
@@ -297,6 +299,7 @@ errore_rx:
         GoTo fine
 errore:
         MsgBox(Err.Description)
+        If writer IsNot Nothing Then writer.Close()
         Resume fine
 
     End Sub
