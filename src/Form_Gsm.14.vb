@@ -44,7 +44,7 @@ Partial Public Class Form_Gsm
         tabella_mex_service = Azioni_GsmTableAdapter.GetData
         tabella_mex_azioni_interne = Azioni_Gsm_InterneTableAdapter.GetData
         tabella_setup = SetupTableAdapter.GetData
-        tabella_gestori = Gsm_GestoriTableAdapter.Gestori_SelGetDataBy(tabella_setup.Rows(0).Item("Gestore"))
+        If tabella_setup.Rows.Count > 0 Then tabella_gestori = Gsm_GestoriTableAdapter.Gestori_SelGetDataBy(tabella_setup.Rows(0).Item("Gestore"))
         tabella_settori = Sicurezza_SettoriTableAdapter.ListaSettoriAkitaGetDataBy()
         tabella_sic_ingressi = Sicurezza_IngressiTableAdapter.GetData
         AddHandler Data_Utenti.CellValueChanged, AddressOf Data_Utenti_CellValueChanged
@@ -102,7 +102,7 @@ Partial Public Class Form_Gsm
             End If
             ' A Gestore value of 1 is reported as no operator, but the transfer can still go
             ' ahead.
-            If tabella_setup.Rows(0).Item("Gestore") = 1 Then
+            If tabella_setup.Rows.Count > 0 AndAlso tabella_setup.Rows(0).Item("Gestore") = 1 Then
                 Messaggio = Messaggio + "Nessun Gestore" + Chr(13)
             End If
         End If
@@ -457,8 +457,8 @@ salta_ing:          byte_help_H = mem_help \ 256
             'telefoni gsm x ch comandi out
             mem_help = &HFC80
             Help_Stringa_pass(0) = codice_impianto : Help_Stringa_pass(1) = 22 : Help_Stringa_pass(2) = 2 : Help_Stringa_pass(5) = 16
-            For riga = 6 To 22 : Help_Stringa_pass(riga) = 255 : Next
             For Indice = 0 To 7
+                For riga = 6 To 22 : Help_Stringa_pass(riga) = 255 : Next
                 For colonna = 0 To 7
                     ' Same layout as the Sms block, using columns Tel1 to Tel8.
                     If IsNothing(PersonaleTableAdapter.Restituisce_IntGSM_da_ID_Peronale(tabella_IN.Rows(Indice)("Tel" & (colonna + 1).ToString))) = False Then
@@ -647,7 +647,7 @@ salta_ing:          byte_help_H = mem_help \ 256
                         ' 2×position; admins beyond the eighth are not sent. With no admins
                         ' this whole frame is skipped, so whatever the unit already holds at
                         ' F980 stays there.
-                        If IsDBNull(tabella_admin.Rows(Indice).Item("Interno_Gsm").ToString) = False Then
+                        If IsDBNull(tabella_admin.Rows(Indice).Item("Interno_Gsm")) = False Then
                             ris_help = Format(tabella_admin.Rows(Indice).Item("Interno_Gsm"), "")
                             If ris_help > -1 Then
                                 Help_Stringa_pass(6 + Indice * 2) = ris_help \ 256
