@@ -264,9 +264,9 @@ fine:
             Tacca_4.BackColor = Color.Transparent
             Tacca_5.BackColor = Color.Transparent
             ' 3 to 9 lights one bar, 10 to 16 two, 17 to 23 three, 24 to 30 four, and above 30 all
-            ' five.
+            ' five, except 99, which reports no signal.
             Select Case valore
-                Case Is < 3
+                Case Is < 3, 99
                     MessaggioComunicazione("Segnale assente", False, True, 3000)
                 Case 3 To 9
                     Tacca_1.BackColor = Color.Red
