@@ -203,15 +203,19 @@ Errore:
         ' of Load.
         Orario_accessi.SourceDataString = New String(1) {"Etichetta", "ID_Orario_Accessi"}
         Orario_accessi.SourceDataTable = Orario_AccessiTableAdapter.GetData()
-        ' With no rows in Orario_Accessi there is no index 0. The error then ends Load here.
-        Orario_accessi.SelectedIndex = 0
+        ' With no rows in Orario_Accessi there is no index 0, so nothing is selected.
+        If Orario_accessi.Items.Count > 0 Then
+            Orario_accessi.SelectedIndex = 0
+        End If
 
         Orario_accessi_set.Text = ""
         Orario_accessi_set.Items.Clear()
         Orario_accessi_set.LoadingType = CaricamentoCombo.Automatic
         Orario_accessi_set.SourceDataString = New String(1) {"Etichetta", "ID_Orario_Accessi"}
         Orario_accessi_set.SourceDataTable = Orario_AccessiTableAdapter.GetData()
-        Orario_accessi_set.SelectedIndex = 0
+        If Orario_accessi_set.Items.Count > 0 Then
+            Orario_accessi_set.SelectedIndex = 0
+        End If
 
         Data_Utenti.DataSource = Utenti
         Sicurezza_settori_tab.DataSource = Sicurezza_SettoriTableAdapter.ListaSettoriAkitaGetDataBy
@@ -390,7 +394,9 @@ Errore:
 
         ' Needs a selected schedule. Col2 is ID_Orario_Accessi because of the SourceDataString
         ' order set above.
-        Call Caricamento_Maschera_Orari(Orario_accessi.SelectedItem.Col2, "Load")
+        If Orario_accessi.SelectedIndex >= 0 Then
+            Call Caricamento_Maschera_Orari(Orario_accessi.SelectedItem.Col2, "Load")
+        End If
 
 Uscita:
         Exit Sub
