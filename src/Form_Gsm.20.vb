@@ -157,7 +157,7 @@ Partial Public Class Form_Gsm
 
         Next
 
-        Aggiorna_Barra(Barratipo, 30, 90, 100, 100)
+        Aggiorna_Barra(Barratipo, 70, 90, 100, 100)
         If bw.IsBusy = True Then bw.ReportProgress(90)
         Application.DoEvents()
 
