@@ -77,7 +77,6 @@ err_:
                     Exit Sub
                 End If
             End If
-            Elimina_dati_database("Load", Barra_parameter)
         End If
 
         Dim messaggio As String
