@@ -203,9 +203,9 @@ Partial Public Class Form_Gsm
                             linea_2 = Mid(Riga_dati, 1, indice - 1)
                             rowSetupIO = Tabella_Personale.NewRow
                             rowSetupIO.Item("ID_Personale") = k1 + 1
-                            ' For users the leading field is kept as the GSM extension. It passes
-                            ' through Val first, so "012" is stored as "12".
-                            rowSetupIO.Item("Interno_Gsm") = Val(linea_2)
+                            ' For users the leading field is kept as the GSM extension. Except for
+                            ' the "/" marker, it passes through Val first, so "012" is stored as "12".
+                            If linea_2 = "/" Then rowSetupIO.Item("Interno_Gsm") = linea_2 Else rowSetupIO.Item("Interno_Gsm") = Val(linea_2)
 
                             pos_part = indice + 1
                             linea_num = Mid(linea_num, pos_part, Len(Riga_dati))
@@ -1517,6 +1517,7 @@ salto_utenti:
 
 ' Normal, cancelled and error exits all end here, so the progress bar is always hidden.
 uscita:
+        If localRead IsNot Nothing Then localRead.Close()
         Barra_parameter.Visible = False
         Exit Sub
 errore:
