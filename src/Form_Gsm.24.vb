@@ -190,8 +190,6 @@ errore_handler:
                     Exit Select
                 End If
 
-                Elimina_dati_database("Converti", Barra_parameter)
-
                 ChangeProgBarColor(Barra_parameter, ProgressBarColor.Yellow)
                 Barra_parameter.Value = 50
                 Barra_parameter.Visible = True
@@ -287,10 +285,10 @@ errore_handler:
                     Linea = StreamReader1.ReadLine
                     Linea = StreamReader1.ReadLine
 
-                    ' A phone line whose first character is not a digit ends the whole read;
+                    ' A phone line containing any non-digit character ends the whole read;
                     ' records already added are kept and imported.
                     For b = 1 To Len(Linea)
-                        campo = Mid(Linea, 1, b)
+                        campo = Mid(Linea, b, 1)
                         If Asc(campo) < 48 Or Asc(campo) > 57 Then
                             Exit While
                         End If
@@ -316,6 +314,8 @@ errore_handler:
                 End While
 
                 StreamReader1.Close()
+
+                Elimina_dati_database("Converti", Barra_parameter)
 
                 ' An empty result skips the database write and the grid reload.
                 If list_utenti.Rows.Count = 0 Then
@@ -401,6 +401,7 @@ errore_handler:
 Fine:
         ' Every exit passes here, including header rejections and errors, so the bar is always
         ' hidden.
+        If StreamReader1 IsNot Nothing Then StreamReader1.Close()
         Barra_parameter.Visible = False
         Exit Sub
 errore_handler:
