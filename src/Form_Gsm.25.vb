@@ -346,12 +346,10 @@ Partial Public Class Form_Gsm
             End If
         Next
 
+' Any runtime error in the loop is shown as a message and skips the remaining slots.
+L0:
         AddHandler Scelta_Tast.SelectedIndexChanged, AddressOf Scelta_Tast_SelectedIndexChanged
         AddHandler Scelta_Out.SelectedIndexChanged, AddressOf Scelta_Out_SelectedIndexChanged
-
-' Any runtime error in the loop is shown as a message and skips the remaining slots and the
-' handler re-attachment.
-L0:
         Exit Sub
 L1:
         MsgBox(Err.Description)
@@ -428,6 +426,7 @@ L1:
             Verifica_Connessione("Gsm", "ID-APP-LEGGI", 0, 0)
             If Val(TextBox_ID_APP_2.Text) = 0 Then
                 valore = 0
+                Graficatast(Tastiere_Tasto_Sel, 0)
                 GoTo L1
             End If
         End If
