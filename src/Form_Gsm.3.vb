@@ -227,7 +227,7 @@ Errore:
                 ' Col2 is the profile key, the same value passed as Profilo when loading, and Col1
                 ' is its label. Writing only on a difference keeps the grid row unchanged and
                 ' suppresses the message when the same profile is picked again.
-                If Data_Utenti.CurrentRow.Cells.Item("Orario_Accessi").Value <> Orario_accessi.SelectedItem.Col2 Then
+                If IsDBNull(Data_Utenti.CurrentRow.Cells.Item("Orario_Accessi").Value) OrElse Data_Utenti.CurrentRow.Cells.Item("Orario_Accessi").Value <> Orario_accessi.SelectedItem.Col2 Then
                     Data_Utenti.CurrentRow.Cells.Item("Orario_Accessi").Value = Orario_accessi.SelectedItem.Col2
                     ' The label cell is updated together with the key, so the grid never shows one
                     ' profile's key next to another's label.
@@ -244,9 +244,9 @@ Errore:
         Resume Err
     End Sub
     Private Sub Button_indietro_prof_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles Button_indietro_prof.Click
-        ' button_val moves within 0 to 4. Going back stops at index 0, and both buttons assume
-        ' indexes up to 4 exist in Orario_accessi.
-        If button_val > 0 And button_val <= 4 Then
+        ' button_val moves within 0 and the last index of Orario_accessi. Going back stops at
+        ' index 0.
+        If button_val > 0 And button_val < Orario_accessi.Items.Count Then
             button_val = button_val - 1
             ' Moving the combo selection first means SelectedItem below refers to the profile just
             ' reached.
@@ -255,9 +255,9 @@ Errore:
         End If
     End Sub
     Private Sub Button_avanti_prof_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles Button_avanti_prof.Click
-        ' Going forward stops at index 4, which is the upper end of the range also used for going
-        ' back.
-        If button_val >= 0 And button_val < 4 Then
+        ' Going forward stops at the last index of Orario_accessi, which is the upper end of the
+        ' range also used for going back.
+        If button_val >= 0 And button_val < Orario_accessi.Items.Count - 1 Then
             button_val = button_val + 1
             Orario_accessi.SelectedIndex = button_val
             Caricamento_Maschera_Orari(Orario_accessi.SelectedItem.Col2, "")
