@@ -1097,7 +1097,7 @@ Partial Public Class Form_Gsm
         AddHandler Ricerca_Numero.SelectedIndexChanged, AddressOf Me.Ricerca_Numero_SelectedIndexChanged
         ' A Gestore of 0 means no carrier from the list, and the fields then come from
         ' Gestore_letto. When a carrier is set, its lookup must return at least one row.
-        If Not IsDBNull(tabella_setup.Rows(0).Item("Gestore")) And tabella_setup.Rows(0).Item("Gestore") <> 0 Then
+        If Not IsDBNull(tabella_setup.Rows(0).Item("Gestore")) AndAlso tabella_setup.Rows(0).Item("Gestore") <> 0 Then
             tabella_gestori = Gsm_GestoriTableAdapter.Gestori_SelGetDataBy(tabella_setup.Rows(0).Item("Gestore"))
             If Not IsDBNull(tabella_gestori.Rows(0).Item("Nome")) Then
                 Gestore.Text = tabella_gestori.Rows(0).Item("Nome")
