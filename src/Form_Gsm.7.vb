@@ -20,6 +20,7 @@ Partial Public Class Form_Gsm
         Dim nw As DataRow
         Dim Tabella_tel As New DataTable
         Dim Tabella_utenti_mem As New DataTable
+        Dim Gestori_Staccati As Boolean = False
         Dim TBX_Text(7) As TextBox
         TBX_Text = New TextBox() {TextUt1, TextUt2, TextUt3, TextUt4, TextUt5, TextUt6, TextUt7, TextUt8}
         TA_IN = New MTGCComboBox() {Telefono1IN_1, Telefono2IN_1, Telefono3IN_1, Telefono4IN_1, Telefono5IN_1, Telefono6IN_1, Telefono7IN_1, Telefono8IN_1, _
@@ -40,12 +41,13 @@ Partial Public Class Form_Gsm
             End If
             ' Handlers stay detached while the grid and combos are rebound, so reloading data and
             ' setting SelectedIndex do not run the selection and cell handlers. They are attached
-            ' again only at the end.
+            ' again at the end, or in the error handler if a runtime error occurs.
             RemoveHandler Telefono_Ricerca.SelectedIndexChanged, AddressOf Telefono_Ricerca_SelectedIndexChanged
             RemoveHandler Ricerca_Numero.SelectedIndexChanged, AddressOf Ricerca_Numero_SelectedIndexChanged
             RemoveHandler Data_Utenti.CellValueChanged, AddressOf Data_Utenti_CellValueChanged
             RemoveHandler Data_Utenti.CurrentCellChanged, AddressOf Data_Utenti_CurrentCellChanged
             RemoveHandler Data_Utenti.CellFormatting, AddressOf Data_Utenti_CellFormatting
+            Gestori_Staccati = True
             ANS = ANS & " " & Data_Utenti.CurrentRow.Cells("Telefono").Value & "-" & Data_Utenti.CurrentRow.Cells("Intestazione").Value & " ?"
             Valore = MsgBoxStyle.DefaultButton2 + _
              MsgBoxStyle.YesNo + MsgBoxStyle.Question
@@ -148,6 +150,13 @@ Esci:
         Exit Sub
 Fine:
         MsgBox(Err.Description)
+        If Gestori_Staccati Then
+            AddHandler Telefono_Ricerca.SelectedIndexChanged, AddressOf Telefono_Ricerca_SelectedIndexChanged
+            AddHandler Ricerca_Numero.SelectedIndexChanged, AddressOf Ricerca_Numero_SelectedIndexChanged
+            AddHandler Data_Utenti.CellValueChanged, AddressOf Data_Utenti_CellValueChanged
+            AddHandler Data_Utenti.CurrentCellChanged, AddressOf Data_Utenti_CurrentCellChanged
+            AddHandler Data_Utenti.CellFormatting, AddressOf Data_Utenti_CellFormatting
+        End If
         Resume Esci
     End Sub
 #End Region
