@@ -42,7 +42,8 @@ Partial Public Class Form_Mappe
                     riga_temp.Item("Nodo") = Val(Nodo_edit1.SelectedItem.col1)
                     ' InStr returns 0 when "T-" is absent, which counts as False; any position
                     ' from 1 up counts as True.
-                    If InStr(1, Periferica_Edit1.SelectedItem.col1, "T-") Then
+                    If Periferica_Edit1.SelectedItem Is Nothing Then
+                    ElseIf InStr(1, Periferica_Edit1.SelectedItem.col1, "T-") Then
                         ' Type peripherals are stored as 192 plus the converted type value, so
                         ' they sit above the numbered ones.
                         riga_temp.Item("Periferica") = 192 + converti_tipo_periferica_value(Periferica_Edit1.SelectedItem.col2)
@@ -61,7 +62,8 @@ Partial Public Class Form_Mappe
                     ' slot and changes it in place.
                     Riga_azione = DatiDataSet.Azione.FindByID_Azione(azioni_ID_temp(azione_sel))
                     Riga_azione.Item("Nodo") = Val(Nodo_edit1.SelectedItem.col1)
-                    If InStr(1, Periferica_Edit1.SelectedItem.col1, "T-") Then
+                    If Periferica_Edit1.SelectedItem Is Nothing Then
+                    ElseIf InStr(1, Periferica_Edit1.SelectedItem.col1, "T-") Then
                         Riga_azione.Item("Periferica") = 192 + converti_tipo_periferica_value(Periferica_Edit1.SelectedItem.col2)
                     Else
                         Riga_azione.Item("Periferica") = Val(Periferica_Edit1.SelectedItem.col1)
