@@ -7,6 +7,9 @@ Imports System.ComponentModel
 Partial Public Class Form_Mappe
     Inherits Form
 
+    Private Font_cella_grassetto As Font
+    Private Font_cella_normale As Font
+
     Private Sub Assegna_ID_Periferica()
         '*******************************************************************************
         ' lettura autoindirizzamento periferiche senza ID assegnato presenti sul nodo 
@@ -37,7 +40,7 @@ Partial Public Class Form_Mappe
         ' After a stop request the frame is still sent once more. Only then is the timer disabled
         ' and the panel restored.
         If stop_scansione_periferiche = True Then
-            Label_periferica_test.Text = Periferica_principale(Periferiche_row("Numero"))
+            Label_periferica_test.Text = Microsoft.VisualBasic.Strings.Format(Periferiche_row("Numero"), "000")
             Imag_par1.BackgroundImage = System.Drawing.Image.FromFile(IO.Directory.GetCurrentDirectory() & "/Resources/" & Immag_Periferiche(Periferiche_row("Tipo")) & "ON.png")
             Timer_Assegna_ID_Periferiche.Enabled = False
             Stop_scansione.Visible = False
@@ -405,11 +408,13 @@ Errore:
             Lista_Comandi.CurrentRow.Cells("Numero").ReadOnly = True
             Lista_Comandi.CurrentRow.Cells("Descrizione").ReadOnly = False
             If Lista_Comandi(e.ColumnIndex, e.RowIndex).Selected Then
-                e.CellStyle.Font = New Font(Me.Font, FontStyle.Bold) ' evidenziazione in grassetto
+                If Font_cella_grassetto Is Nothing Then Font_cella_grassetto = New Font(Me.Font, FontStyle.Bold)
+                e.CellStyle.Font = Font_cella_grassetto ' evidenziazione in grassetto
                 e.CellStyle.SelectionBackColor = Color.Blue
                 e.CellStyle.SelectionForeColor = Color.White
             Else
-                e.CellStyle.Font = New Font(Me.Font, FontStyle.Regular)
+                If Font_cella_normale Is Nothing Then Font_cella_normale = New Font(Me.Font, FontStyle.Regular)
+                e.CellStyle.Font = Font_cella_normale
             End If
         Else
             If Not IsDBNull(Lista_Comandi.Rows(e.RowIndex).Cells("Descrizione").Value) Then
