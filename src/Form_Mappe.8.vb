@@ -233,7 +233,7 @@ Err:
                 X = X + X_progress
                 NumPeriferiche = NumPeriferiche + 1
                 'Inserimento aggiornamento Della barra di progresso
-                Call Aggiorna_Barra(Barra_icone, 0, 100, num_periferica, Indirizzi_impiegati)
+                Call Aggiorna_Barra(Barra_icone, 0, 100, (i - 1) * Indirizzi_impiegati + num_periferica, CInt(Val(ID_ATTUATORE)) * Indirizzi_impiegati)
             Next
             Progressivo_Attuatore = indirizzo
         Next
