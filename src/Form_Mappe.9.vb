@@ -258,13 +258,13 @@ Partial Public Class Form_Mappe
                         ' Only the low 6 bits of byte 6 are compared as the type code. The top two
                         ' bits are masked off.
                         Type_id = converti_tipo_periferica_stringa(Var_instring(6) And &H3F)
-                        If Type_id = Periferica_principale(Periferiche_row.Item("Tipo")) Then
+                        If Type_id = Tipo_per_princ Then
                             mostra_paramaetri_periferica(p1_a, p2_a, p3_a, p4_a, p5_a, p6_a, p7_a, p8_a)
                             Pannello_Periferiche_avanzato(style_p, p1_a, p2_a, p3_a, p4_a, p5_a, p6_a, p7_a, p8_a, Periferiche_row.Descrizione, True)
                             Imag_par1.BackgroundImage = System.Drawing.Image.FromFile(System.IO.Directory.GetCurrentDirectory & "/Resources/" & Immag_Periferiche(Periferiche_row.Item("Tipo")) & "ON.png")
                             MessaggioComunicazione("Connessione riuscita! OK ", False, True, 2000)
                         Else
-                            MessaggioComunicazione("Il Tipo Periferica Interrogata non Coincide !!! Il Tipo rilevato è " & converti_tipo_periferica_stringa(Var_instring(6)), True, True, 3000)
+                            MessaggioComunicazione("Il Tipo Periferica Interrogata non Coincide !!! Il Tipo rilevato è " & Type_id, True, True, 3000)
                             cod_mex_error = 30
                         End If
                     End If
