@@ -374,7 +374,7 @@ Partial Public Class Form_MappeNodi
                 MessaggioComunicazione("Connessione riuscita! OK ", False, True)
 
                 ' The map label and icon change only after every frame has been acknowledged.
-                Controls("Etichetta_nodo" & Format(Nodo_selezionato)).Text = PARAMETRO_NODO.Rows(0)("Descrizione")
+                Controls("Etichetta_nodo" & Format(Nodo_selezionato)).Text = PARAMETRO_NODO.Rows(0)("Descrizione").ToString()
                 If PARAMETRO_NODO.Rows(0)("Tipo_Nodo") = "Utente" Then Controls("Pictur_nodo" & Format(Nodo_selezionato)).BackgroundImage = Image.FromFile(Directory.GetCurrentDirectory & "/Resources/Nodo_grigio.jpg")
                 If PARAMETRO_NODO.Rows(0)("Tipo_Nodo") = "Tecnico" Then Controls("Pictur_nodo" & Format(Nodo_selezionato)).BackgroundImage = Image.FromFile(Directory.GetCurrentDirectory & "/Resources/Tecnico_grigio.jpg")
         End Select
