@@ -364,7 +364,7 @@ Errore:
 
         ' The button writes when a field has been edited since the last read or write, and reads
         ' otherwise. The master passes 0 as node number.
-        If Aggior_Nodi = "ORARIO" Then
+        If Leggi_orario_master.Text = "Modifica" Then
             Verifica_Connessione("Master", "Master-Scrivi-Orario", 0)
         Else
             Verifica_Connessione("Master", "Master-Leggi-Orario", 0)
@@ -405,7 +405,7 @@ Errore:
 
     Private Sub Leggi_orario_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Leggi_orario.Click
 
-        If Aggior_Nodi = "ORARIO" Then
+        If Leggi_orario.Text = "Modifica" Then
             Verifica_Connessione("Nodo", "N/Nodo-Scrivi-Orario", Nodo_selezionato)
         Else
             Verifica_Connessione("Nodo", "N/Nodo-Leggi-Orario", Nodo_selezionato)
