@@ -13,6 +13,10 @@ Partial Public Class Form_MappeNodi
 
         If SalvaDati_Sinottico Then
 
+            If e.RowIndex < 0 Then
+                Exit Sub
+            End If
+
             'Appena clicco sulla periferica, cambio lo sfondo e la foto.
 
             If Lista_Periferiche_Sinottico.Columns(e.ColumnIndex).Name = "Descrizione" Then
