@@ -803,9 +803,9 @@ Partial Public Class Form_MappeNodi
                 allarme_att = ""
 
 
-                ' The type is looked up only for 251, 252 or values below 192; for any other value
+                ' The type is looked up only for 251, 252, 254 or values below 192; for any other value
                 ' allarme_att stays empty.
-                If Var_instring(19) = 251 Or Var_instring(19) = 252 Or Var_instring(19) < 192 Then
+                If Var_instring(19) = 251 Or Var_instring(19) = 252 Or Var_instring(19) = 254 Or Var_instring(19) < 192 Then
 
                     allarme_att = PerifericheTableAdapter.Estrai_Tipo(Var_instring(19), Var_instring(18))
 
