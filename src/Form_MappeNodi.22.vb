@@ -913,7 +913,7 @@ azione_libera_2:
                         End If
 
                         Riga = Tab_Azioni_temporanee.NewRow
-                        Riga.Item("ID_Azione_Scenario") = j + 1
+                        Riga.Item("ID_Azione_Scenario") = scenario + 1
                         Riga.Item("Classe") = "Azione-Scen"
 
                         If nodo_periferica_scenario = 255 And tipo_periferica_scenario = 255 Then
