@@ -12,6 +12,10 @@ Partial Public Class Form_MappeNodi
         On Error GoTo Errore
 
         If Tab_Sinottico_nodo.Rows.Count > 0 Then
+            ' Every column name used below must exist in the bound table. A missing one raises an
+            ' error that only appears in a message box, and the remaining formatting is left
+            ' undone.
+            Lista_storico.DataSource = Tab_Sinottico_nodo
             '   ---------------------------------- disattivo l'ordinamento
             For i = 0 To Lista_storico.Columns.Count - 1
                 ' Sorting stays off because the label row is a data row, and a sort would move it
@@ -20,10 +24,6 @@ Partial Public Class Form_MappeNodi
             Next
 
 
-            ' Every column name used below must exist in the bound table. A missing one raises an
-            ' error that only appears in a message box, and the remaining formatting is left
-            ' undone.
-            Lista_storico.DataSource = Tab_Sinottico_nodo
             If Richiesta = "ArchivioMaster" Then
                 Lista_storico.Columns("Numero_Movimento").DisplayIndex = 0
                 Lista_storico.Columns("Data").DisplayIndex = 1
@@ -429,7 +429,7 @@ Errore:
                             Minuti_insert = A Or V_tmp2
                             ' Six minute bits allow values up to 63, and records above this limit
                             ' are skipped.
-                            If Minuti_insert > 60 Then GoTo Utente_non_esistente
+                            If Minuti_insert > 59 Then GoTo Utente_non_esistente
                             Min_s = Format(Minuti_insert, "00")
                             Ora = Ora_s + ":" + Min_s  ' Completa ora di apertura con i minuti
 
