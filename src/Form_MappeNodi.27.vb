@@ -34,8 +34,11 @@ Partial Public Class Form_MappeNodi
                         ' The Click handler is detached before the icon is taken off the form.
                         RemoveHandler Lettura_Elemento.Click, AddressOf Pictur_nodo_Click
                         Me.Controls.Remove(Lettura_Elemento)
+                        Lettura_Elemento.Dispose()
                         ' A label is removed only when its matching icon was found.
+                        Lettura_Elemento = Me.Controls("Etichetta_nodo" + Format(a, ""))
                         Me.Controls.RemoveByKey("Etichetta_nodo" + Format(a, ""))
+                        If Not IsNothing(Lettura_Elemento) Then Lettura_Elemento.Dispose()
                     End If
                     ' This step covers 0 to 30 of the bar. The scenario loop goes on from 30 to
                     ' 100, but only for "Importa".
