@@ -753,6 +753,7 @@ errore_return:
         Exit Sub
 
 errore:
+        If Not miofile Is Nothing Then miofile.Close()
         MsgBox(Err.Description)
         Resume errore_return
 
