@@ -109,7 +109,7 @@ Partial Public Class Form_MappeNodi
         annullato = Open_File.ShowDialog <> Windows.Forms.DialogResult.None
 
         ' Not a TXT file: nothing to import.
-        If InStr(Open_File.FileName, ".txt") = 0 Then
+        If InStr(1, Open_File.FileName, ".txt", CompareMethod.Text) = 0 Then
 
             ' Leaves before the file is opened, so no data is touched.
             GoTo Esci_import
@@ -130,8 +130,9 @@ Partial Public Class Form_MappeNodi
             Applicazione_proget.Text = ""
         End If
 
-        ' Runs only when nodes are already loaded, and before the file's first line is checked.
-        If tabella_nodi.Rows.Count > 0 Then
+        ' Runs only when nodes are already loaded and the file's first line is DOMOCONTROL.
+        linea_letta = fileReader.ReadLine()
+        If tabella_nodi.Rows.Count > 0 AndAlso linea_letta = "DOMOCONTROL" Then
             Elimina_dati_database("Importa", Barra_parameter)
         End If
 
@@ -154,7 +155,6 @@ Partial Public Class Form_MappeNodi
         tabella_orario = Orario_AccessiTableAdapter.GetData()
 
         ' The first line must be exactly DOMOCONTROL for any section to be read.
-        linea_letta = fileReader.ReadLine()
         If linea_letta = "DOMOCONTROL" Then
             'decodifica nodi----------------------------------------------------
             cosa = "NODI"
@@ -1631,6 +1631,9 @@ Esci_import:
         Exit Sub
 err_Importa_file:
         MsgBox(Err.Description)
+        If fileReader IsNot Nothing Then
+            fileReader.Close()
+        End If
         ' Resume clears the error state and leaves through the common exit.
         Resume Esci_import
     End Sub
