@@ -176,7 +176,7 @@ Partial Public Class Form_MappeNodi
         Caricamento_Maschera_Orari(Orario_accessi.SelectedItem.Col2, "")
         AddHandler Orario_accessi.SelectedIndexChanged, AddressOf Orario_accessi_SelectedIndexChanged
         ' **** si abilita la ricezione da altri thread in modo da visualizzare gli stati app via seriale ****
-        Control.CheckForIllegalCrossThreadCalls = True
+        Control.CheckForIllegalCrossThreadCalls = False
 
         If bw.IsBusy Then
             bw.ReportProgress(100)
