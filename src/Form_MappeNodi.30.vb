@@ -8,22 +8,6 @@ Partial Public Class Form_MappeNodi
     Private Sub Aggiorna_parametri_Web()
         Dim tmp_IP As String, pos As Integer
         On Error GoTo errore
-        Dim tabella_E10 As DataTable = PerifericheTableAdapter.Centrali_SIC_GetDataBy(Master_sede)
-        Dim tabella_param_web_sede As DataTable = SediTableAdapter.Parametri_Sede_GetDataBy(Master_sede)
-
-        ' Handlers are detached while the controls are filled, so loading values from the database
-        ' does not mark the screen as changed, show the save button or disable Esci. They are
-        ' attached again only at the end of a successful load.
-        RemoveHandler Ricerca_centrali_sede.SelectedIndexChanged, AddressOf Ricerca_centrali_sede_SelectedIndexChanged
-        Ricerca_centrali_sede.Text = ""
-        Ricerca_centrali_sede.Items.Clear()
-        Ricerca_centrali_sede.LoadingType = MTGCComboBox.CaricamentoCombo.ComboInLoc
-        Ricerca_centrali_sede.SourceDataString = New String() {"Tipo", "Descrizione", "Numero", "N_Nodo"}
-        Ricerca_centrali_sede.SourceDataTable = tabella_E10
-        ' The combo starts with no selection. Its handler is detached so this reset is not taken
-        ' as a user choice.
-        Ricerca_centrali_sede.SelectedIndex = -1
-        AddHandler Ricerca_centrali_sede.SelectedIndexChanged, AddressOf Ricerca_centrali_sede_SelectedIndexChanged
         RemoveHandler Ip_posta1.TextChanged, AddressOf Ip_posta1_TextChanged
         RemoveHandler Ip_posta2.TextChanged, AddressOf Ip_posta2_TextChanged
         RemoveHandler Ip_posta3.TextChanged, AddressOf Ip_posta3_TextChanged
@@ -38,6 +22,22 @@ Partial Public Class Form_MappeNodi
         RemoveHandler Chek_Notifiche_allarmi.CheckedChanged, AddressOf Chek_Notifiche_allarmi_CheckedChanged
         RemoveHandler Chek_Lan_allarmi.CheckedChanged, AddressOf Chek_Lan_allarmi_CheckedChanged
         RemoveHandler Chek_Rele_Buzzer.CheckedChanged, AddressOf Chek_Rele_Buzzer_CheckedChanged
+        Dim tabella_E10 As DataTable = PerifericheTableAdapter.Centrali_SIC_GetDataBy(Master_sede)
+        Dim tabella_param_web_sede As DataTable = SediTableAdapter.Parametri_Sede_GetDataBy(Master_sede)
+
+        ' Handlers are detached while the controls are filled, so loading values from the database
+        ' does not mark the screen as changed, show the save button or disable Esci. They are
+        ' attached again at the end of the load, also when the load fails.
+        RemoveHandler Ricerca_centrali_sede.SelectedIndexChanged, AddressOf Ricerca_centrali_sede_SelectedIndexChanged
+        Ricerca_centrali_sede.Text = ""
+        Ricerca_centrali_sede.Items.Clear()
+        Ricerca_centrali_sede.LoadingType = MTGCComboBox.CaricamentoCombo.ComboInLoc
+        Ricerca_centrali_sede.SourceDataString = New String() {"Tipo", "Descrizione", "Numero", "N_Nodo"}
+        Ricerca_centrali_sede.SourceDataTable = tabella_E10
+        ' The combo starts with no selection. Its handler is detached so this reset is not taken
+        ' as a user choice.
+        Ricerca_centrali_sede.SelectedIndex = -1
+        AddHandler Ricerca_centrali_sede.SelectedIndexChanged, AddressOf Ricerca_centrali_sede_SelectedIndexChanged
         Ip_posta1.Text = ""
         Ip_posta2.Text = ""
         Ip_posta3.Text = ""
@@ -101,9 +101,9 @@ Partial Public Class Form_MappeNodi
                 Text_perif_1.Text = PerifericheTableAdapter.EstraiDescrizionePeriferica(Format(valore_perif, ""), Format(tabella_param_web_sede.Rows(0).Item("Nodo_master_AL"), ""))
 
                 Descr_periferica = ""
-                ' The type lookup runs only for peripheral numbers 251, 252 and those below 192.
+                ' The type lookup runs only for peripheral numbers 251, 252, 254 and those below 192.
                 ' Any other number leaves Descr_periferica empty, so Dato H and Dato L stay blank.
-                If valore_perif = 251 Or valore_perif = 252 Or valore_perif < 192 Then
+                If valore_perif = 251 Or valore_perif = 252 Or valore_perif = 254 Or valore_perif < 192 Then
                     Descr_periferica = PerifericheTableAdapter.Estrai_Tipo(Format(valore_perif, ""), Format(tabella_param_web_sede.Rows(0).Item("Nodo_master_AL"), ""))
                 End If
 
@@ -135,6 +135,7 @@ Partial Public Class Form_MappeNodi
                 Text_mod_sic.Text = PerifericheTableAdapter.Estrai_Tipo(Format(master_sic, ""), Format(tabella_param_web_sede.Rows(0).Item("SIC_Abinata_Nodo"), ""))
             End If
         End If
+fine:
         AddHandler Ip_posta1.TextChanged, AddressOf Ip_posta1_TextChanged
         AddHandler Ip_posta2.TextChanged, AddressOf Ip_posta2_TextChanged
         AddHandler Ip_posta3.TextChanged, AddressOf Ip_posta3_TextChanged
@@ -149,10 +150,9 @@ Partial Public Class Form_MappeNodi
         AddHandler Chek_Notifiche_allarmi.CheckedChanged, AddressOf Chek_Notifiche_allarmi_CheckedChanged
         AddHandler Chek_Lan_allarmi.CheckedChanged, AddressOf Chek_Lan_allarmi_CheckedChanged
         AddHandler Chek_Rele_Buzzer.CheckedChanged, AddressOf Chek_Rele_Buzzer_CheckedChanged
-fine:
         Exit Sub
 ' Any error, including Rows(0) on a query that returned no row, shows its text and resumes at
-' fine. That skips the AddHandler block, so after a failed load the edit handlers stay detached.
+' fine. That runs the AddHandler block, so after a failed load the edit handlers are attached again.
 errore:
         MsgBox(Err.Description)
         Resume fine
@@ -174,6 +174,7 @@ errore:
             If Val(Ip_posta2.Text) >= 0 And Val(Ip_posta2.Text) <= 255 Then
                 modifica_etichette_Web = True
                 Button_salva_web.Visible = True
+                Esci.Enabled = False
             Else
                 MessaggioComunicazione("Valore non valido !", True, True)
                 Ip_posta2.Text = ""
@@ -287,7 +288,7 @@ errore:
     End Sub
 
     Private Sub Chek_Rele_Buzzer_CheckedChanged(sender As System.Object, e As System.EventArgs) Handles Chek_Rele_Buzzer.CheckedChanged
-        If Chek_Lan_allarmi.IsHandleCreated = True Then
+        If Chek_Rele_Buzzer.IsHandleCreated = True Then
             modifica_etichette_Web = True
             Button_salva_web.Visible = True
             Esci.Enabled = False
