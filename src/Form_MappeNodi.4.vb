@@ -22,6 +22,7 @@ Partial Public Class Form_MappeNodi
 canc:
         Exit Sub
 errore:
+        AddHandler Orario_accessi.SelectedIndexChanged, New System.EventHandler(AddressOf Orario_accessi_SelectedIndexChanged)
         MsgBox(Err.Description)
         Resume canc
     End Sub
@@ -282,6 +283,7 @@ errore:
             Nodi_allarmati(Indice1) = 0
         Next
         If Not stati_off_line Then
+            On Error GoTo errore
             If Not porta_rs232.IsOpen Then porta_rs232.Open()
             Invio(0) = 0
             ' The input buffer is emptied before each write so that leftover bytes cannot be read
@@ -332,12 +334,13 @@ errore:
                 GoTo errore
             End If
         End If
+        On Error GoTo 0
         ' Nodi_allarm runs on both the success and the failure path, over nodes 1 to the table row
         ' count.
         Call Nodi_allarm(1, tabella_nodi.Rows.Count)
         Exit Sub
-' This sub sets no On Error, so this label is reached only through the GoTo statements. An
-' exception from Open or Write leaves the sub without running it.
+' This label is reached through the GoTo statements and through the On Error set before the
+' serial exchange, so an exception from Open or Write also runs it.
 errore:
         If porta_rs232.IsOpen Then
             porta_rs232.Close() ' chiudo la porta
