@@ -286,7 +286,7 @@ Partial Public Class Form_Mappe
                             ' The flag is checked once per address, so a stop ends the scan before
                             ' the next poll.
                             If stop_scansione_periferiche = True Then
-                                Label_periferica_test.Text = Periferica_principale(Periferiche_row.Item("Numero"))
+                                Label_periferica_test.Text = Format(Periferiche_row.Item("Numero"), "000")
                                 Exit For
                             End If
                             ' Addresses below i belong to a device already found and listed, so
