@@ -22,8 +22,12 @@ Partial Public Class Form_Programmatore
             MessaggioComunicazione("Non puoi inserire il primo carattere 0 !!!", True, True)
             KeyAscii = 0
         End If
-        ' Controlli su lunghezza
-        If Len(Testo_Codice.Text) < 4 Then
+        ' Controlli su lunghezza: the key is not in the text yet, so an accepted digit counts one
+        ' more and Backspace one less.
+        Dim cifre As Integer = Len(Testo_Codice.Text)
+        If KeyAscii >= Asc("0") And KeyAscii <= Asc("9") Then cifre = cifre + 1
+        If KeyAscii = System.Windows.Forms.Keys.Back And cifre > 0 Then cifre = cifre - 1
+        If cifre < 4 Then
             MessaggioComunicazione("Attenzione inserisci nel campo Codice almeno 4 cifre!", False, True)
         End If
         ' KeyAscii is 0 only when a check above rejected the key. Otherwise this writes back the
