@@ -78,7 +78,7 @@ Partial Public Class Form_Programmatore
 
                 If presenza_rs232(25, 10) = False Then
                     MessaggioComunicazione("Il sistema non risponde. Riprovare grazie", False, True)
-                    Exit For
+                    GoTo SMS_mem
                 End If
             Next A
             ' Reply bytes 3 and 4 are shown as one value, high byte first; for example, 1 and 44
