@@ -5,6 +5,7 @@ Partial Public Class Form_Scenari
 
     Private Sub ComboBox_tipo_scenario_SelectedIndexChanged(sender As Object, e As EventArgs) Handles ComboBox_tipo_scenario.SelectedIndexChanged
         On Error GoTo Errore
+        Dim vecchia_immagine As Image = Imag_tipo_scen.BackgroundImage
         Select Case ComboBox_tipo_scenario.SelectedIndex
             Case 0
                 Dim messaggio As String
@@ -48,6 +49,7 @@ Errore:
         MsgBox(Err.Description)
 Resume fine
 fine:
+        If vecchia_immagine IsNot Nothing AndAlso vecchia_immagine IsNot Imag_tipo_scen.BackgroundImage Then vecchia_immagine.Dispose()
     End Sub
     Private Sub Button_com_Click(sender As Object, e As EventArgs) Handles Button_com.Click
         Prepara_Rotolo_Seriali(seriale_setup, True)
@@ -259,6 +261,7 @@ fine:
 GoTo fine
 Errore:
         MsgBox(Err.Description)
+        AddHandler seriale_setup.SelectedIndexChanged, AddressOf Me.seriale_setup_SelectedIndexChanged
 Resume fine
 fine:
     End Sub
