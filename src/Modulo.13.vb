@@ -176,7 +176,7 @@ errore:
 		For c = 1 To LStrdollaro
 			If Mid(StringaVerifica, c, 1) = "^" Then
 				dato = dato & valore
-				valore = valore & Mid(StringaVerifica, c, 1)
+				valore = ""
 			Else
 				valore = valore & Mid(StringaVerifica, c, 1)
 			End If
@@ -197,7 +197,9 @@ errore:
 		Using wc As New System.Net.WebClient
 			Dim webData As String = wc.DownloadString("http://www.monip.org")
 			' estrapolo l'IP verrà restituito in stringa
-			StIP = webData.IndexOf("IP : ") + 5
+			StIP = webData.IndexOf("IP : ")
+			If StIP < 0 Then Return ""
+			StIP = StIP + 5
 			lunghezza = webData.IndexOf("<", StIP) - StIP
 			PublicIP = webData.Substring(StIP, lunghezza)
 		End Using
