@@ -196,7 +196,7 @@ Partial Module Modulo
             Case "LET06-TC-I1"
                 Consenti_Interogazzione_Periferica = False
 
-            Case "LP-TAG-I1"
+            Case "LP-TAG-I1", "LPE-TAG-I1", "LPI-TAG-I1"
                 Consenti_Interogazzione_Periferica = False
 
             Case "LP-TASSC"
