@@ -421,7 +421,7 @@ Partial Module Modulo
                         Var_byte_conv = Var_byte_conv + 18
                         Label_2_Parametro = "Set " & Var_byte_conv.ToString & "°C "
                     Case 15
-                        Label_8_Parametro = "Set OFF" ' in value 13 14
+                        Label_2_Parametro = "Set OFF" ' in value 13 14
                 End Select
 
                 ' byte 3
