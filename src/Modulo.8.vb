@@ -226,6 +226,8 @@ Partial Module Modulo
                             Case < 2048 : Return CByte(8)
                             Case Else : Return CByte(255)
                         End Select
+                    Case Else
+                        Return CByte(255)
                 End Select
             ' LP-TAS uses the same profile codes 1 to 8 as the other readers and adds the beep
             ' commands as 9 to 11.
