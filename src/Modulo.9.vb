@@ -9,7 +9,7 @@ Partial Module Modulo
         Select Case valore_H
             Case "RL NODO-v1"
 
-                ' A tipo_p other than these two falls out of the Select and returns 0.
+                ' A tipo_p other than these two gives 255.
                 Select Case tipo_p
                     Case "REL1NODO"
                         Select Case valore_L
@@ -37,7 +37,8 @@ Partial Module Modulo
                             Case Else
                                 Return 255
                         End Select
-
+                    Case Else
+                        Return 255
                 End Select
 
             ' The code is the total in the smaller unit, so "01:15" gives 75. "IMP." shares code 1
@@ -303,8 +304,8 @@ Partial Module Modulo
 
         End Select
 
-        ' Reached only by cases that do not return: an "RL NODO-v1" tipo_p other than REL1NODO or
-        ' REL2NODO, and a "SET TEMP" value outside 18..30. Those give 0, not 255.
+        ' Reached only by a "SET TEMP" value outside 18..30, such as the OFF entry ("SET-F") of
+        ' SET TEMP-F1 to F3, which gives 0 as its index in the list.
         Return 0
 
     End Function
