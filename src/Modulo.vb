@@ -261,12 +261,16 @@ Err_Routine_end:
         Exit Sub
 Err_Routine:
 
-        Client.Client.Close()
-        Client.Close()
-        Client = Nothing
-        Server.Stop()
-        Server.Server.Close()
-        Server = Nothing
+        If Not IsNothing(Client) Then
+            Client.Client.Close()
+            Client.Close()
+            Client = Nothing
+        End If
+        If Not Server Is Nothing Then
+            Server.Stop()
+            Server.Server.Close()
+            Server = Nothing
+        End If
 
         Resume Err_Routine_end
     End Sub
