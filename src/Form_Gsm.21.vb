@@ -839,6 +839,7 @@ Fine:
         Exit Sub
 Errore:
         MsgBox(Err.Description)
+        If scrivi_file IsNot Nothing Then scrivi_file.Close()
         ' Resume clears the error state before the bar is hidden. The file may then hold only the
         ' sections written before the failure.
         Resume Fine

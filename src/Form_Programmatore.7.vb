@@ -404,6 +404,7 @@ ERR_B:
     Exit Sub
 ERR_A:
     MsgBox(Err.Description)
+    If filebag IsNot Nothing Then filebag.Close()
     Resume ERR_B
   End Sub
   Private Sub Button_Importa_file_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button_Importa_file.Click
@@ -597,6 +598,7 @@ esci:
     Exit Sub
 errore_import:
     MsgBox(Err.Description)
+    If file IsNot Nothing Then file.Close()
     Resume esci
   End Sub
 #End Region
