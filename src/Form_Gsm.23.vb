@@ -84,7 +84,7 @@ Partial Public Class Form_Gsm
                 Dim userClickedOK As Boolean = CBool(Open_File.ShowDialog)
 
                 ' Process input if the user clicked OK.
-                If InStr(Open_File.FileName, ".txt") = 0 Then
+                If InStr(Open_File.FileName, ".txt", CompareMethod.Text) = 0 Then
                     ' An empty name from a cancelled dialog, or any name that does not contain
                     ' ".txt", ends the import here.
                     GoTo uscita

@@ -184,7 +184,7 @@ errore_handler:
 
                 ' InStr returns the match position, so any name containing ".txt" passes;
                 ' otherwise nothing is read or deleted.
-                If InStr(Me.Open_File.FileName, ".txt") Then
+                If InStr(Me.Open_File.FileName, ".txt", CompareMethod.Text) Then
                     StreamReader1 = New System.IO.StreamReader(Me.Open_File.FileName)
                 Else
                     Exit Select

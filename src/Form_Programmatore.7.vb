@@ -433,7 +433,7 @@ ERR_A:
     Open_File.Multiselect = False
     Dim AprireFile As Boolean
     AprireFile = Open_File.ShowDialog()
-    If InStr(Open_File.FileName, ".txt") = 0 Then GoTo esci
+    If InStr(Open_File.FileName, ".txt", CompareMethod.Text) = 0 Then GoTo esci
     Dim totriga As Integer
     file = New System.IO.StreamReader(Open_File.FileName)
     Dim Name_progetto As String
