@@ -109,9 +109,10 @@ Partial Public Class Form_Gsm
                     Applicazione_proget.Text = ""
                 End If
                 Label_progetto.Text = "Elaborazione File " + Utente_proget.Text
-                ' This runs before the first line of the file is checked, so it has already run
-                ' even when the file later proves not to be compatible.
-                Elimina_dati_database("Importa", Barra_parameter)
+                ' The first line is read here, so a file that is not compatible leaves the data
+                ' as they are.
+                Riga_dati = localRead.ReadLine
+                If Riga_dati = "GSMCONTROL" Or Riga_dati = "GSMACCESS" Then Elimina_dati_database("Importa", Barra_parameter)
 
                 ChangeProgBarColor(Barra_parameter, Form_Gsm.ProgressBarColor.Yellow)
                 Barra_parameter.Value = 50
@@ -174,7 +175,6 @@ Partial Public Class Form_Gsm
                 Tab_orario = Orario_AccessiTableAdapter.GetData
                 ' The first line must be exactly GSMCONTROL or GSMACCESS. Anything else, including
                 ' an empty file, ends with the "Il file non è Compatibile" message.
-                Riga_dati = localRead.ReadLine
                 If Riga_dati = "GSMCONTROL" Or Riga_dati = "GSMACCESS" Then   ''verifica di istanza originale
                     cmd_stringa_II = "UTENTI"   'lettura elenco personale
                     Riga_dati = localRead.ReadLine
