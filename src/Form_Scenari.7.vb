@@ -189,7 +189,8 @@ Errore:
                 If Corretto Then
                     newRow = Me.DatiDataSet.Elenco_Scenari.NewRow
                     newRow.Item("Nodo") = Val(Nodo_edit1.SelectedItem.Col1)
-                    If InStr(1, Periferica_Edit1.SelectedItem.Col1, "T-") Then
+                    If Periferica_Edit1.SelectedItem Is Nothing Then
+                    ElseIf InStr(1, Periferica_Edit1.SelectedItem.Col1, "T-") Then
                         ' A device entry whose Col1 contains "T-" stands for a device type. It is
                         ' stored as 192 plus the converted type value, so a converted value of 5
                         ' gives 197. Other entries store Val of Col1, which is 0 when Col1 has no
@@ -212,7 +213,8 @@ Errore:
                     ' before anything is written.
                     riga = Me.DatiDataSet.Elenco_Scenari.FindByID_Elenco_Scenari(azioni_ID_temp(azione_sel))
                     riga.Item("Nodo") = Val(Nodo_edit1.SelectedItem.Col1)
-                    If InStr(1, Periferica_Edit1.SelectedItem.Col1, "T-") Then
+                    If Periferica_Edit1.SelectedItem Is Nothing Then
+                    ElseIf InStr(1, Periferica_Edit1.SelectedItem.Col1, "T-") Then
                         riga.Item("Periferica") = 192 + converti_tipo_periferica_value(Periferica_Edit1.SelectedItem.Col2)
                     Else
                         riga.Item("Periferica") = Val(Periferica_Edit1.SelectedItem.Col1)
