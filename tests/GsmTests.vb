@@ -39,7 +39,7 @@ Public Class GsmTests
     End Function
 
     Private Function Interni() As String()
-        Return Personale().OrderBy(Function(r) Val(r.Interno_Gsm)).Select(Function(r) r.Interno_Gsm & " " & r.Intestazione & " " & If(r.IsTelefonoNull, "", r.Telefono)).ToArray()
+        Return Personale().OrderBy(Function(r) If(r.IsInterno_GsmNull, 0, Val(r.Interno_Gsm))).Select(Function(r) If(r.IsInterno_GsmNull, "", r.Interno_Gsm) & " " & r.Intestazione & " " & If(r.IsTelefonoNull, "", r.Telefono)).ToArray()
     End Function
 
     Private Shared Function Ingresso(n As Integer) As DatiDataSet.Gsm_IngressiRow
@@ -377,6 +377,19 @@ Public Class GsmTests
         Assert.Equal({"Rossi", "Villa"}, {f.Utente_proget.Text, f.Applicazione_proget.Text})
         Assert.Equal(3, f.Data_Utenti.Rows.Count)
         Assert.Equal({"Vuoi salvare le modifiche?", "SALVA le modifiche?", "Attenzione !!!!! Vuoi Caricare una nuova configurazione ?"}, Messaggi)
+
+        ' A user with no GSM extension, written as "/", comes back with none.
+        File.WriteAllLines("Rossi-Villa.txt", righe.Select(Function(r) If(r.StartsWith("2$"), "/" & r.Substring(1), r)))
+        RispondiFile("Rossi-Villa.txt")
+        f.Button_Importa_file.PerformClick()
+        Assert.Equal({"0 Installatore Telefono", " Gsm - 2 Telefono", "1 Gsm - 1 3331234567"}, Interni())
+
+        ' A file that is not a project is refused, and the data stay.
+        File.WriteAllLines("altro.txt", {"DOMOCONTROL"})
+        RispondiFile("altro.txt")
+        f.Button_Importa_file.PerformClick()
+        Assert.Equal("Il file non è Compatibile", Messaggi.Last())
+        Assert.Equal(3, Personale().Count)
     End Sub
 
     <Fact>
@@ -395,6 +408,16 @@ Public Class GsmTests
         Assert.Equal(0, f.Data_Utenti.Rows.Count)
         Assert.Equal({"GSMACCESS", "UTENTI3"}, File.ReadAllLines("copia.txt").Take(2))
         Assert.Equal({"SALVA le modifiche?", "SALVA le modifiche?", "Vuoi azzerare il DB alle condizioni di default ?"}, Messaggi)
+
+        ' Saved, then not reset: the data stay.
+        Nuovi(2)
+        Dim utenti = Personale().Count
+        RisposteMsgBox.Enqueue(MsgBoxResult.Yes)
+        Risposta = MsgBoxResult.No
+        RispondiFile("copia.txt")
+        f.Button_azzera_db.PerformClick()
+        Assert.Equal(utenti, Personale().Count)
+        Assert.Equal("Vuoi azzerare il DB alle condizioni di default ?", Messaggi.Last())
     End Sub
 
     ''' <summary>An old GSMDOME phonebook: 32 lines per user, the name first and the phone two lines below.</summary>
@@ -405,11 +428,11 @@ Public Class GsmTests
     <Fact>
     Public Sub Vecchio_file_convertito_solo_rubrica()
         Apri("GSMACCESS")
-        Rubrica_vecchia("vecchio.txt", "Installatore|", "Mario|3331112222", "|3334445555", "Luca|+39333")
+        Rubrica_vecchia("vecchio.txt", "Installatore|", "Mario|3331112222", "|3334445555", "Anna|333 444", "Luca|+39333")
         Risposta = MsgBoxResult.Yes
         RispondiFile("vecchio.txt")
         f.Button_converti_oldfile.PerformClick()
-        ' The read stops at the first phone that does not start with a digit.
+        ' The read stops at the first phone that is not all digits.
         Assert.Equal({"0 Installatore ", "1 Mario 3331112222", "2 Inserito - Sms 3334445555"}, Interni())
         Assert.Equal(3, f.Data_Utenti.Rows.Count)
 
@@ -418,5 +441,6 @@ Public Class GsmTests
         RispondiFile("nuovo.txt")
         f.Button_converti_oldfile.PerformClick()
         Assert.Equal("Il file è nuova versione GSMCONTROL", Messaggi.Last())
+        Assert.Equal(3, Personale().Count)
     End Sub
 End Class

@@ -408,6 +408,13 @@ Public Class MappeTests
         Assert.Equal(salvato, Progetto())
         Assert.Equal({"Cucina", "Nodo - 2"}, {f.Controls("Etichetta_nodo1").Text, f.Controls("Etichetta_nodo2").Text})
         Assert.Equal("Casa", f.Label_master_1.Text)
+
+        ' A file that is not a project is refused, and the nodes stay.
+        File.WriteAllLines("altro.txt", {"GSMCONTROL"})
+        RispondiFile("altro.txt")
+        Clic(f.Button_Importa_file)
+        Assert.Equal("Il file non è Compatibile", Messaggi.Last())
+        Assert.Equal(salvato, Progetto())
     End Sub
 
     <Fact>

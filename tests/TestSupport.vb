@@ -9,6 +9,8 @@ Public Module TestSupport
     ''' <summary>The texts of the message boxes shown since FreshFolder, each answered with Risposta.</summary>
     Public ReadOnly Messaggi As New List(Of String)
     Public Risposta As MsgBoxResult = MsgBoxResult.Ok
+    ''' <summary>The answers to the next message boxes, in order; Risposta once they run out.</summary>
+    Public ReadOnly RisposteMsgBox As New Queue(Of MsgBoxResult)
     ''' <summary>The texts typed into the next InputBoxes (Mono's InputBox is a plain Form with a TextBox); "" once they run out.</summary>
     Public ReadOnly Risposte As New Queue(Of String)
     Private WithEvents Risponditore As Timer
@@ -24,6 +26,7 @@ Public Module TestSupport
         Messaggi.Clear()
         Risposta = MsgBoxResult.Ok
         Risposte.Clear()
+        RisposteMsgBox.Clear()
         If Risponditore IsNot Nothing Then Risponditore.Dispose()
         Risponditore = New Timer With {.Interval = 50, .Enabled = True}
         Return folder
@@ -32,7 +35,7 @@ Public Module TestSupport
     Private Sub Risponditore_Tick(sender As Object, e As EventArgs) Handles Risponditore.Tick
         For Each f In Application.OpenForms.Cast(Of Form)().Where(Function(x) x.GetType().Name = "MessageBoxForm").ToList()
             Messaggi.Add(CStr(f.GetType().GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(f)))
-            f.DialogResult = CType(Risposta, DialogResult)
+            f.DialogResult = CType(If(RisposteMsgBox.Count > 0, RisposteMsgBox.Dequeue(), Risposta), DialogResult)
             f.Close()
         Next
         For Each d In Application.OpenForms.Cast(Of Form)().Where(Function(x) x.GetType() Is GetType(Form) AndAlso x.Controls.OfType(Of TextBox)().Any()).ToList()
