@@ -84,7 +84,7 @@ Partial Public Class Form_Gsm
                 Dim userClickedOK As Boolean = CBool(Open_File.ShowDialog)
 
                 ' Process input if the user clicked OK.
-                If InStr(Open_File.FileName, ".txt") = 0 Then
+                If InStr(Open_File.FileName, ".txt", CompareMethod.Text) = 0 Then
                     ' An empty name from a cancelled dialog, or any name that does not contain
                     ' ".txt", ends the import here.
                     GoTo uscita
@@ -109,9 +109,10 @@ Partial Public Class Form_Gsm
                     Applicazione_proget.Text = ""
                 End If
                 Label_progetto.Text = "Elaborazione File " + Utente_proget.Text
-                ' This runs before the first line of the file is checked, so it has already run
-                ' even when the file later proves not to be compatible.
-                Elimina_dati_database("Importa", Barra_parameter)
+                ' The first line is read here, so a file that is not compatible leaves the data
+                ' as they are.
+                Riga_dati = localRead.ReadLine
+                If Riga_dati = "GSMCONTROL" Or Riga_dati = "GSMACCESS" Then Elimina_dati_database("Importa", Barra_parameter)
 
                 ChangeProgBarColor(Barra_parameter, Form_Gsm.ProgressBarColor.Yellow)
                 Barra_parameter.Value = 50
@@ -174,7 +175,6 @@ Partial Public Class Form_Gsm
                 Tab_orario = Orario_AccessiTableAdapter.GetData
                 ' The first line must be exactly GSMCONTROL or GSMACCESS. Anything else, including
                 ' an empty file, ends with the "Il file non è Compatibile" message.
-                Riga_dati = localRead.ReadLine
                 If Riga_dati = "GSMCONTROL" Or Riga_dati = "GSMACCESS" Then   ''verifica di istanza originale
                     cmd_stringa_II = "UTENTI"   'lettura elenco personale
                     Riga_dati = localRead.ReadLine
@@ -203,9 +203,9 @@ Partial Public Class Form_Gsm
                             linea_2 = Mid(Riga_dati, 1, indice - 1)
                             rowSetupIO = Tabella_Personale.NewRow
                             rowSetupIO.Item("ID_Personale") = k1 + 1
-                            ' For users the leading field is kept as the GSM extension. It passes
-                            ' through Val first, so "012" is stored as "12".
-                            rowSetupIO.Item("Interno_Gsm") = Val(linea_2)
+                            ' For users the leading field is kept as the GSM extension. Except for
+                            ' the "/" marker, it passes through Val first, so "012" is stored as "12".
+                            If linea_2 = "/" Then rowSetupIO.Item("Interno_Gsm") = linea_2 Else rowSetupIO.Item("Interno_Gsm") = Val(linea_2)
 
                             pos_part = indice + 1
                             linea_num = Mid(linea_num, pos_part, Len(Riga_dati))
@@ -1517,6 +1517,7 @@ salto_utenti:
 
 ' Normal, cancelled and error exits all end here, so the progress bar is always hidden.
 uscita:
+        If localRead IsNot Nothing Then localRead.Close()
         Barra_parameter.Visible = False
         Exit Sub
 errore:
