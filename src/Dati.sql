@@ -103,7 +103,7 @@ CREATE TRIGGER Periferiche_Elimina_Azioni AFTER DELETE ON Periferiche BEGIN
   DELETE FROM Azioni_Sinottico WHERE ID_Periferica = OLD.ID_Periferiche;
 END;
 
--- Factory rows (values of the reset routines Form_Gsm.20 and Form_MappeNodi.27); n holds the numbers 1 to 40.
+-- Factory rows (values of the reset routines Form_Gsm.Ripristino_valori_default and Form_MappeNodi.Elimina_dati_database); n holds the numbers 1 to 40.
 CREATE TEMP TABLE n AS WITH RECURSIVE c(i) AS (SELECT 1 UNION ALL SELECT i + 1 FROM c WHERE i < 40) SELECT i FROM c;
 INSERT INTO Setup (Gsm_durata_mex_audio, Gsm_cicli_chiamata_audio, Gestore, Tempo_uscita_settori, Porta_lan,
   Azione_CodPass1, Azione_CodPass2, Azione_CodPass3, Azione_CodPass4, TipoTastiera1, TipoTastiera2, TipoTastiera3,

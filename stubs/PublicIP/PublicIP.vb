@@ -1,4 +1,4 @@
-' Stand-in for the public-address web service that PublicIP (Modulo.13) reads: it answers any GET with a page holding
+' Stand-in for the public-address web service that PublicIP (Modulo.Seriali_barra_decodifica) reads: it answers any GET with a page holding
 ' "IP : <address><", the address being the one the request comes from (127.0.0.1 on loopback).
 ' mono PublicIP.exe COMMAND ARGS...: listens on a free loopback port, runs COMMAND with http_proxy pointing there (Mono's
 ' WebClient then sends "GET http://www.monip.org/ HTTP/1.1" to it), and stops when COMMAND ends, with its exit code.
