@@ -139,6 +139,7 @@ Partial Public Class Form_Gsm
             Ricerca_Numero.ValueMember = "ID_Personale"
             Ricerca_Numero.SelectedIndex = -1
             Barra_parameter.Visible = False
+Riattacca:
             AddHandler Telefono_Ricerca.SelectedIndexChanged, AddressOf Telefono_Ricerca_SelectedIndexChanged
             AddHandler Ricerca_Numero.SelectedIndexChanged, AddressOf Ricerca_Numero_SelectedIndexChanged
             AddHandler Data_Utenti.CellValueChanged, AddressOf Data_Utenti_CellValueChanged
@@ -150,13 +151,7 @@ Esci:
         Exit Sub
 Fine:
         MsgBox(Err.Description)
-        If Gestori_Staccati Then
-            AddHandler Telefono_Ricerca.SelectedIndexChanged, AddressOf Telefono_Ricerca_SelectedIndexChanged
-            AddHandler Ricerca_Numero.SelectedIndexChanged, AddressOf Ricerca_Numero_SelectedIndexChanged
-            AddHandler Data_Utenti.CellValueChanged, AddressOf Data_Utenti_CellValueChanged
-            AddHandler Data_Utenti.CurrentCellChanged, AddressOf Data_Utenti_CurrentCellChanged
-            AddHandler Data_Utenti.CellFormatting, AddressOf Data_Utenti_CellFormatting
-        End If
+        If Gestori_Staccati Then Resume Riattacca
         Resume Esci
     End Sub
 #End Region
