@@ -190,12 +190,12 @@ Partial Class Form_Gsm
         Me.ParametriSW.Size = New Size(86, 25)
         Me.ParametriSW.TabIndex = 8
         Me.ParametriSW.Text = "Guida"
-        Me.Button1 = New System.Windows.Forms.Button()
-        Me.Button1.Location = New Point(702, 3)
-        Me.Button1.Name = "Button1"
-        Me.Button1.Size = New Size(75, 25)
-        Me.Button1.TabIndex = 9
-        Me.Button1.Text = "Info"
+        Me.Button_info = New System.Windows.Forms.Button()
+        Me.Button_info.Location = New Point(702, 3)
+        Me.Button_info.Name = "Button_info"
+        Me.Button_info.Size = New Size(75, 25)
+        Me.Button_info.TabIndex = 9
+        Me.Button_info.Text = "Info"
         Me.Button_riduci = New System.Windows.Forms.Button()
         Me.Button_riduci.Location = New Point(783, 3)
         Me.Button_riduci.Name = "Button_riduci"
@@ -374,7 +374,7 @@ Partial Class Form_Gsm
         Me.Controls.Add(Me.PictureBox45)
         Me.Controls.Add(Me.Label23)
         Me.Controls.Add(Me.ParametriSW)
-        Me.Controls.Add(Me.Button1)
+        Me.Controls.Add(Me.Button_info)
         Me.Controls.Add(Me.Button_riduci)
         Me.Controls.Add(Me.Esci)
         Me.Controls.Add(Me.Panel_Comandi)

@@ -4,7 +4,7 @@ Partial Class Form_Gsm
     Friend WithEvents Label8 As System.Windows.Forms.Label
     Friend WithEvents Save_File As System.Windows.Forms.SaveFileDialog
     Friend WithEvents Button_azzera_db As System.Windows.Forms.Button
-    Friend WithEvents Button1 As System.Windows.Forms.Button
+    Friend WithEvents Button_info As System.Windows.Forms.Button
     Friend WithEvents Panel_Comandi As System.Windows.Forms.Panel
     Friend WithEvents Panel5 As System.Windows.Forms.Panel
     Friend WithEvents Barra_Azzera As System.Windows.Forms.ProgressBar

@@ -136,7 +136,7 @@ errore_handler:
         Form_Help.ShowDialog()
     End Sub
 
-    Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
+    Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button_info.Click
         Form_info.ShowDialog()
     End Sub
 
