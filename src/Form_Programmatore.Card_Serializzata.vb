@@ -1,7 +1,7 @@
 Partial Public Class Form_Programmatore
     Inherits System.Windows.Forms.Form
 
-    Private Sub Button1_Click(ByVal sender As Object, ByVal e As EventArgs) Handles Button1.Click
+    Private Sub Button1_Click(ByVal sender As Object, ByVal e As EventArgs) Handles Button_nuovo.Click
         ' Any runtime error, including a card code too large for the four byte fields, shows its
         ' text and resumes at SMS_mem so the port is still closed.
         On Error GoTo errore

@@ -212,7 +212,7 @@ Partial Class Form_Programmatore
         Me.Data_proget = New System.Windows.Forms.MaskedTextBox()
         Me.Open_File = New System.Windows.Forms.OpenFileDialog()
         Me.Save_File = New System.Windows.Forms.SaveFileDialog()
-        Me.Button1 = New System.Windows.Forms.Button()
+        Me.Button_nuovo = New System.Windows.Forms.Button()
         Me.GroupBox_Service_badge.SuspendLayout()
         Me.GroupBox_Badge.SuspendLayout()
         Me.Panel_scrivi.SuspendLayout()
@@ -1969,7 +1969,7 @@ Partial Class Form_Programmatore
         'TabPage1
         '
         Me.TabPage1.BackColor = System.Drawing.Color.WhiteSmoke
-        Me.TabPage1.Controls.Add(Me.Button1)
+        Me.TabPage1.Controls.Add(Me.Button_nuovo)
         Me.TabPage1.Controls.Add(Me.GroupBox_Badge)
         Me.TabPage1.Controls.Add(Me.GroupBox_Service_badge)
         Me.TabPage1.Font = New System.Drawing.Font("Century Gothic", 8.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
@@ -2736,20 +2736,20 @@ Partial Class Form_Programmatore
         '
         Me.Open_File.FileName = "Open_File"
         '
-        'Button1
+        'Button_nuovo
         '
-        Me.Button1.BackColor = System.Drawing.Color.FromArgb(CType(CType(224, Byte), Integer), CType(CType(224, Byte), Integer), CType(CType(224, Byte), Integer))
-        Me.Button1.BackgroundImageLayout = System.Windows.Forms.ImageLayout.Zoom
-        Me.Button1.Font = New System.Drawing.Font("Century Gothic", 8.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.Button1.ForeColor = System.Drawing.Color.Green
-        Me.Button1.ImageAlign = System.Drawing.ContentAlignment.MiddleRight
-        Me.Button1.Location = New System.Drawing.Point(683, 119)
-        Me.Button1.Name = "Button1"
-        Me.Button1.Size = New System.Drawing.Size(82, 29)
-        Me.Button1.TabIndex = 808
-        Me.Button1.Text = "Nuovo"
-        Me.Button1.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
-        Me.Button1.UseVisualStyleBackColor = False
+        Me.Button_nuovo.BackColor = System.Drawing.Color.FromArgb(CType(CType(224, Byte), Integer), CType(CType(224, Byte), Integer), CType(CType(224, Byte), Integer))
+        Me.Button_nuovo.BackgroundImageLayout = System.Windows.Forms.ImageLayout.Zoom
+        Me.Button_nuovo.Font = New System.Drawing.Font("Century Gothic", 8.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.Button_nuovo.ForeColor = System.Drawing.Color.Green
+        Me.Button_nuovo.ImageAlign = System.Drawing.ContentAlignment.MiddleRight
+        Me.Button_nuovo.Location = New System.Drawing.Point(683, 119)
+        Me.Button_nuovo.Name = "Button_nuovo"
+        Me.Button_nuovo.Size = New System.Drawing.Size(82, 29)
+        Me.Button_nuovo.TabIndex = 808
+        Me.Button_nuovo.Text = "Nuovo"
+        Me.Button_nuovo.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
+        Me.Button_nuovo.UseVisualStyleBackColor = False
         '
         'Form_Programmatore
         '

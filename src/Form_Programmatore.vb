@@ -21,7 +21,7 @@ Partial Public Class Form_Programmatore
     Friend WithEvents Label2 As Label
     Friend WithEvents Button_riduci As Button
     Friend WithEvents ParametriSW As Button
-    Friend WithEvents Button1 As Button
+    Friend WithEvents Button_nuovo As Button
 
 #Region "Funzioni per muovere la finestra "
 

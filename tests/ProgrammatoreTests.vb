@@ -167,7 +167,7 @@ Public Class ProgrammatoreTests
     Public Sub Nuovo_scrive_il_primo_blocco_ma_il_badge_resta_mai_inizializzato()
         Apri()
         Collega(f)
-        f.Button1.PerformClick()
+        f.Button_nuovo.PerformClick()
         Assert.Equal("Card Serializzata !!!!", f.Messaggio.Text)
         Assert.Equal({"1200"}, Messaggi)
         Attendi(1000, Function() Ricevuti("COM7").Length = 3)
