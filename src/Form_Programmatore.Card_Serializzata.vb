@@ -3,7 +3,7 @@ Partial Public Class Form_Programmatore
 
     Private Sub Button1_Click(ByVal sender As Object, ByVal e As EventArgs) Handles Button_nuovo.Click
         ' Any runtime error, including a card code too large for the four byte fields, shows its
-        ' text and resumes at SMS_mem so the port is still closed.
+        ' text and resumes at Chiudi_porta so the port is still closed.
         On Error GoTo errore
         Dim messaggio_out(100) As Byte
         Dim n_cl, A As Integer
@@ -78,7 +78,7 @@ Partial Public Class Form_Programmatore
 
                 If presenza_rs232(25, 10) = False Then
                     MessaggioComunicazione("Il sistema non risponde. Riprovare grazie", False, True)
-                    GoTo SMS_mem
+                    GoTo Chiudi_porta
                 End If
             Next A
             ' Reply bytes 3 and 4 are shown as one value, high byte first; for example, 1 and 44
@@ -91,7 +91,7 @@ Partial Public Class Form_Programmatore
             porta_rs232.Write(messaggio_out, 0, 2)
             MessaggioComunicazione("Card Serializzata !!!!", False, True)
         End If
-SMS_mem:
+Chiudi_porta:
         ' When running offline, the port is left open.
         If stati_off_line = False Then
             If porta_rs232.IsOpen = True Then
@@ -102,7 +102,7 @@ SMS_mem:
         Exit Sub
 errore:
         MsgBox(Err.Description)
-        Resume SMS_mem
+        Resume Chiudi_porta
     End Sub
 
     Public Enum ProgressBarColor As Integer
