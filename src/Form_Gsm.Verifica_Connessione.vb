@@ -379,8 +379,11 @@ L1:
                     Verifica_Connessione("Scanner", "", 0, 0)
                 End If
         End Select
-        AddHandler seriale_setup.SelectedIndexChanged, AddressOf seriale_setup_SelectedIndexChanged
 L2:
+        ' Verifica_Connessione may have attached the handler again already, and an error also
+        ' passes here, so it is detached first and then attached once.
+        RemoveHandler seriale_setup.SelectedIndexChanged, AddressOf seriale_setup_SelectedIndexChanged
+        AddHandler seriale_setup.SelectedIndexChanged, AddressOf seriale_setup_SelectedIndexChanged
         Exit Sub
 L3:
         MsgBox(Err.Description)
