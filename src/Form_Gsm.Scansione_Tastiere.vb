@@ -67,9 +67,12 @@ Partial Public Class Form_Gsm
                     If abilitazione_pass4(3).Checked = True Then Settore_eprom(3) = Settore_eprom(3) Or 8
             End Select
             Tipo_Tastiera = Tastiere_ID(i)
+            ' The mask is found by the slot's ID, as it was stored: 5, 7, 9 and 11 give entries 0 to
+            ' 3, and any other ID gives -1 and no mask.
+            Dim Voce As Integer = Array.IndexOf({5, 7, 9, 11}, Tipo_Tastiera)
             ' Only a nonzero mask is sent. A slot whose mask is still 0, because no box is ticked
             ' or its entry was not set in this run, gets no frame but still has its icon updated.
-            If Settore_eprom(i) <> 0 Then
+            If Voce <> -1 AndAlso Settore_eprom(Voce) <> 0 Then
                 ' Frame layout is shared with the other commands here. Byte 0 is always 200, byte
                 ' 1 is the frame length (5 here, 7 for ID frames, 4 for the poll) and byte 2 is
                 ' the command, 23 for the sector mask.
@@ -77,7 +80,7 @@ Partial Public Class Form_Gsm
                 Tras(1) = 5
                 Tras(2) = 23
                 Tras(3) = Tipo_Tastiera
-                Tras(4) = Settore_eprom(i)
+                Tras(4) = Settore_eprom(Voce)
                 If Serial_temp(0) <> "TCP" Then
                     porta_rs232.Write(Tras, 0, 5)
                     If presenza_rs232(2, 5) = False Then MessaggioComunicazione("Connessione non riuscita! Riprovare", True, True, 4000) : Exit For
