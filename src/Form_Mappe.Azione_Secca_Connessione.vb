@@ -125,6 +125,7 @@ Partial Public Class Form_Mappe
                     porta_rs232.Write(comando, 0, 13)
                     If presenza_rs232(9, 5) = False Then
                         MessaggioComunicazione("Nodo scollegato o non risponde! Riprovare", True, True, 2000)
+                        GoTo uscita
                     End If
                     ' The master accepts the code change only if reply byte 7 is 200.
                     If Var_instring(7) <> 200 Then
@@ -289,8 +290,8 @@ Errore_Comando:
                 End If
         End Select
 
-        AddHandler seriale_setup.SelectedIndexChanged, AddressOf seriale_setup_SelectedIndexChanged
 Exit_Form:
+        AddHandler seriale_setup.SelectedIndexChanged, AddressOf seriale_setup_SelectedIndexChanged
         Exit Sub
 
 Errore_Generico:
