@@ -262,7 +262,7 @@ uscita:
         Exit Sub
 errore:
         MsgBox(Err.Description)
-        Resume uscita
+        Resume fine
     End Sub
 
     Private Sub Button_esci_parameter_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button_esci_parameter.Click

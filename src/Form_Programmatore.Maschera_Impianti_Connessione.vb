@@ -256,6 +256,7 @@ err_:
                         Else
                             MessaggioComunicazione("Allulato il salvataggio dei dati !", False, True)
                             offset = 0
+                            Caricamento_Maschera(offset)
                         End If
 
                     Case MsgBoxResult.Yes
@@ -669,9 +670,8 @@ err_:
             Verifica_Connessione("Scanner", "", 0)
         End If
 
-        AddHandler seriale_setup.SelectedIndexChanged, AddressOf Me.seriale_setup_SelectedIndexChanged
-
 fine_:
+        AddHandler seriale_setup.SelectedIndexChanged, AddressOf Me.seriale_setup_SelectedIndexChanged
         Exit Sub
 err_:
         MsgBox(Err.Description)
