@@ -106,47 +106,47 @@ PROSSIMA:
                 Next
             Next
             For i = 0 To Nodi_esistenti.Rows.Count - 1
-                ' Only rows 0 to 18 are filled, so row 19 keeps &HFF, and each node from the 20th
-                ' on shows the message instead of being stored.
-                If i < 19 Then
+                ' Rows 0 to 19 are filled, and each node from the 21st on shows the message instead
+                ' of being stored.
+                If i < 20 Then
                     stringa_lunga = ""
                     ' Four alarm labels of 16 bytes each sit at offsets 0, 16, 32 and 48. They are
-                    ' not padded, so unused bytes stay &HFF. Each label must fit in 16 characters,
-                    ' since nothing here cuts it.
-                    If Not IsDBNull(Nodi_esistenti.Rows(i).Item("Allarme_1")) Then stringa_lunga = Nodi_esistenti.Rows(i).Item("Allarme_1")
+                    ' not padded, so unused bytes stay &HFF. Each label is cut to 16 characters, so
+                    ' it does not run into the next one.
+                    If Not IsDBNull(Nodi_esistenti.Rows(i).Item("Allarme_1")) Then stringa_lunga = Mid(Nodi_esistenti.Rows(i).Item("Allarme_1"), 1, 16)
                     For j = 1 To Len(stringa_lunga)
                         AlNodi_etich_da_inviare(i, j - 1) = Asc(Mid(stringa_lunga, j, 1))
                     Next
                     stringa_lunga = ""
-                    If Not IsDBNull(Nodi_esistenti.Rows(i).Item("Allarme_2")) Then stringa_lunga = Nodi_esistenti.Rows(i).Item("Allarme_2")
+                    If Not IsDBNull(Nodi_esistenti.Rows(i).Item("Allarme_2")) Then stringa_lunga = Mid(Nodi_esistenti.Rows(i).Item("Allarme_2"), 1, 16)
                     For j = 1 To Len(stringa_lunga)
                         AlNodi_etich_da_inviare(i, 16 + j - 1) = Asc(Mid(stringa_lunga, j, 1))
                     Next
                     stringa_lunga = ""
-                    If Not IsDBNull(Nodi_esistenti.Rows(i).Item("Allarme_3")) Then stringa_lunga = Nodi_esistenti.Rows(i).Item("Allarme_3")
+                    If Not IsDBNull(Nodi_esistenti.Rows(i).Item("Allarme_3")) Then stringa_lunga = Mid(Nodi_esistenti.Rows(i).Item("Allarme_3"), 1, 16)
                     For j = 1 To Len(stringa_lunga)
                         AlNodi_etich_da_inviare(i, 32 + j - 1) = Asc(Mid(stringa_lunga, j, 1))
                     Next
                     stringa_lunga = ""
-                    If Not IsDBNull(Nodi_esistenti.Rows(i).Item("Allarme_4")) Then stringa_lunga = Nodi_esistenti.Rows(i).Item("Allarme_4")
+                    If Not IsDBNull(Nodi_esistenti.Rows(i).Item("Allarme_4")) Then stringa_lunga = Mid(Nodi_esistenti.Rows(i).Item("Allarme_4"), 1, 16)
                     For j = 1 To Len(stringa_lunga)
                         AlNodi_etich_da_inviare(i, 48 + j - 1) = Asc(Mid(stringa_lunga, j, 1))
                     Next
 
                     stringa_lunga = ""
-                    ' Description, Out_1 and Out_2 sit at offsets 0, 16 and 32, 16 bytes each and
-                    ' unpadded. Byte 48 holds Numero, and bytes 49 to 63 stay &HFF.
-                    If Not IsDBNull(Nodi_esistenti.Rows(i).Item("Descrizione")) Then stringa_lunga = Nodi_esistenti.Rows(i).Item("Descrizione")
+                    ' Description, Out_1 and Out_2 sit at offsets 0, 16 and 32, 16 bytes each, cut
+                    ' to 16 characters and unpadded. Byte 48 holds Numero, and bytes 49 to 63 stay &HFF.
+                    If Not IsDBNull(Nodi_esistenti.Rows(i).Item("Descrizione")) Then stringa_lunga = Mid(Nodi_esistenti.Rows(i).Item("Descrizione"), 1, 16)
                     For j = 1 To Len(stringa_lunga)
                         SetNodi_da_inviare(i, j - 1) = Asc(Mid(stringa_lunga, j, 1))
                     Next
                     stringa_lunga = ""
-                    If Not IsDBNull(Nodi_esistenti.Rows(i).Item("Out_1")) Then stringa_lunga = Nodi_esistenti.Rows(i).Item("Out_1")
+                    If Not IsDBNull(Nodi_esistenti.Rows(i).Item("Out_1")) Then stringa_lunga = Mid(Nodi_esistenti.Rows(i).Item("Out_1"), 1, 16)
                     For j = 1 To Len(stringa_lunga)
                         SetNodi_da_inviare(i, 16 + j - 1) = Asc(Mid(stringa_lunga, j, 1))
                     Next
                     stringa_lunga = ""
-                    If Not IsDBNull(Nodi_esistenti.Rows(i).Item("Out_2")) Then stringa_lunga = Nodi_esistenti.Rows(i).Item("Out_2")
+                    If Not IsDBNull(Nodi_esistenti.Rows(i).Item("Out_2")) Then stringa_lunga = Mid(Nodi_esistenti.Rows(i).Item("Out_2"), 1, 16)
                     For j = 1 To Len(stringa_lunga)
                         SetNodi_da_inviare(i, 32 + j - 1) = Asc(Mid(stringa_lunga, j, 1))
                     Next
