@@ -785,7 +785,7 @@ azione_libera_2:
                         Riga.Item("Descrizione") = Tab.Rows(scenario).Item("Descrizione")
                     End If
 
-                    ' Password, Time, Web and Set1..Set7 must not be null. Comparing DBNull with a
+                    ' Password, Abilita_Badge, Time, Web and Set1..Set7 must not be null. Comparing DBNull with a
                     ' Boolean raises an error that aborts the whole listing.
                     If Tab.Rows(scenario).Item("Password") = False Then
                         Riga.Item("Campo1") = ""   'toggles password disattivata
@@ -793,7 +793,7 @@ azione_libera_2:
                         Riga.Item("Campo1") = "PASS-ATTIVA"  'toggles password attivata
                     End If
 
-                    If Tab.Rows(scenario).Item("Password") = False Then
+                    If Tab.Rows(scenario).Item("Abilita_Badge") = False Then
                         Riga.Item("Abilita_Badge") = ""
                     Else
                         Riga.Item("Abilita_Badge") = "BADGE-ATTIVO"
