@@ -246,9 +246,9 @@ Errore:
         Dim lunghezza As Integer
 
         strHostName = System.Net.Dns.GetHostName()
-        ' Only the first address returned by the lookup is used. If the name does not resolve, the
-        ' error handler shows a message and the four boxes keep their values.
-        strIPAddress = System.Net.Dns.GetHostEntry(website).AddressList(0).ToString
+        ' Only the first IPv4 address returned by the lookup is used. If the name does not resolve
+        ' to one, the error handler shows a message and the four boxes keep their values.
+        strIPAddress = System.Net.Dns.GetHostEntry(website).AddressList.First(Function(a) a.AddressFamily = System.Net.Sockets.AddressFamily.InterNetwork).ToString
         lunghezza = Len(strIPAddress)
 
         For f As Integer = 1 To lunghezza
