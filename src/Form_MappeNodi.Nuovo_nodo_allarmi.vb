@@ -312,10 +312,12 @@ Errore:
             time_out_rs232 = False
             ' Reads exactly 12 bytes per frame. Each ReadByte waits for a byte until the port's
             ' read timeout raises TimeoutException, which ends the tick through the empty Catch.
+            ' A frame starts only at an &HFA byte, so bytes before it are dropped and a lost byte
+            ' does not shift every later frame.
             Do Until time_out_rs232 = True
                 value_rs232 = porta_rs232.ReadByte() 'value_rs232 è di tipo integer di appoggio
                 Var_instring(n_read_com) = value_rs232
-                n_read_com = n_read_com + 1
+                If n_read_com > 0 Or value_rs232 = &HFA Then n_read_com = n_read_com + 1
                 If n_read_com >= 12 Then time_out_rs232 = True
 
             Loop

@@ -94,8 +94,10 @@ Public Class Master
         Return Risposta(12, 2, {Nodo(n).StatoBus, CByte(n), 0, 0, 0, 0, 0, 0, CByte(Nodo(n).Esegui({0, 0, &HA})(0) And &HF)})
     End Function
 
-    ''' <summary>"allarme N I" (a line typed on the standard input) trips input I (1-4) of node N, "ripristino N I" restores it; the master sends the node's frame at once.</summary>
+    ''' <summary>"allarme N I" (a line typed on the standard input) trips input I (1-4) of node N, "ripristino N I" restores it; the master sends the node's frame at once.
+    ''' "disturbo" puts one stray byte on the line.</summary>
     Public Overrides Sub Digitato(riga As String)
+        If riga = "disturbo" Then Poi({CByte(0)}, 0)
         Dim p = riga.Split({" "c}, StringSplitOptions.RemoveEmptyEntries)
         If p.Length <> 3 OrElse Nodo(CInt(p(1))) Is Nothing Then Return
         Dim n = Nodo(CInt(p(1))), m = CByte(1 << (CInt(p(2)) - 1))

@@ -2,7 +2,7 @@
 ' mono DeviceStandIn.exe TYPE COMn: serves a pty ./COMn (made with socat) and writes ./COMn.wmi for the WMI stand-in.
 ' mono DeviceStandIn.exe TYPE HOST:PORT: connects to the program's TCP listener ("TCP - App Remoto").
 ' Prints "ready" once the link is up; stops (and removes COMn) when its standard input closes. Each line of its standard
-' input goes to the device (the master takes "allarme N I" and "ripristino N I": see Master.Digitato).
+' input goes to the device (the master takes "allarme N I", "ripristino N I" and "disturbo": see Master.Digitato).
 ' Logs each frame it answers ("< 01 04 0A 0F") and each reply ("> 01 04 0A 0F") to ./COMn.log (tcp.log for TCP).
 Imports System.IO
 Imports System.Net.Sockets
