@@ -9,7 +9,7 @@ Partial Public Class Form_MappeNodi
         ID_Perif_sel = 0
 
         ' Handlers are detached while the fields are filled, so loading a node does not run the
-        ' change handlers. They are attached again at the end.
+        ' change handlers. They are attached again at the end, also after an error.
         RemoveHandler Scegli_sedi.SelectedIndexChanged, AddressOf Scegli_sedi_SelectedIndexChanged
         RemoveHandler All_Text1.TextChanged, AddressOf All_Text1_TextChanged
         RemoveHandler All_Text2.TextChanged, AddressOf All_Text2_TextChanged
@@ -95,6 +95,7 @@ Partial Public Class Form_MappeNodi
             If Allarme4 Then All_Button4.BackgroundImage = Image.FromFile(Directory.GetCurrentDirectory + "/Resources/AllarmON.png")
         End If
 
+Uscita:
         AddHandler Scegli_sedi.SelectedIndexChanged, AddressOf Scegli_sedi_SelectedIndexChanged
         AddHandler All_Text1.TextChanged, AddressOf All_Text1_TextChanged
         AddHandler All_Text2.TextChanged, AddressOf All_Text2_TextChanged
@@ -105,7 +106,6 @@ Partial Public Class Form_MappeNodi
 
         AddHandler Nodo_etichetta.TextChanged, AddressOf Nodo_etichetta_TextChanged
 
-Uscita:
         Exit Sub
 Errore:
         MsgBox(Err.Description)
