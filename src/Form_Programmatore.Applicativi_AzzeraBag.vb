@@ -65,7 +65,7 @@ Partial Public Class Form_Programmatore
                     ' only while the binding source has no Sort or Filter, so that its order
                     ' matches the table.
                     Dim posizione = ImpiantoBindingSource.Find("Codice", cod_imp)
-                    Descrizione_impianto = ImpiantiDataTable.Rows(posizione).Item("Impianto")
+                    Descrizione_impianto = ImpiantiDataTable.Rows(posizione).Item("Impianto").ToString
 
                     TextBox_ID_Impianto.Text = CStr(ImpiantiDataTable.Rows(posizione).Item("ID_Impianti"))
 

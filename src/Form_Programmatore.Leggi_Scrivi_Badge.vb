@@ -422,6 +422,11 @@ Partial Public Class Form_Programmatore
                         Iscrizione_mm = data_g.Month
                         Iscrizione_aa = data_g.Year Mod 2000
                     End If
+                Else
+                    ' An unchanged date keeps the one the badge holds.
+                    Iscrizione_gg = Var_instring(17)
+                    Iscrizione_mm = Var_instring(18)
+                    Iscrizione_aa = Var_instring(19)
                 End If
 
                 'Numerazione Chiave
