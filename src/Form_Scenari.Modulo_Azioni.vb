@@ -169,7 +169,7 @@ Credenziali_err:
             ' an error, and the handler shows it and leaves without re-adding the combo handlers.
             azioni_ID_temp(azione_sel) = Riepilogo.Rows.Item(azione_sel).Item("ID_Elenco_Scenari")
 
-            If bind_table.Find("Numero", Riepilogo.Rows.Item(azione_sel).Item("Nodo")) = -1 Then Exit Sub
+            If bind_table.Find("Numero", Riepilogo.Rows.Item(azione_sel).Item("Nodo")) = -1 Then GoTo Riattacca
             Nodo_edit1.SelectedIndex = bind_table.Find("Numero", Riepilogo.Rows.Item(azione_sel).Item("Nodo"))
             If Riepilogo.Rows.Item(azione_sel).Item("Nodo") = 253 Then
                 Elenco_Periferiche = PerifericheTableAdapter.Get_Periferiche_Raggruppate_Tipo_Tutti()
@@ -181,7 +181,7 @@ Credenziali_err:
             ' This split must match the one in Modulo_Azioni, or the list shows a different
             ' peripheral than the edit combo selects.
             If Riepilogo.Rows.Item(azione_sel).Item("Periferica") = 251 Or Riepilogo.Rows.Item(azione_sel).Item("Periferica") = 252 Or Riepilogo.Rows.Item(azione_sel).Item("Periferica") < 192 Then
-                If dati2.Find("Numero", Riepilogo.Rows.Item(azione_sel).Item("Periferica")) = -1 Then Exit Sub
+                If dati2.Find("Numero", Riepilogo.Rows.Item(azione_sel).Item("Periferica")) = -1 Then GoTo Riattacca
                 Periferica_Edit1.SelectedIndex = dati2.Find("Numero", Riepilogo.Rows.Item(azione_sel).Item("Periferica"))
             Else
                 Dim numero_periferica As Int32
@@ -190,7 +190,7 @@ Credenziali_err:
                 ' gives "T-3". Only 251, 252 and values below 192 are looked up by their own
                 ' number.
                 numero_periferica = Val(Riepilogo.Rows.Item(azione_sel).Item("Periferica") - 192)
-                If dati2.Find("Numero", "T-" & Format(numero_periferica, "")) = -1 Then Exit Sub
+                If dati2.Find("Numero", "T-" & Format(numero_periferica, "")) = -1 Then GoTo Riattacca
                 Periferica_Edit1.SelectedIndex = dati2.Find("Numero", "T-" & Format(numero_periferica, ""))
             End If
 
@@ -199,12 +199,15 @@ Credenziali_err:
         ' whatever peripheral is selected.
         Call Prepara_Rotolo_Dato_H(Periferica_Edit1, Dato_H_Edit1, Dato_L_Edit1)
         Call Prepara_Rotolo_Dato_L(Periferica_Edit1, Dato_H_Edit1, Dato_L_Edit1, Elenco_Periferiche_loc)
-        AddHandler Nodo_edit1.SelectedIndexChanged, AddressOf Nodo_edit1_SelectedIndexChanged
-        AddHandler Periferica_Edit1.SelectedIndexChanged, AddressOf Periferica_Edit1_SelectedIndexChanged
-        AddHandler Dato_H_Edit1.SelectedIndexChanged, AddressOf Dato_H_Edit1_SelectedIndexChanged
         ' Marks the edit as a change of an existing action and shows the save icon.
         azione_edit = "Modifica"
         Sal_Elim_Azione.BackgroundImage = Image.FromFile(IO.Directory.GetCurrentDirectory & "/Resources/Save.bmp")
+        ' An action whose node or peripheral is not in the lists comes here too, so the handlers
+        ' are attached again.
+Riattacca:
+        AddHandler Nodo_edit1.SelectedIndexChanged, AddressOf Nodo_edit1_SelectedIndexChanged
+        AddHandler Periferica_Edit1.SelectedIndexChanged, AddressOf Periferica_Edit1_SelectedIndexChanged
+        AddHandler Dato_H_Edit1.SelectedIndexChanged, AddressOf Dato_H_Edit1_SelectedIndexChanged
 
 
 Uscita:
