@@ -147,16 +147,6 @@ LBL_Leggi:
 
             '-------------Rubrica-----------------------------
 
-            'cancello il programamento 
-            'Son Boll--x evitare problemi di rimozione che ritarda l'aggiornamento faccio bastone e carota
-            PersonaleTableAdapter.Elimina_utenti_Query()
-            ' The whole Personale table is deleted before any byte is read. The rows read in the
-            ' loop below are written only after the loop ends, so a stop or a timeout inside it
-            ' leaves the table empty.
-            Me.Validate()
-            Utenti_Gsm_BindingSource.EndEdit()
-            PersonaleTableAdapter.Update(Me.DatiDataSet.Personale)
-            PersonaleTableAdapter.Fill(Me.DatiDataSet.Personale)
             If TipoSave = "UTENTI-ALL" Then
                 ChangeProgBarColor(Barra, ProgressBarColor.Green)
                 Contatori_utenti.Visible = True
@@ -285,6 +275,16 @@ prossimo:
                 If Stop_txrx = True Then GoTo LBL_ESCI
                 conta_telefoni += 1
             Next
+
+            'cancello il programamento 
+            'Son Boll--x evitare problemi di rimozione che ritarda l'aggiornamento faccio bastone e carota
+            PersonaleTableAdapter.Elimina_utenti_Query()
+            ' The whole Personale table is deleted only once every block has been read, so a stop
+            ' or a timeout inside the loop above leaves the users as they were.
+            Me.Validate()
+            Utenti_Gsm_BindingSource.EndEdit()
+            PersonaleTableAdapter.Update(Me.DatiDataSet.Personale)
+            PersonaleTableAdapter.Fill(Me.DatiDataSet.Personale)
 
             ' With no slot in use, nothing is written and tabella_utenti keeps whatever it held
             ' before this call.

@@ -485,8 +485,8 @@ Uscita:
                 End If
             End If
         End If
-        AddHandler Data_Utenti.CellValueChanged, AddressOf Data_Utenti_CellValueChanged
 Finito:
+        AddHandler Data_Utenti.CellValueChanged, AddressOf Data_Utenti_CellValueChanged
         Exit Sub
 Errore:
         MsgBox(Err.Description)
