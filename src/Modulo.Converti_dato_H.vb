@@ -298,7 +298,7 @@ Partial Module Modulo
                         Return CByte(255)
                 End Select
             ' These types accept only RELE ACTIVE, which maps to code 11.
-            Case "PABX", "PABX-U", "AKITA08-U", "GSMVOX-U"
+            Case "PABX", "PABX-U", "AKITA08-U", "GSMVOX-U", "GSM-U"
                 Select Case valore_H
                     Case "RELE ACTIVE"
                         Return CByte(11)

@@ -300,7 +300,7 @@ Partial Module Modulo
 
                 ' The three -U types share a single item that only activates the relay as
                 ' configured.
-                Case "PABX-U", "GSMVOX-U", "AKITA08-U"
+                Case "PABX-U", "GSMVOX-U", "AKITA08-U", "GSM-U"
                     'comando solo conferma relè
                     ' attiva o disattiva relè
                     Dati_h_pabx(0) = New MTGCComboBoxItem("RELE ACTIVE", " ", "Attiva Relè come configurato", "")
