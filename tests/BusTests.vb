@@ -120,6 +120,11 @@ Public Class BusTests
         Esegui(f.seriale_setup, Sub() f.Button_Leggi_generale.PerformClick())
         Assert.Equal(scritto, Archivio())
         Assert.Equal("Connessione riuscita! OK ", f.Messaggio.Text)
+
+        ' Answered No, the read leaves the node's fields as they were.
+        Risposta = MsgBoxResult.No
+        f.Button_Leggi_generale.PerformClick()
+        Assert.Equal({"Operazione Annullata !!!! ", "Ingresso"}, {f.Messaggio.Text, f.Nodo_etichetta.Text})
     End Sub
 
     <Fact>
@@ -238,6 +243,11 @@ Public Class BusTests
         f.Ricevi_Dati.PerformClick()
         Assert.Equal({"Notte", "Out 1"}, Griglia(f.Lista_Scenario, "Descrizione")) ' the scenario, then its action
         Assert.Equal(1 + 50 + 1 + 50 + 1 + 40 + 1 + 40, Ricevuti("COM7").Length)
+
+        ' The archived scenario shows its password on and its badge off.
+        Sql("UPDATE Scenari SET Password = 1 WHERE Descrizione = 'Notte'")
+        f.Button_scen_archiviati.PerformClick()
+        Assert.Equal({"Notte", "PASS-ATTIVA", ""}, {Griglia(f.Lista_Scenario, "Descrizione")(0), Griglia(f.Lista_Scenario, "Campo1")(0), Griglia(f.Lista_Scenario, "Abilita_Badge")(0)})
     End Sub
 
     <Fact>
@@ -280,6 +290,15 @@ Public Class BusTests
         Scegli(f.Ricevi_Dati, f.Nodi_Abilitati_rx, 2)
         Assert.Equal({"Notte", "Out 1"}, Griglia(f.Lista_Scenario, "Descrizione"))
         Assert.Contains(Ricevuti("COM7"), Function(r) r.StartsWith("FD 48 FA BE 01 40 5A 80")) ' scenario 1 to node 1 through the master
+
+        ' Twenty nodes all go to the master, and a label longer than its 16 bytes is cut.
+        Sql("WITH RECURSIVE n(i) AS (SELECT 2 UNION ALL SELECT i + 1 FROM n WHERE i < 20) INSERT INTO Nodo (Numero, Descrizione, Sedi) SELECT i, 'Nodo - ' || i, 1 FROM n")
+        Sql("UPDATE Nodo SET Allarme_4 = 'Allarme di prova 4' WHERE Numero = 1")
+        f.TabControl_SET.SelectedTab = f.TabPage1
+        Scegli(f.Invia_Dati, f.Nodi_Abilitati_tx, 0)
+        Dim trame = Ricevuti("COM7")
+        Assert.Equal(String.Join(" ", Enumerable.Range(1, 20).Select(Function(n) n.ToString("X2"))), trame.Last(Function(r) r.StartsWith("FD 46 FA 50 7C C0")).Substring(18, 59))
+        Assert.Equal(String.Join(" ", "Allarme di prova".Select(Function(c) AscW(c).ToString("X2"))), trame.Last(Function(r) r.StartsWith("FD 46 FA 50 89 80")).Substring(162))
     End Sub
 
     ''' <summary>Form_Mappe of node 1, opened from Form_MappeNodi's "Periferiche" button.</summary>
@@ -375,6 +394,7 @@ Public Class BusTests
         Assert.Equal({1, 0}, {Stato_Nodi(1), Stato_Nodi(2)}) ' relay 1 of node 1 on, node 2 at rest
         Assert.Contains("> FA 0C 01 01 00 00 00 00 00 00 0F 00", File.ReadAllLines("COM7.log"))
         Assert.Equal(5, Ricevuti("COM7").Count(Function(r) r.StartsWith("FD 05 FA 46")))
+        dispositivo.StandardInput.WriteLine("disturbo") ' a stray byte on the line
         dispositivo.StandardInput.WriteLine("allarme 1 2") ' input 2 of node 1 trips
         Attendi(3000, Function() f.Panel_allarmi.BackColor = Drawing.Color.Blue)
         Assert.Equal({"Nodo - 1", "Allarme 2"}, {f.Testo_allarme_nodo.Text, f.Testo_allarme_tipo.Text})

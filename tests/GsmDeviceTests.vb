@@ -230,6 +230,12 @@ Public Class GsmDeviceTests
         Assert.Equal(scritti, Tabelle())
         Dim indirizzi = Ricevuti("COM7").Select(Function(r) r.Substring(0, 17)).ToArray()
         Assert.Equal({"C8 26 02 00 20 20", "C8 26 02 00 40 20"}.Concat(Enumerable.Range(0, 8).Select(Function(i) "C8 26 02 00 " & Esa(i * 32) & " 20")).Concat(Enumerable.Range(0, 4).Select(Function(i) "C8 06 01 00 " & Esa(i * 64) & " 40")), indirizzi)
+
+        ' A read stopped after its first block keeps the users.
+        Evento(f.Button_Stop_Sistema, "OnClick", EventArgs.Empty)
+        Clic(f.Button_Utenti_rx)
+        Assert.Equal("Fine Connessione!!! Riprovare", f.Messaggio.Text)
+        Assert.Equal(scritti, Tabelle())
     End Sub
 
     <Fact>

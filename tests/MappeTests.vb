@@ -328,6 +328,17 @@ Public Class MappeTests
                      Campi(scenario, "Numero", "Tipo", "Descrizione", "Sede", "Set1", "Set2", "Set3", "Set4", "Set5", "Set6", "Set7", "Time", "Web", "Password", "Abilita_Badge"))
         Assert.Equal("07:30", CDate(scenario("Orario")).ToString("HH:mm"))
         Assert.Equal({"1|251|RL ON|" & scenario("ID_Scenari")}, Righe(New Elenco_ScenariTableAdapter().GetData(), "Nodo", "Periferica", "Dato_H", "ID_Scenario"))
+
+        ' A stored action whose node is not in the site's list can still be given a node.
+        Sql("INSERT INTO Nodo (Numero, Descrizione, Sedi) VALUES (2, 'Nodo - 2', 2); UPDATE Elenco_Scenari SET Nodo = 2")
+        Scenari(Sub(s)
+                    Clic(s.Controls("Button_lista1"))
+                    Clic(s.Button_AZ1)
+                    Clic(s.Modifica_Elim_Azione)
+                    Assert.Equal(0, s.Periferica_Edit1.Items.Count)
+                    Scegli(s.Nodo_edit1, 0)
+                    Assert.NotEqual(0, s.Periferica_Edit1.Items.Count)
+                End Sub)
     End Sub
 
     <Fact>

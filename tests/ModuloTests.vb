@@ -85,6 +85,10 @@ Public Class ModuloTests
         Assert.Equal(-1, h.SelectedIndex)
         Assert.True(h.Enabled)
 
+        Prepara_Rotolo_Dato_H(Combo(New MTGCComboBoxItem("5", "GSM-U", "")), h, l)
+        Assert.Equal({"RELE ACTIVE"}, Colonna1(h))
+        Assert.Equal(CByte(11), converti_dato_h_value("GSM-U", "RELE ACTIVE", ""))
+
         Prepara_Rotolo_Dato_H(Combo(), h, l)
         Assert.False(h.Enabled)
         Assert.False(l.Enabled)

@@ -49,6 +49,12 @@ Public Class ProgrammatoreTests
         Assert.Equal({"Villa Rossi", "Milano", "Bianchi", "1234"}, {riga.Impianto, riga.Localita, riga.Installatore, CStr(riga.Codice)})
         Assert.Equal({"Vuoi salvare il nuovo dato?", "Vuoi salvare le modifiche?"}, Messaggi)
         Assert.False(f.Tasto_salva.Visible)
+
+        ' A new site not saved shows the first site again.
+        f.Tasto_nuovo.PerformClick()
+        Risposta = MsgBoxResult.No
+        f.Tasto_salva.PerformClick()
+        Assert.Equal({"Villa Rossi", CStr(riga.ID_Impianti)}, {f.Testo_Impianto.Text, f.TextBox_ID_Impianto.Text})
     End Sub
 
     <Fact>
