@@ -46,7 +46,7 @@ Partial Public Class Form_MappeNodi
         nodo_riga = DatiDataSet.Nodo.FindByID_Nodo(nume_nodo)
 
         ' These handlers are detached so that filling the boxes from code does not fire the edit
-        ' handlers. Every exit attaches them again at chiudiPorta.
+        ' handlers. They are attached again only at the end of the Yes branch.
         RemoveHandler All_Text1.TextChanged, AddressOf All_Text1_TextChanged
         RemoveHandler All_Text2.TextChanged, AddressOf All_Text2_TextChanged
         RemoveHandler All_Text3.TextChanged, AddressOf All_Text3_TextChanged
@@ -54,6 +54,15 @@ Partial Public Class Form_MappeNodi
         RemoveHandler Usc_Text1.TextChanged, AddressOf Usc_Text1_TextChanged
         RemoveHandler Usc_Text2.TextChanged, AddressOf Usc_Text2_TextChanged
         RemoveHandler Nodo_etichetta.TextChanged, AddressOf Nodo_etichetta_TextChanged
+
+        Nodo_etichetta.Text = ""
+        All_Text1.Text = ""
+        All_Text2.Text = ""
+        All_Text3.Text = ""
+        All_Text4.Text = ""
+        Usc_Text1.Text = ""
+        Usc_Text2.Text = ""
+        Seriale_card.Text = ""
 
         tt = ""
 
@@ -96,17 +105,6 @@ Partial Public Class Form_MappeNodi
                     MessaggioComunicazione("Il nodo non è stato riconosciuto. Cambiare nodo o riprovare", True, True)
                     GoTo chiudiporta
                 End If
-
-                ' The boxes are cleared only once the node has answered, so a refused or failed
-                ' read leaves them as they were.
-                Nodo_etichetta.Text = ""
-                All_Text1.Text = ""
-                All_Text2.Text = ""
-                All_Text3.Text = ""
-                All_Text4.Text = ""
-                Usc_Text1.Text = ""
-                Usc_Text2.Text = ""
-                Seriale_card.Text = ""
 
                 TextBox_ID_Nodo.BackColor = Color.YellowGreen
                 TextBox_ID_Nodo.Text = Var_instring(0)
@@ -632,6 +630,14 @@ Partial Public Class Form_MappeNodi
 
                 MessaggioComunicazione("Connessione riuscita! OK ", False, True)
 
+                AddHandler All_Text1.TextChanged, AddressOf All_Text1_TextChanged
+                AddHandler All_Text2.TextChanged, AddressOf All_Text2_TextChanged
+                AddHandler All_Text3.TextChanged, AddressOf All_Text3_TextChanged
+                AddHandler All_Text4.TextChanged, AddressOf All_Text4_TextChanged
+                AddHandler Usc_Text1.TextChanged, AddressOf Usc_Text1_TextChanged
+                AddHandler Usc_Text2.TextChanged, AddressOf Usc_Text2_TextChanged
+                AddHandler Nodo_etichetta.TextChanged, AddressOf Nodo_etichetta_TextChanged
+
                 ' This flag is set only after every step has succeeded.
                 modifica_database = True
 
@@ -652,14 +658,6 @@ chiudiPorta:
         End If
 
         Barra.Visible = False
-
-        AddHandler All_Text1.TextChanged, AddressOf All_Text1_TextChanged
-        AddHandler All_Text2.TextChanged, AddressOf All_Text2_TextChanged
-        AddHandler All_Text3.TextChanged, AddressOf All_Text3_TextChanged
-        AddHandler All_Text4.TextChanged, AddressOf All_Text4_TextChanged
-        AddHandler Usc_Text1.TextChanged, AddressOf Usc_Text1_TextChanged
-        AddHandler Usc_Text2.TextChanged, AddressOf Usc_Text2_TextChanged
-        AddHandler Nodo_etichetta.TextChanged, AddressOf Nodo_etichetta_TextChanged
 
         Exit Sub
 

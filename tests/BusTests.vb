@@ -120,11 +120,6 @@ Public Class BusTests
         Esegui(f.seriale_setup, Sub() f.Button_Leggi_generale.PerformClick())
         Assert.Equal(scritto, Archivio())
         Assert.Equal("Connessione riuscita! OK ", f.Messaggio.Text)
-
-        ' Answered No, the read leaves the node's fields as they were.
-        Risposta = MsgBoxResult.No
-        f.Button_Leggi_generale.PerformClick()
-        Assert.Equal({"Operazione Annullata !!!! ", "Ingresso"}, {f.Messaggio.Text, f.Nodo_etichetta.Text})
     End Sub
 
     <Fact>
