@@ -785,8 +785,8 @@ azione_libera_2:
                         Riga.Item("Descrizione") = Tab.Rows(scenario).Item("Descrizione")
                     End If
 
-                    ' Password, Abilita_Badge, Time, Web and Set1..Set7 must not be null. Comparing DBNull with a
-                    ' Boolean raises an error that aborts the whole listing.
+                    ' Password, Abilita_Badge, Time, Web and Set1..Set7 must not be null. Comparing
+                    ' DBNull with a Boolean raises an error that aborts the whole listing.
                     If Tab.Rows(scenario).Item("Password") = False Then
                         Riga.Item("Campo1") = ""   'toggles password disattivata
                     Else

@@ -135,7 +135,8 @@ PROSSIMA:
 
                     stringa_lunga = ""
                     ' Description, Out_1 and Out_2 sit at offsets 0, 16 and 32, 16 bytes each, cut
-                    ' to 16 characters and unpadded. Byte 48 holds Numero, and bytes 49 to 63 stay &HFF.
+                    ' to 16 characters and unpadded. Byte 48 holds Numero, and bytes 49 to 63 stay
+                    ' &HFF.
                     If Not IsDBNull(Nodi_esistenti.Rows(i).Item("Descrizione")) Then stringa_lunga = Mid(Nodi_esistenti.Rows(i).Item("Descrizione"), 1, 16)
                     For j = 1 To Len(stringa_lunga)
                         SetNodi_da_inviare(i, j - 1) = Asc(Mid(stringa_lunga, j, 1))
