@@ -367,7 +367,7 @@ Errore:
                 e.CellStyle.Font = New Font(Me.Font, FontStyle.Regular)
             End If
         Else
-            If Not IsDBNull(Data_Utenti.Rows(e.RowIndex).Cells("Telefono")) Then
+            If Not IsDBNull(Data_Utenti.Rows(e.RowIndex).Cells("Telefono").Value) Then
                 ' Placeholder or empty numbers are drawn in blue-violet, and the row whose number
                 ' equals Numero_Amministratore in red.
                 If Data_Utenti.Rows(e.RowIndex).Cells("Telefono").Value = "Telefono" Or Data_Utenti.Rows(e.RowIndex).Cells("Telefono").Value = "" Then

@@ -352,7 +352,7 @@ gestore_errore_connessione: 'gestione degli errori conness. interrotta o pers. n
                     End If
                 End If
             Else
-
+                Esci.Enabled = True
                 Valore_stop = 11
                 Avvia_Stop_Test_Ingressi.Text = "Test"
                 Avvia_Stop_Test_Ingressi.ForeColor = Color.Black

@@ -26,7 +26,7 @@ Partial Public Class Form_MappeNodi
             Next
             ' The image column is added after binding, so it is unbound. Its cell values come only
             ' from Lista_Set_Master_CellFormatting.
-            Lista_Set_Master.Columns.Add(colomnafig)
+            If Not Lista_Set_Master.Columns.Contains("Classe_imag") Then Lista_Set_Master.Columns.Add(colomnafig)
             ' The table must contain every column named here. A missing name raises an error, the
             ' handler shows its message, and the rest of the layout is not applied.
             Lista_Set_Master.Columns("ID_Azione_Scenario").DisplayIndex = 0
@@ -77,7 +77,7 @@ Errore:
                 Lista_Scenario.Columns(i).SortMode = DataGridViewColumnSortMode.NotSortable
                 Lista_Scenario.RowTemplate.Height = 20
             Next
-            Lista_Scenario.Columns.Add(colomnafig)
+            If Not Lista_Scenario.Columns.Contains("Classe_imag") Then Lista_Scenario.Columns.Add(colomnafig)
             Lista_Scenario.Columns("ID_Azione_Scenario").DisplayIndex = 0
             Lista_Scenario.Columns("Classe").DisplayIndex = 1
             Lista_Scenario.Columns("Classe_imag").DisplayIndex = 2

@@ -277,7 +277,7 @@ Errore:
 
                 'gestione del colore non previsto sono on line ma non ricevo niente 
 
-                If IsDBNull(tabella_nodi.Rows(i - 1).Item("Tipo_Nodo")) = True Or tabella_nodi.Rows(i - 1).Item("Tipo_Nodo") = "Non in Uso" Or stati_off_line = True Then
+                If IsDBNull(tabella_nodi.Rows(i - 1).Item("Tipo_Nodo")) = True OrElse tabella_nodi.Rows(i - 1).Item("Tipo_Nodo") = "Non in Uso" Or stati_off_line = True Then
                     ' The icon is grey for a node with no type, one marked "Non in Uso", or any
                     ' node while stati_off_line is set, whatever its status bits say.
                     Me.Controls.Item("Pictur_nodo" & Format(i, "")).BackgroundImage = Image.FromFile(Directory.GetCurrentDirectory() & "/Resources/Nodo_grigio.jpg")

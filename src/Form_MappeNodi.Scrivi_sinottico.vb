@@ -2,9 +2,8 @@ Imports System.IO
 Partial Public Class Form_MappeNodi
     Inherits System.Windows.Forms.Form
 
-    Private Sub Prepara_Invia_Azioni(ByRef SetNodi_da_inviare(,) As Byte, ByRef AlNodi_etich_da_inviare(,) As Byte, ByRef azioni_da_inviare(,) As Byte, ByVal NodoLetto As Integer)
-        ' On error the message is shown and the sub returns normally, so callers then send the
-        ' arrays only as far as they were filled.
+    Private Function Prepara_Invia_Azioni(ByRef SetNodi_da_inviare(,) As Byte, ByRef AlNodi_etich_da_inviare(,) As Byte, ByRef azioni_da_inviare(,) As Byte, ByVal NodoLetto As Integer) As Boolean
+        ' On error the message is shown and False is returned, so callers send nothing.
         On Error GoTo errore
         Dim i As Integer
         Dim j As Integer
@@ -159,12 +158,13 @@ PROSSIMA:
                 End If
             Next
         End If
+        Prepara_Invia_Azioni = True
 fine:
-        Exit Sub
+        Exit Function
 errore:
         MsgBox(Err.Description)
         Resume fine
-    End Sub
+    End Function
     Private Sub Scrivi_Sinottico_master(ByVal Indirizzo_App As Integer, ByVal tipo_app As String)
         On Error GoTo errore
         Dim buffer_out(100) As Byte
@@ -188,7 +188,7 @@ errore:
                 Case vbNo
                     MessaggioComunicazione("Operazione Annullata !!!! ", False, True)
                 Case vbYes
-                    Call Prepara_Invia_Azioni(SetNodi_da_inviare, AlNodi_etich_da_inviare, azioni_da_inviare, 250)
+                    If Not Prepara_Invia_Azioni(SetNodi_da_inviare, AlNodi_etich_da_inviare, azioni_da_inviare, 250) Then GoTo Fine_invio
                     ' For a "Master Lan" at address 252, every frame needs the extra
                     ' presenza_rs232(71, 2) check before the usual one.
                     If tipo_app = "Master Lan" And Indirizzo_App = 252 Then
@@ -430,7 +430,7 @@ errore:
             Case vbYes
                 ' Only the action slots are sent from here, and the node and alarm arrays go
                 ' unused.
-                Call Prepara_Invia_Azioni(SetNodi_da_inviare, AlNodi_etich_da_inviare, azioni_da_inviare, Numero_nodo)
+                If Not Prepara_Invia_Azioni(SetNodi_da_inviare, AlNodi_etich_da_inviare, azioni_da_inviare, Numero_nodo) Then GoTo Fine_invio
                 'prepara pacchetto da inviare 
                 If Not porta_rs232.IsOpen Then porta_rs232.Open()
                 If master Then

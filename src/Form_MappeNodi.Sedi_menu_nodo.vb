@@ -221,6 +221,11 @@ ERR_carica_sedi:
                         Dim valore_sede
                         valore_sede = ""
                         valore_sede = InputBox("Inserisci Indirizzo Nuova Sede !!!!")
+                        ' Cancel and an empty entry both return "", and leave the slot as No does.
+                        If valore_sede = "" Then
+                            Call Carica_sedi()
+                            Exit Sub
+                        End If
                         ' Writes to the DataSet row at the same position as the slot, so this
                         ' relies on DatiDataSet.Sedi keeping the row order that Carica_sedi read.
                         DatiDataSet.Sedi.Rows(Indice_sede).Item("Sede") = valore_sede
