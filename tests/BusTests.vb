@@ -243,6 +243,7 @@ Public Class BusTests
         Sql("UPDATE Scenari SET Password = 1 WHERE Descrizione = 'Notte'")
         f.Button_scen_archiviati.PerformClick()
         Assert.Equal({"Notte", "PASS-ATTIVA", ""}, {Griglia(f.Lista_Scenario, "Descrizione")(0), Griglia(f.Lista_Scenario, "Campo1")(0), Griglia(f.Lista_Scenario, "Abilita_Badge")(0)})
+        Assert.Single(f.Lista_Scenario.Columns.Cast(Of DataGridViewColumn)(), Function(c) c.Name = "Classe_imag") ' two loads, one icon column
     End Sub
 
     <Fact>
@@ -491,6 +492,8 @@ Public Class BusTests
         Scegli(f.Ricevi_Dati, f.Nodi_Abilitati_rx, 1)
         Assert.Contains(CType(f.Lista_Set_Master.DataSource, DataTable).Rows.Cast(Of DataRow), Function(r) r.ItemArray.Contains("Porta 587"))
         Assert.Equal(48, File.ReadAllLines("COM7.log").Count(Function(l) l.StartsWith("> FD ") AndAlso l.EndsWith(" 00"))) ' each frame to FC, written and read, echoed first
+        Scegli(f.Ricevi_Dati, f.Nodi_Abilitati_rx, 0) ' the master's set, in the same list
+        Assert.Single(f.Lista_Set_Master.Columns.Cast(Of DataGridViewColumn)(), Function(c) c.Name = "Classe_imag") ' two reads, one icon column
     End Sub
 
 End Class

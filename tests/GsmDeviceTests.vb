@@ -408,7 +408,10 @@ Public Class GsmDeviceTests
             Clic(b)
             Assert.Equal(b.Name & " Operazione non Consentita da remoto !!!! ", b.Name & " " & f.Messaggio.Text)
         Next
-        Assert.Equal({"C8 03 05"}, Ricevuti("tcp"))
+        Clic(f.Avvia_Stop_Test_Ingressi)
+        Clic(f.Avvia_Stop_Test_Ingressi)
+        Assert.True(f.Esci.Enabled) ' the input test stopped over TCP gives Exit back
+        Assert.Equal({"C8 03 05", "C8 03 0A", "C8 03 0B"}, Ricevuti("tcp"))
         Assert.Empty(Messaggi)
     End Sub
 

@@ -126,6 +126,11 @@ Public Class MappeTests
     <Fact>
     Public Sub Una_sede_si_abilita_e_si_disattiva()
         Clic(f.Button_nuova_sede)
+        Clic(f.Master_sede_2) ' Yes, then no name: the slot stays unused
+        Assert.Equal("Sede-2|", Campi(New SediTableAdapter().GetData()(1), "Sede", "Com"))
+        Assert.False(f.Master_sede_2.Visible)
+
+        Clic(f.Button_nuova_sede)
         Risposte.Enqueue("Ufficio")
         Clic(f.Master_sede_2)
         Assert.Equal("Ufficio|ATTIVA", Campi(New SediTableAdapter().GetData()(1), "Sede", "Com"))
