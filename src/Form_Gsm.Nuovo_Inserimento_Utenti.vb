@@ -24,9 +24,9 @@ Partial Public Class Form_Gsm
         End Select
 
         ' When online, the serial link is closed and the node display reset before anything else,
-        ' so the port is released on every path out.
+        ' so the port is released on every path out. A TCP-only session has no serial port.
         If Not stati_off_line Then
-            If porta_rs232.IsOpen Then porta_rs232.Close()
+            If porta_rs232 IsNot Nothing AndAlso porta_rs232.IsOpen Then porta_rs232.Close()
             Label_ID_nodo.Text = "---"
             Immagine_nodo.Image = Image.FromFile(System.IO.Directory.GetCurrentDirectory & "/Resources/connessioneoff.gif")
 

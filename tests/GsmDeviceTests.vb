@@ -396,6 +396,7 @@ Public Class GsmDeviceTests
     <SoloLoopbackFact>
     Public Sub Tcp_orologio_letto_e_comandi_AT_rifiutati()
         Apri("GSMACCESS", Nothing)
+        porta_rs232 = Nothing ' as the program starts: no serial port until one is chosen
         Assert.Equal("127.0.0.1", f.IP_Public.Text) ' from the public-address stand-in that tests/run.sh starts
         Collega(f.Orario_gsm, "TCP - App Remoto")
         Assert.Equal("In attesa", f.Label_ID_nodo.Text)
@@ -413,6 +414,9 @@ Public Class GsmDeviceTests
         Assert.True(f.Esci.Enabled) ' the input test stopped over TCP gives Exit back
         Assert.Equal({"C8 03 05", "C8 03 0A", "C8 03 0B"}, Ricevuti("tcp"))
         Assert.Empty(Messaggi)
+        Risposta = MsgBoxResult.Yes
+        Clic(f.Esci)
+        Assert.True(f.IsDisposed) ' Exit closes the form, with no serial port ever opened
     End Sub
 
     Private Shared Function Wav(n As Integer) As Byte()
