@@ -23,10 +23,14 @@ Partial Public Class Form_Gsm
                 Exit Sub
         End Select
 
-        ' When online, the serial link is closed and the node display reset before anything else,
-        ' so the port is released on every path out. A TCP-only session has no serial port.
+        ' When online, the link (TCP or serial) is closed and the node display reset before
+        ' anything else, so the port is released on every path out.
         If Not stati_off_line Then
-            If porta_rs232 IsNot Nothing AndAlso porta_rs232.IsOpen Then porta_rs232.Close()
+            If Serial_temp(0) = "TCP" Then
+                Porta_TCP_Close()
+            ElseIf porta_rs232.IsOpen Then
+                porta_rs232.Close()
+            End If
             Label_ID_nodo.Text = "---"
             Immagine_nodo.Image = Image.FromFile(System.IO.Directory.GetCurrentDirectory & "/Resources/connessioneoff.gif")
 

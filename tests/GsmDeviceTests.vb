@@ -417,6 +417,7 @@ Public Class GsmDeviceTests
         Risposta = MsgBoxResult.Yes
         Clic(f.Esci)
         Assert.True(f.IsDisposed) ' Exit closes the form, with no serial port ever opened
+        Assert.Equal("C8 03 0D", Ricevuti("tcp").Last()) ' and the TCP link, so that the next session can listen again
     End Sub
 
     Private Shared Function Wav(n As Integer) As Byte()
